@@ -1,0 +1,75 @@
+Imports DevExpress.XtraEditors.Controls
+
+Partial Class XtraUserControl_P47
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents pnlCtrlMainUserCtrl As DevExpress.XtraEditors.PanelControl
+    Public WithEvents XtraTabControl As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtratbStatus As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlCtrlStatus As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents grpData As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpOutputStatus As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpAlertCodes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpInputStatus As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtratbConfig As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlCtrlConfig As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpCtrlComAsset As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtratbDeviceInfo As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlCtrlDeviceInfo As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents grpExtendedIDParameters As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpModuleInformation As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtratbHistory As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTbAlaramHis As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtratbDataLog As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlCtrlDataLog As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents XtratbDebug As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlCtrlDebugInfo As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents FBDialog As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblPTCStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPTCStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblConfigurationStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLockoutStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTripStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblWarningStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCompressorStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOutputContactorRelayStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblConfigurationStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLockoutStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTripStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblWarningStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCompressorStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOutputContactorRelayStatusValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblPilotVoltage As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblScrollHighTemp As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPilotVoltageValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblScrollHighTempValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblAlertCodeValue As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAlertCode As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblFirmwareVersion1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblProductCode As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDivisionName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblCustomerLocation As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCustomerName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCustomerLocation As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblCustomerID As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCompressorModelNo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCompressorSerialNumber As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCustomerName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCustomerID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCompressorSerialNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCompressorModelNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl11 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtCompressorRuntimeAsShortCycle As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblCompressorRuntimeAsShortCycle As DevExpress.XtraEditors.LabelControl
+End Class

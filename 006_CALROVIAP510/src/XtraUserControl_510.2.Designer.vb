@@ -1,0 +1,59 @@
+Partial Class XtraUserControl_510
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents txtDLTRawReading As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnSetDiagnosisInput As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkClearEPROM As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlValve As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtStepperPosition As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblStepperPos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkValvePosition As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlRelay As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents chkEnergized As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlLED As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents chkBlue As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkAmber As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGreen As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkRED As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkWatchDog As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkEnableRelay As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkLED As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtModuleSerialNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtModulePartNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCompressorSerialNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCompressorModelNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblReversePhase As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLockOutonLockRotor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMissingPhase As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHighDischargeLineTemperature As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkReversePhase As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkLockOutonLockRotor As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMissingPhase As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtReversePhase As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLockOutonLockRotor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMissingPhase As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtHighDischargeLineTemperature As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkHighDischargeLineTemperature As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblShortCyclingCode3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDLTTripPoint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLowVoltageTripSetPoint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOpenCircuitAlarmDelayTime As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDLTSetPoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDLTTripPoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLowVoltageTripSetPoint As DevExpress.XtraEditors.TextEdit
+
+End Class

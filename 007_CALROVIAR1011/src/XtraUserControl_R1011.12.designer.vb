@@ -1,0 +1,53 @@
+Partial Class XtraUserControl_R1011
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblSelDeviceNo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tlpAlert As DevExpress.Utils.ToolTipController
+    Friend WithEvents pnlStatus As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlConfig As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlAlarmHistory As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlDebugInfo As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents grpAlarmHistory As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpCompressorHistory As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents FpCompHis As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpCompHis_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpAlarmHis As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpAlarmHis_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpRecentAlarms As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpRecentAlarms_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblLockedRotorRange As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMissingPhaseRange As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHighDischargeTemperatureRange As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnSavetoExcel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkEditValues As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnWriteLockOutEnable As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnWriteConfig As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnWriteToModuleTrans As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents btnFactorySettings As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblToKnow As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboDataLogTimeInterval As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblDatalogTimeInterval As Label
+    Friend WithEvents btnSaveHistory As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblMinONTime As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents rbtnLoggingType As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents lblModuleSerialNumber As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TimerForDataLogging As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorkerForDataLogging As System.ComponentModel.BackgroundWorker
+    Friend WithEvents lblMinOffTime As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMinOffTime As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMinOnTime As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblTempSetPoint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTempSetPoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblTempResetPoint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTempResetPoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblDebounceTimeAboveSetPoint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDebounceTimeAboveSetPoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblDebounceTimeBelowResetpoint As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,49 @@
+Partial Class XtraUserControl_R1011
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents txtDebounceTimeBelowResetpoint As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSolenoid As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblSolenoid As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSolenoidWorkStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblSolenoidWorkStatus As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAnalogInpuVoltage As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtExvOpenPosition As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblWarning As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtWarning As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAnalogInputRawReading As DevExpress.XtraEditors.TextEdit
+    Public WithEvents chkCompressorRunStop As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents numModulationPercentage As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents numUnloaderPeriod As DevExpress.XtraEditors.SpinEdit
+    Public WithEvents chkCapacityRequest As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents chkUnloaderPeriod As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblProportionalityCoeffiecientSet As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtProportionalityCoeffiecientSet As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblIntegralCoeffiecientSet As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtIntegralCoeffiecientSet As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPIDSetpointValueSet As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPIDDirectionsOfTheMovement As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPIDSampleTime As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDiffrentialCoeffiecientSet As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPIDSetpointValueSet As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPIDSampleTime As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDiffrentialCoeffiecientSet As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbPIDDirectionsOfTheMovement As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents pnlEXVOpenPosition As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtEXVOpenPosition_Debug As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkEXVOpenPosition As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSolenoidControl As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents pnlSolenoidControlOperation As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents rbtnSolenoidControlOperation As DevExpress.XtraEditors.RadioGroup
+    Public WithEvents chkEXVPositionForManualControl As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtEXVPositionForManualControl As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCapacityRequestedByAnalogInput As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCompressorRunningCapacity As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMinimumCapacity As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpRollingAverageBuffer As DevExpress.XtraEditors.GroupControl
+End Class
