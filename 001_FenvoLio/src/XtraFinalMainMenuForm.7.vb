@@ -12,9 +12,9 @@ Partial Public Class XtraFinalMainMenuForm
     Inherits DevExpress.XtraEditors.XtraForm
 
     Public Enum Communication_Status
-        COMMUNICATING = 0
-        RESPONSE_RECEIVED = 1
-        ERROR_IN_RESPONSE_RECEIVED = 2
+        RequestSend = 0
+        ResponseReceived = 1
+        ErrorInReply = 2
     End Enum
 
     ''' <summary>
