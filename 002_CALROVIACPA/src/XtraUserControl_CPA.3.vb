@@ -110,7 +110,7 @@ Partial Public Class XtraUserControl_CPA
         ElseIf e.Page.Text.Trim() = "Device History" Then
             Call HistorySelected()
             Call AlarmHistorySelected()
-        ElseIf e.Page.Text.Trim() = "DataLog" Then
+        ElseIf e.Page.Text.Trim() = "Data Logging" Then
             Call UpdateDatalogSettings()
             Call DataLogSelected()
         ElseIf e.Page.Text.Trim() = "Status" Then

@@ -550,7 +550,7 @@ Partial Public Class XtraUserControl_CPA
                 If SelectedDevice = "CPA" Then
                     WriteToModule_StandardModbus_CPA()
                 End If
-            ElseIf BRISATIXModbus Then
+            ElseIf ECTModbus Then
                 'For Device Changing
                 WritableModule = SelectedDeviceNo
                 If SelectedDevice = "CPA" Then
@@ -577,7 +577,7 @@ Partial Public Class XtraUserControl_CPA
                 InVal = ResetConfigurationForCPA()
                 If StandardModbus Then
                     WriteToModule_ResetConfig_StandardModbus_CPA(InVal)
-                ElseIf BRISATIXModbus Then
+                ElseIf ECTModbus Then
                     WriteToModule_CPA(InVal, "Are you sure you want to continue update operation?")
                 End If
             End If
