@@ -429,7 +429,7 @@ Partial Public Class XtraUserControl_CPA
 
                 ' The module is read back so objCPAConfig reflects what the device stored.
                 If objCPAComm.P510_Module_Lockout_Config_Read(Nothing, "") = 0 Then
-                    objCPA.DeviceToStructure_Module_Lockout_ConfigId_CPA(objCPAComm.OutData, objCPAConfig, 0)
+                    objCPA.DeviceToStructure_Module_Lockout_ConfigId_CPA(objCPAComm.OutData, objCPAConfig, ReturnDeviceIndex(SelectedDeviceNo))
                 End If
 
                 Cursor = System.Windows.Forms.Cursors.Default

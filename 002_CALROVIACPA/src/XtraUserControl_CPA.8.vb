@@ -249,7 +249,7 @@ Partial Public Class XtraUserControl_CPA
         If (strConfig(15) < 2 Or strConfig(15) > 6) And chkHighDischargeLineTemperatureForCPA.Checked = True Then
             txtHighDischargeLineTemperatureForCPA.Focus()
             Validate_CPA_Data = False
-        ElseIf (strConfig(16) < 2 Or strConfig(16) > 10) And chkMissingPhaseForCPA.Checked = True Then
+        ElseIf (strConfig(16) < 2 Or strConfig(16) > 10) And chkSystemTrpForCPA.Checked = True Then
             Validate_CPA_Data = False
             txtSystemTripForCPA.Focus()
         ElseIf (strConfig(18) < 2 Or strConfig(18) > 10) And chkLockOutonLockRotorForCPA.Checked = True Then

@@ -1285,19 +1285,19 @@ Public Class clsCPA_StandardModbus
             With objP510Config
 
                 ' Hex text of the trip point is split by digit count over indexes 8 and 10
-                ' (registers 0 and 1). A value up to 0xFF has at most two digits and writes index
-                ' 10 only, leaving index 8 as read.
+                ' (registers 0 and 1), high byte in register 0 as the read decodes it.
                 str4ByteHEx = Hex(.DLTTripPoint)
 
                 If str4ByteHEx.ToString.Trim.Length = 4 Then
-                    m_Indata(8) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(2))
-                    m_Indata(10) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(0, 2))
+                    m_Indata(10) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(2))
+                    m_Indata(8) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(0, 2))
                 ElseIf str4ByteHEx.ToString.Trim.Length = 3 Then ' for value 256
-                    m_Indata(8) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(1))
-                    m_Indata(10) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(0, 1))
+                    m_Indata(10) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(1))
+                    m_Indata(8) = Val("&H" & str4ByteHEx.ToString.Trim.Substring(0, 1))
                     '-------i.e. 256 = 0100
                 ElseIf str4ByteHEx.ToString.Trim.Length <= 2 Then
                     m_Indata(10) = Val("&H" & str4ByteHEx)
+                    m_Indata(8) = 0
                 End If
                 m_Indata(12) = .DLTWaitTime
                 m_Indata(14) = .HighDischargeLineTemp
@@ -1313,14 +1313,15 @@ Public Class clsCPA_StandardModbus
                 str4ByteHEx1 = Hex(.LowVoltageTripSetPoint)
 
                 If str4ByteHEx1.ToString.Trim.Length = 4 Then
-                    m_Indata(32) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(2))
-                    m_Indata(34) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(0, 2))
+                    m_Indata(34) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(2))
+                    m_Indata(32) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(0, 2))
                 ElseIf str4ByteHEx1.ToString.Trim.Length = 3 Then ' for value 256
-                    m_Indata(32) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(1))
-                    m_Indata(34) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(0, 1))
+                    m_Indata(34) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(1))
+                    m_Indata(32) = Val("&H" & str4ByteHEx1.ToString.Trim.Substring(0, 1))
                     '-------i.e. 256 = 0100
                 ElseIf str4ByteHEx1.ToString.Trim.Length <= 2 Then
                     m_Indata(34) = Val("&H" & str4ByteHEx1)
+                    m_Indata(32) = 0
                 End If
 
 
