@@ -1,11 +1,20 @@
 ' Stand-in for the FarPoint Spread control (FarPoint.Win.Spread): members part 002 (CALROVIA.CPA) uses
 ' that Sheet.vb and Spread.vb do not have: a sheet's Visible flag, sheets found by name, a block of
-' cells (Cells(row, column, row2, column2)) and FpSpread.AllowSheetMove.
+' cells (Cells(row, column, row2, column2)), FpSpread.AllowSheetMove, and the designer's
+' BeginInit/EndInit calls on FpSpread and SheetView (ISupportInitialize).
 Namespace FarPoint.Win.Spread
 
     Partial Public Class SheetView
+        Implements System.ComponentModel.ISupportInitialize
+
         ''' <summary>Whether the sheet's tab is shown (the stand-in shows only the active sheet).</summary>
         Public Property Visible As Boolean = True
+
+        Private Sub SheetBeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub SheetEndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Partial Public Class SheetViewCollection
@@ -77,8 +86,16 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Partial Public Class FpSpread
+        Implements System.ComponentModel.ISupportInitialize
+
         ''' <summary>Whether the user may drag sheet tabs (the stand-in has no tabs to drag).</summary>
         Public Property AllowSheetMove As Boolean = True
+
+        Private Sub SpreadBeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub SpreadEndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace
