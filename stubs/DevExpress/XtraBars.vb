@@ -128,6 +128,8 @@ Namespace DevExpress.XtraBars
         Inherits Panel
         Friend Manager As BarManager
         Public Sub New()
+            BackColor = SystemColors.Control
+            ForeColor = SystemColors.ControlText
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
         End Sub
         Private Function MyBars() As IEnumerable(Of Bar)

@@ -424,7 +424,7 @@ Namespace DevExpress.XtraEditors
             DropDownStyle = If(_props.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
             Enabled = Not _props.ReadOnly
             _props.Appearance.ApplyTo(Me)
-            If _pending IsNot Nothing Then EditValue = _pending
+            If _pending IsNot Nothing AndAlso SelectedIndex < 0 Then EditValue = _pending
         End Sub
         Public Property EditValue As Object
             Get
@@ -433,18 +433,16 @@ Namespace DevExpress.XtraEditors
             Set(v As Object)
                 Dim s = If(v Is Nothing, "", v.ToString())
                 Dim i = FindStringExact(s)
+                _pending = v
                 If i >= 0 Then
                     SelectedIndex = i
-                    _pending = Nothing
-                ElseIf DropDownStyle = ComboBoxStyle.DropDownList Then
-                    _pending = v
-                Else
+                ElseIf DropDownStyle <> ComboBoxStyle.DropDownList Then
                     Text = s
                 End If
             End Set
         End Property
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            _pending = Nothing
+            If SelectedIndex >= 0 Then _pending = Nothing
             MyBase.OnSelectedIndexChanged(e)
             RaiseEvent EditValueChanged(Me, e)
         End Sub

@@ -150,7 +150,16 @@ Namespace DevExpress.XtraTab
             End Get
             Set(v As XtraTabPage)
                 If v IsNot Nothing AndAlso MyBase.TabPages.Contains(v) Then
-                    SelectedTab = v
+                    If v Is SelectedTab Then Return
+                    If Not _syncing AndAlso Not CanSelect(v) Then Return
+                    Dim was = _syncing
+                    _syncing = True
+                    Try
+                        SelectedTab = v
+                    Finally
+                        _syncing = was
+                    End Try
+                    If Not was Then OnSelectedIndexChanged(EventArgs.Empty)
                 Else
                     _pending = v
                 End If
@@ -169,15 +178,16 @@ Namespace DevExpress.XtraTab
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
             MyBase.OnSelecting(e)
             If _syncing OrElse e.Cancel Then Return
-            Dim page = TryCast(e.TabPage, XtraTabPage)
-            If page IsNot Nothing AndAlso Not page.PageEnabled Then
-                e.Cancel = True
-                Return
-            End If
+            e.Cancel = Not CanSelect(TryCast(e.TabPage, XtraTabPage))
+        End Sub
+
+        ''' <summary>Raises SelectedPageChanging for a move to page; False when it is cancelled or the page is disabled.</summary>
+        Private Function CanSelect(page As XtraTabPage) As Boolean
+            If page IsNot Nothing AndAlso Not page.PageEnabled Then Return False
             Dim a As New TabPageChangingEventArgs(_prev, page)
             RaiseEvent SelectedPageChanging(Me, a)
-            e.Cancel = a.Cancel
-        End Sub
+            Return Not a.Cancel
+        End Function
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
