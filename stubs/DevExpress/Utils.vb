@@ -219,8 +219,9 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
-        ''' <summary>Puts the used colours and font on a Windows Forms control.</summary>
-        Public Sub ApplyTo(c As Control)
+        ''' <summary>Puts the used colours and font on a Windows Forms control. Containers leave out
+        ''' the font, which Windows Forms would hand down to the controls inside.</summary>
+        Public Sub ApplyTo(c As Control, Optional withFont As Boolean = True)
             If Options.UseBackColor AndAlso Not _back.IsEmpty Then
                 Try
                     c.BackColor = _back
@@ -229,7 +230,7 @@ Namespace DevExpress.Utils
                 End Try
             End If
             If Options.UseForeColor AndAlso Not _fore.IsEmpty Then c.ForeColor = _fore
-            If Options.UseFont AndAlso _font IsNot Nothing Then c.Font = _font
+            If withFont AndAlso Options.UseFont AndAlso _font IsNot Nothing Then c.Font = _font
         End Sub
     End Class
 

@@ -78,7 +78,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -87,7 +87,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -97,7 +97,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
             AutoScroll = True
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -109,7 +109,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
             MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
         Public Shadows Property BorderStyle As BorderStyles
             Get
@@ -135,14 +135,17 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             MyBase.BorderStyle = BorderStyles.NoBorder
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
-            AddHandler AppearanceCaption.Changed, Sub() Invalidate()
+            AddHandler AppearanceCaption.Changed, Sub()
+                                                      PerformLayout()
+                                                      Invalidate()
+                                                  End Sub
         End Sub
         Public Property CaptionLocation As Locations
             Get
                 Return _loc
             End Get
             Set(v As Locations)
-                _loc = v : Invalidate()
+                _loc = v : PerformLayout() : Invalidate()
             End Set
         End Property
         Private Function CaptionFont() As Font
@@ -151,6 +154,15 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e) : Invalidate()
         End Sub
+        ''' <summary>Docked controls inside keep clear of the caption band.</summary>
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Dim r = MyBase.DisplayRectangle
+                Dim h = If(ShowCaption, CaptionFont().Height + 6, 2)
+                If _loc = Locations.Left Then Return New Rectangle(r.X + h, r.Y + 2, Math.Max(0, r.Width - h - 2), Math.Max(0, r.Height - 4))
+                Return New Rectangle(r.X + 2, r.Y + h, Math.Max(0, r.Width - 4), Math.Max(0, r.Height - h - 2))
+            End Get
+        End Property
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Dim g = e.Graphics
@@ -169,9 +181,15 @@ Namespace DevExpress.XtraEditors
                     Case HorzAlignment.Center : sf.Alignment = StringAlignment.Center
                     Case HorzAlignment.Far : sf.Alignment = StringAlignment.Far
                 End Select
-                If side Then sf.FormatFlags = StringFormatFlags.DirectionVertical
                 Using b As New SolidBrush(fore)
-                    g.DrawString(Text, f, b, New RectangleF(band.X + 4, band.Y, band.Width - 8, band.Height), sf)
+                    If side Then
+                        g.TranslateTransform(0, Height)
+                        g.RotateTransform(-90)
+                        g.DrawString(Text, f, b, New RectangleF(4, 0, Height - 8, h), sf)
+                        g.ResetTransform()
+                    Else
+                        g.DrawString(Text, f, b, New RectangleF(band.X + 4, band.Y, band.Width - 8, band.Height), sf)
+                    End If
                 End Using
             End If
             Dim bc = If(Appearance.Options.UseBorderColor, Appearance.BorderColor, SystemColors.ControlDark)
@@ -303,6 +321,7 @@ Namespace DevExpress.XtraEditors
         End Property
         Protected Overridable Sub ApplyProperties(sender As Object, e As EventArgs)
             Dim p = _props
+            If MyBase.ReadOnly <> p.ReadOnly Then ResetBackColor()
             MyBase.ReadOnly = p.ReadOnly
             MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
             PasswordChar = p.PasswordChar

@@ -102,7 +102,7 @@ Namespace DevExpress.XtraTab
 
         Public Sub New()
             _pages = New XtraTabPageCollection(Me)
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
 
         Public Shadows ReadOnly Property TabPages As XtraTabPageCollection
