@@ -38,17 +38,20 @@ if [ ! -f "$exe" ] || [ -n "$(find "$root/stubs/DeviceStandIn" -name '*.vb*' -ne
   dotnet build "$root/stubs/DeviceStandIn/DeviceStandIn.vbproj" -nologo -v q >"$tmp/build.log" 2>&1 || { cat "$tmp/build.log" >&2; exit 1; }
 fi
 
+# One line per port at a time: a second run on the same port waits here for the first to end.
+exec 8>"/tmp/serial-line-ttyS$port.lock"
+flock 8
 if [ -e "$link" ] && [ ! -L "$link" ]; then echo "run.sh: $link exists and is not a link; set SERIAL_LINE_PORT" >&2; exit 1; fi
-socat pty,raw,echo=0,link="$link" pty,raw,echo=0,link="$dev_end" 2>"$tmp/socat.log" &
+socat pty,raw,echo=0,link="$link" pty,raw,echo=0,link="$dev_end" 2>"$tmp/socat.log" 8>&- &
 socat_pid=$!
 for _ in $(seq 50); do [ -e "$link" ] && [ -e "$dev_end" ] && break; sleep 0.1; done
 [ -e "$dev_end" ] || { echo "run.sh: socat made no pty pair" >&2; cat "$tmp/socat.log" >&2; exit 1; }
 
-mono "$exe" "$dev_end" "$devices" "$data" >"$log" 2>&1 &
+mono "$exe" "$dev_end" "$devices" "$data" >"$log" 2>&1 8>&- &
 standin_pid=$!
 for _ in $(seq 150); do grep -q "listening on" "$log" 2>/dev/null && break; kill -0 "$standin_pid" 2>/dev/null || break; sleep 0.1; done
 grep -q "listening on" "$log" 2>/dev/null || { echo "run.sh: device stand-in did not start" >&2; cat "$log" >&2; exit 1; }
 
-LD_PRELOAD="$tmp/ptyshim.so${LD_PRELOAD:+:$LD_PRELOAD}" MONO_IOMAP=all "$@"
+LD_PRELOAD="$tmp/ptyshim.so${LD_PRELOAD:+:$LD_PRELOAD}" MONO_IOMAP=all "$@" 8>&-
 rc=$?
 exit $rc
