@@ -30,7 +30,7 @@ Namespace ECTSerialPortComm
         Private ReadOnly m_Lock As New Object()
 
         ''' <summary>How long SendFrame waits for a complete reply, in milliseconds.</summary>
-        Public Property ReplyTimeout As Integer = 1000
+        Public Property ReplyTimeout As Integer = 500
 
         Public Sub New()
             m_Port.BaudRate = 9600
