@@ -18,20 +18,23 @@
 '           data..., crc] where count = data length + 5 (the frame is count + 5 bytes long)
 '   0x66    the maker's write [addr, 66, len, 06, 01, obj, 00, 00, data..., crc]: the data bytes
 '           overwrite the object's data from its start; reply [addr, 66, 03, 06, 01, obj, crc]
-' A read of registers/objects none of which the data file defines, or any other function, gets
-' the Modbus exception reply [addr, fc Or 0x80, 02 (or 01 for an unknown function), crc].
+' In a read block, registers the data file does not name read 0; a read of registers/objects none
+' of which the data file defines, or any other function, gets the Modbus exception reply
+' [addr, fc Or 0x80, 02 (or 01 for an unknown function), crc]. The register tables and the 0x65
+' objects are kept apart: a 0x66 write shows in 0x65 reads only, a 6/16 write in 3 reads only.
 '
 ' Data files: <data-dir>/<Type>.txt, one per device type; every device of that type starts from
 ' it, and writes are kept in memory for the run. No file for a type = that type answers nothing.
 ' Format, one entry a line, '#' starts a comment, words separated by blanks:
 '   input   <start-register> <value> <value> ...   function 4 registers, from start upwards
 '   holding <start-register> <value> <value> ...   function 3 registers (6/16 write these)
-'   ect     <object> <value> <value> ...           0x65 data of object (reply bytes 8, 9, ...)
-'   ident   <object-id> <value> <value> ...        43/14 identification object value
+'   ect     <object> <value> <value> ...           0x65 data of object (reply bytes 8, 9, ...);
+'                                                  more lines for one object carry on its data
+'   ident   <object-id> <value> <value> ...        43/14 identification object value (whole)
 ' Numbers are decimal or 0x-hex; registers are 16-bit, ect/ident values bytes.
 ' A value may also be   N*v   (N copies of v)   or   "text"   (one value per character, so in a
 ' register table each character fills the low byte of one register, high byte 0).
-' Later lines overwrite earlier ones where they overlap.
+' Register lines that overlap: the later line wins.
 Imports System.IO
 Imports System.Text
 
@@ -107,7 +110,7 @@ Module Program
                         Next
                     Case "ect"
                         If Not dev.Ect.ContainsKey(key) Then dev.Ect(key) = New List(Of Byte)
-                        dev.Ect(key) = values.Select(Function(v) CByte(v And &HFF)).ToList()
+                        dev.Ect(key).AddRange(values.Select(Function(v) CByte(v And &HFF)))
                     Case "ident"
                         dev.Ident(key) = values.Select(Function(v) CByte(v And &HFF)).ToArray()
                     Case Else
