@@ -31,6 +31,9 @@ cleanup() {
 }
 trap cleanup EXIT
 
+# One line per port at a time: a second run on the same port waits here for the first to end.
+exec 8>"/tmp/serial-line-ttyS$port.lock"
+flock 8
 gcc -shared -fPIC -O2 -o "$tmp/ptyshim.so" "$here/ptyshim.c" -ldl || exit 1
 
 exe="$root/stubs/DeviceStandIn/bin/Debug/DeviceStandIn.exe"
@@ -38,9 +41,6 @@ if [ ! -f "$exe" ] || [ -n "$(find "$root/stubs/DeviceStandIn" -name '*.vb*' -ne
   dotnet build "$root/stubs/DeviceStandIn/DeviceStandIn.vbproj" -nologo -v q >"$tmp/build.log" 2>&1 || { cat "$tmp/build.log" >&2; exit 1; }
 fi
 
-# One line per port at a time: a second run on the same port waits here for the first to end.
-exec 8>"/tmp/serial-line-ttyS$port.lock"
-flock 8
 if [ -e "$link" ] && [ ! -L "$link" ]; then echo "run.sh: $link exists and is not a link; set SERIAL_LINE_PORT" >&2; exit 1; fi
 socat pty,raw,echo=0,link="$link" pty,raw,echo=0,link="$dev_end" 2>"$tmp/socat.log" 8>&- &
 socat_pid=$!
