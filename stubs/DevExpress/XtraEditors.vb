@@ -170,8 +170,8 @@ Namespace DevExpress.XtraEditors
             Dim h = f.Height + 6
             Dim side = (_loc = Locations.Left)
             Dim band = If(side, New Rectangle(0, 0, h, Height), New Rectangle(0, 0, Width, h))
-            Dim back = If(AppearanceCaption.Options.UseBackColor, AppearanceCaption.BackColor, ControlPaint.Dark(BackColor, 0.05F))
-            Dim fore = If(AppearanceCaption.Options.UseForeColor, AppearanceCaption.ForeColor, ForeColor)
+            Dim back = If(AppearanceCaption.Options.UseBackColor, AppearanceCaption.BackColor, Color.FromArgb(214, 223, 236))
+            Dim fore = If(AppearanceCaption.Options.UseForeColor, AppearanceCaption.ForeColor, Color.Black)
             If ShowCaption Then
                 Using b As New SolidBrush(back)
                     g.FillRectangle(b, band)
@@ -634,10 +634,11 @@ Namespace DevExpress.XtraEditors
                 Return If(_index >= 0, _props.Items(_index).Value, Nothing)
             End Get
             Set(v As Object)
-                SelectedIndex = -1
+                Dim found = -1
                 For i = 0 To _props.Items.Count - 1
-                    If Object.Equals(_props.Items(i).Value, v) Then SelectedIndex = i : Exit For
+                    If v IsNot Nothing AndAlso Object.Equals(_props.Items(i).Value, v) Then found = i : Exit For
                 Next
+                SelectedIndex = found
             End Set
         End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -160,7 +160,7 @@ Namespace DevExpress.XtraTab
                         _syncing = was
                     End Try
                     If Not was Then OnSelectedIndexChanged(EventArgs.Empty)
-                Else
+                ElseIf v Is Nothing OrElse Not _pages.Contains(v) Then
                     _pending = v
                 End If
             End Set
