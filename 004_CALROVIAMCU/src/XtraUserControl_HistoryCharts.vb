@@ -14,8 +14,8 @@ Imports Orientation = MigraDoc.DocumentObjectModel.Orientation
 ''' </summary>
 Public Class XtraUserControl_HistoryCharts
     ''' <summary>
-    ''' The renderer, the document and the three chart sections are created once in New and reused
-    ''' by every GenerateReport call.
+    ''' The renderer, the document and the three chart sections are created in New and created again
+    ''' by every GenerateReport call (NewReport).
     ''' </summary>
     Dim pdfRenderer As PdfDocumentRenderer
     Dim report As Document
@@ -98,8 +98,8 @@ Public Class XtraUserControl_HistoryCharts
 
 #Region "Seven Day History Datagrid Initialize"
     ''' <summary>
-    ''' The row indexes set here are what ViewHistory writes to. Rows 0 to 2 take the compressor,
-    ''' SOL and CCH series, and rows 3 to 19 take the per-code counts.
+    ''' The row indexes set here are what ViewHistory writes to. Rows 0 to 3 take the compressor,
+    ''' SOL and CCH series, and rows 4 to 19 take the per-code counts.
     ''' </summary>
     Private Sub DataGridInitialize()
         ' With AllowUserToAddRows off there is no extra new-row line, so Rows.Count is exactly 20.
@@ -183,10 +183,6 @@ Public Class XtraUserControl_HistoryCharts
         Try
             Dim Index As Integer
 
-            Dim MCU_History As clsMCU_History
-            Dim i As Integer
-            Dim j As Integer
-            Dim AlertCode As Byte
 
             ' The loop does not stop at the first match. If two devices share an ID, the last
             ' one's history is what stays on screen.
@@ -197,7 +193,24 @@ Public Class XtraUserControl_HistoryCharts
                 ' number throws FormatException, which is logged and ends the update at that
                 ' point.
                 If Integer.Parse(lstCoreMCUDevice(Index).MCU_Status.DeviceID) = Integer.Parse(SelectedDeviceNo) Then
-                    MCU_History = lstCoreMCUDevice(Index).MCU_History
+                    ShowHistory(lstCoreMCUDevice(Index).MCU_History)
+                End If
+            Next
+
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the grid, the counters and both charts from one history. ViewHistory passes the
+    ''' selected unit's history; a control that derives from this one may pass its own.
+    ''' </summary>
+    Protected Sub ShowHistory(ByVal MCU_History As clsMCU_History)
+        Try
+            Dim i As Integer
+            Dim j As Integer
+            Dim AlertCode As Byte
 
                     'Compressor and CCh Run History for Seven days history grid 
                     For i = 0 To 7
@@ -230,18 +243,18 @@ Public Class XtraUserControl_HistoryCharts
                         End If
 
                         If String.Concat(System.Convert.ToString(MCU_History.CCHRunHistory(1 + i)), "") = "0" Or String.Concat(System.Convert.ToString(MCU_History.CCHRunHistory(1 + i)), "") = "" Then
-                            dgvSevenDayHistory.Rows(2).Cells(i).Style.BackColor = Nothing
-                            dgvSevenDayHistory.Rows(2).Cells(i).ToolTipText = ""
+                            dgvSevenDayHistory.Rows(3).Cells(i).Style.BackColor = Nothing
+                            dgvSevenDayHistory.Rows(3).Cells(i).ToolTipText = ""
                         Else
-                            dgvSevenDayHistory.Rows(2).Cells(i).Style.BackColor = Color.Green
-                            dgvSevenDayHistory.Rows(2).Cells(i).ToolTipText = MCU_History.CCHRunHistory(1 + i) & " no. of times"
+                            dgvSevenDayHistory.Rows(3).Cells(i).Style.BackColor = Color.Green
+                            dgvSevenDayHistory.Rows(3).Cells(i).ToolTipText = MCU_History.CCHRunHistory(1 + i) & " no. of times"
                         End If
                     Next
 
-                    ' Rows 3 to 19 read SevenDayCode1to17(i - 2, j + 1), so row 3 shows code 1 and
-                    ' row 19 shows code 17. The bound comes from Rows.Count, which
-                    ' DataGridInitialize fixes at 20.
-                    For i = 3 To dgvSevenDayHistory.Rows.Count - 1
+                    ' Rows 4 to 19 read SevenDayCode1to17(i - 2, j + 1), so row 4 shows code 2 and
+                    ' row 19 shows code 17; row 3 keeps the CCH run history. The bound comes from
+                    ' Rows.Count, which DataGridInitialize fixes at 20.
+                    For i = 4 To dgvSevenDayHistory.Rows.Count - 1
                         For j = 0 To 7
                             ' A count whose text is "0" or empty clears the colour and tooltip.
                             ' Any other value colours the cell and shows the count as "n no. of
@@ -284,7 +297,7 @@ Public Class XtraUserControl_HistoryCharts
                     ' from the previously viewed device do not carry over.
                     ReInitializeChartTenMostRecentAlarms()
                     For j = 0 To 9
-                        AlertCode = CByte(GetAlertCode(CByte(MCU_History.TenMostRecentAlarms(1 + j))))
+                        AlertCode = CByte(MCU_History.TenMostRecentAlarms(1 + j))
                         chartTenMostRecentAlarms.Series(0).Points(j).YValues.SetValue(AlertCode, 0)
                         ' Marker colour follows the code: 1 to 5 green, 6 to 11 gold, 12 to 19
                         ' red. Any other value, 0 included, makes the marker transparent, so that
@@ -305,8 +318,6 @@ Public Class XtraUserControl_HistoryCharts
 
                     ' Only this local reference is dropped; the device keeps its history object.
                     MCU_History = Nothing
-                End If
-            Next
 
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
@@ -376,8 +387,8 @@ Public Class XtraUserControl_HistoryCharts
 
 #Region "ReInitialize ChartEventCounts and SevenDayHistory "
     ''' <summary>
-    ''' Rebuilds the event-count series with nine labelled points at indexes 0 to 8. Points 0 to 3
-    ''' are green and 4 to 8 yellow.
+    ''' Rebuilds the event-count series with seventeen labelled points at indexes 0 to 16. Points
+    ''' 0 to 3 are green, 4 to 8 yellow and 9 to 16 red.
     ''' </summary>
     Private Sub ReInitializeChartEventCounts()
         Try
@@ -437,6 +448,15 @@ Public Class XtraUserControl_HistoryCharts
             chartEventCounts.Series(0).Points.Add(SevenDayHistory7)
             chartEventCounts.Series(0).Points.Add(SevenDayHistory8)
 
+            ' ViewHistory writes points 0 to 16, one per code, so the remaining eight codes get
+            ' their points here, red like the lockout rows of the grid.
+            For Each strLabel As String In New String() {"Locked Rotor Trip", "Locked Rotor LockOut", "Spare High Temperature Lockout", "Motor High Temperature Open or Short Lockout", "Reverse Phase Lockout", "Missing Phase Lockout", "Scroll High Temperature Lockout", "Motor High Temperature Lockout"}
+                Dim SevenDayHistoryN As New DataVisualization.Charting.DataPoint(0, 0)
+                SevenDayHistoryN.AxisLabel = strLabel
+                SevenDayHistoryN.Color = Color.Red
+                chartEventCounts.Series(0).Points.Add(SevenDayHistoryN)
+            Next
+
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
         End Try
@@ -452,6 +472,7 @@ Public Class XtraUserControl_HistoryCharts
     ''' </summary>
     Private Sub GenerateReport(ByVal ReportFilePath As String)
         Try
+            NewReport()
 
             Dim SevenDayHistory_Image_FilePath As String = ""
             Dim EventCounts_Image_FilePath As String = ""
@@ -979,7 +1000,7 @@ Public Class XtraUserControl_HistoryCharts
             End Select
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
-            Return False
+            Return ""
         End Try
     End Function
 

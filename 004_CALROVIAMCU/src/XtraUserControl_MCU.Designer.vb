@@ -5,6 +5,7 @@ Partial Class XtraUserControl_MCU
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        AddHistoryCharts()
     End Sub
 
     'XtraUserControl overrides dispose to clean up the component list.

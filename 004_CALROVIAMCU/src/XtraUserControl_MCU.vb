@@ -158,6 +158,8 @@ Partial Public Class XtraUserControl_MCU
                 Exit Sub
             End If
 
+            'Show history charts
+            XtraUserControl_HistoryCharts1.UpdateUI_History()
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
         End Try

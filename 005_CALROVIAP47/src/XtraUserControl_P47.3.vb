@@ -66,6 +66,8 @@ Partial Public Class XtraUserControl_P47
         Try
             ' ChrW(&HB0) is the degree sign. Only labels change here; values already in the text
             ' boxes are not converted.
+            ' The configuration read and write convert temperatures by this.
+            SelectedUnits = Units.Metric
             lblScrollHighTempUnits.Text = ChrW(&HB0) & "C"
             lblScrollHighTempTripUnits.Text = "(" & ChrW(&HB0) & "C)"
             lblScrollHighTempResetUnits.Text = "(" & ChrW(&HB0) & "C)"

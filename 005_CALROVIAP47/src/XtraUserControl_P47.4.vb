@@ -16,6 +16,8 @@ Partial Public Class XtraUserControl_P47
         Try
             ' UpdateUI_Status compares this exact text to decide whether to convert, so it must
             ' stay "°F".
+            ' The configuration read and write convert temperatures by this.
+            SelectedUnits = Units.English
             lblScrollHighTempUnits.Text = "°F"
             lblScrollHighTempTripUnits.Text = "(°F)"
             lblScrollHighTempResetUnits.Text = "(°F)"

@@ -341,4 +341,46 @@ Public Module mdlP47Common
         End Get
     End Property
 
+    ''' <summary>
+    ''' Navigation group titles for the US and EU layouts (ConfigureUI_US / ConfigureUI_EUR).
+    ''' </summary>
+    Public ReadOnly Property P47USTitle() As String
+        Get
+            Return P47Title
+        End Get
+    End Property
+
+    Public ReadOnly Property P47EURTitle() As String
+        Get
+            Return "Example Compressor® with DiagLink™ Communications"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Address of the module being written to (0 when none), so that polling skips it meanwhile.
+    ''' </summary>
+    Dim _intWritableModule As Integer
+    Property WritableModule() As Integer
+        Get
+            Return _intWritableModule
+        End Get
+        Set(ByVal value As Integer)
+            _intWritableModule = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Polling interval in milliseconds and the index chosen for it in the time interval form.
+    ''' </summary>
+    Private _intPollingTimeInterval As Integer = 10000
+    Public intPollingIntervalIndex As Integer = -1
+    Property PollingTimeInterval() As Integer
+        Get
+            Return _intPollingTimeInterval
+        End Get
+        Set(ByVal value As Integer)
+            _intPollingTimeInterval = value
+        End Set
+    End Property
+
 End Module
