@@ -529,6 +529,7 @@ Public Class XtraUserControl_HistoryCharts
     ''' Writes three bitmaps into TempImages under the application folder with fixed names, so each
     ''' run overwrites the last. The paths come back through the ByRef arguments. This needs write
     ''' access to that folder.
+    ''' The paths are joined with Path.Combine, since Bitmap.Save hands its path to GDI+ as it is.
     ''' </summary>
     Private Sub SaveImages(ByRef filePath_SevenDayHistory As String, ByRef filePath_EventCounts As String, ByRef filePath_TenMostRecentAlarms As String)
         Try
@@ -538,7 +539,7 @@ Public Class XtraUserControl_HistoryCharts
             End If
 
             'Seven Day History
-            filePath_SevenDayHistory = String.Concat(Application.StartupPath, "\TempImages\SevenDayHistory_MCU.bmp")
+            filePath_SevenDayHistory = Path.Combine(Application.StartupPath, "TempImages", "SevenDayHistory_MCU.bmp")
             ' Worked size: 834 + 10 = 844 wide and 625 + 55 + 10 = 690 tall, which leaves room for
             ' the title above the grid.
             Dim bmp2 As New Bitmap(dgvSevenDayHistory.Width + 10, dgvSevenDayHistory.Height + pnlTitleForSevendayHistory.Height + 10)
@@ -550,7 +551,7 @@ Public Class XtraUserControl_HistoryCharts
             ResizeImage(bmp2, 700, 575).Save(filePath_SevenDayHistory)
 
             'TenMostRecentAlarms
-            filePath_TenMostRecentAlarms = String.Concat(Application.StartupPath, "\TempImages\TenMostRecentAlarms_MCU.bmp")
+            filePath_TenMostRecentAlarms = Path.Combine(Application.StartupPath, "TempImages", "TenMostRecentAlarms_MCU.bmp")
             Dim bmp1 As New Bitmap(chartTenMostRecentAlarms.Width + 10, chartTenMostRecentAlarms.Height + 10)
             chartTenMostRecentAlarms.DrawToBitmap(bmp1, New Rectangle(5, 5, chartTenMostRecentAlarms.Width, chartTenMostRecentAlarms.Height))
             Dim Label As Label
@@ -564,7 +565,7 @@ Public Class XtraUserControl_HistoryCharts
             ResizeImage(bmp1, 700, 575).Save(filePath_TenMostRecentAlarms)
 
             'EventCounts
-            filePath_EventCounts = String.Concat(Application.StartupPath, "\TempImages\EventCounts_MCU.bmp")
+            filePath_EventCounts = Path.Combine(Application.StartupPath, "TempImages", "EventCounts_MCU.bmp")
             Dim bmp As New Bitmap(chartEventCounts.Width + 10, chartEventCounts.Height + 10)
             ' The view is widened from 6 to 17 categories only for the capture and set back
             ' afterwards. If drawing throws, the Catch leaves it at 17.

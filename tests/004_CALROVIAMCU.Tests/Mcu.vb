@@ -11,7 +11,7 @@ Imports Xunit
 Friend Module Mcu
 
     ''' <summary>Address the device stand-in plays the MCU at (stubs/DeviceStandIn/data/MCU.txt).</summary>
-    Public Const Addr As Byte = 12
+    Public Const Addr As Byte = 6
 
     Public Sub Connect()
         With objMCUComm.obj_Communication1

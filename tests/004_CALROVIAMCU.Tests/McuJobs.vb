@@ -37,7 +37,7 @@ Public Class McuJobs
             Assert.Equal("88", Text(c, "lblAmbTempValue"))
             Assert.Equal("19.9", Text(c, "lblCompCurrValue"))
             Assert.Equal("Normal On", Text(c, "lblAlertCodeValue"))
-            Assert.Equal("Address - 12 (Modulating Condensing Unit)", Text(c, "lblSelDeviceNo"))
+            Assert.Equal("Address - 06 (Modulating Condensing Unit)", Text(c, "lblSelDeviceNo"))
         Finally
             Disconnect()
         End Try
