@@ -14,11 +14,18 @@ Friend Module P47
     ''' <summary>Address the device stand-in plays the P47 at (stubs/DeviceStandIn/data/P47.txt).</summary>
     Public Const Addr As Byte = 5
 
+    ''' <summary>COM9, or COM(SERIAL_LINE_PORT) when run.sh was given another port.</summary>
+    Public ReadOnly Property Port As String
+        Get
+            Return "COM" & If(Environment.GetEnvironmentVariable("SERIAL_LINE_PORT"), "9")
+        End Get
+    End Property
+
     Public Sub Connect()
         With objP47Comm.obj_Communication1
             If Not .COMPORT.IsOpen Then
                 Dim err As String = ""
-                Assert.True(.COMConnect("COM9", 19200, Parity.None, err), err)
+                Assert.True(.COMConnect(Port, 19200, Parity.None, err), err)
             End If
         End With
         StandardModbus = True
