@@ -3,11 +3,6 @@ Imports ErrorHandler.clsErrorHandler
 Partial Public Class XtraUserControl_R1011
     Inherits DevExpress.XtraEditors.XtraUserControl
 
-    ''' <summary>
-    ''' Set by both read functions to the index passed in, before the read starts.
-    ''' </summary>
-    Public Property Index As Integer
-
 #Region "MODULE Read Properties and Write Commmands"
     ''' <summary>
     ''' Logging Type Method

@@ -10,6 +10,9 @@ Imports System.Threading.Thread
 Partial Public Class XtraUserControl_R1011
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    ''' <summary>
+    ''' Set by both read functions to the index passed in, before the read starts.
+    ''' </summary>
     Public Property Index() As Integer
         Get
             Index = m_Index
@@ -160,7 +163,7 @@ Partial Public Class XtraUserControl_R1011
             ElseIf (e.Page.Text.Trim() = "Device History") Then
                 HistorySelected()                ' Update the load history pages event here
                 AlarmHistorySelected()           ' Display Alarm 
-            ElseIf (e.Page.Text.Trim() = "DataLog") Then
+            ElseIf (e.Page.Text.Trim() = "Data Logging") Then
                 UpdateDatalogSettings()
                 DataLogSelected()
             ElseIf (e.Page.Text.Trim() = "Diagnosis") Then

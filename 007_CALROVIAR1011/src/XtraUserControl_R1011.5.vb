@@ -595,7 +595,7 @@ Partial Public Class XtraUserControl_R1011
                         '-------------- OverrunErrors ------------------//
                         txtOverburnErrors.Text = .OverrunErrors
                         '-------------- UnknownReset ------------------//
-                        txtCommBoardDipSwitch.Text = .UnknownReset
+                        txtUnKnownReset.Text = .UnknownReset
                         '-------------- Spare ------------------//
                         txtSpare.Text = .Spare
                         '-------------- Logic Board Dip Switch Configuration ------------------//

@@ -61,9 +61,9 @@ Partial Public Class clsR1011_StandardModbus
             Dim iTempBitSet As Integer
 
             ' Bytes 0-1 hold the alert being displayed and bytes 2-3 the active alarm. Both pass
-            ' through AlertCode, so they share one code table.
-            Alert = AlertCode(Convert2BytesToInt(_OutData(0), _OutData(1)))
-            ActiveAlarm = AlertCode(Convert2BytesToInt(_OutData(2), _OutData(3)))
+            ' through GetAlarmAndAlert, so they share one code table.
+            Alert = GetAlarmAndAlert(Convert2BytesToInt(_OutData(0), _OutData(1)))
+            ActiveAlarm = GetAlarmAndAlert(Convert2BytesToInt(_OutData(2), _OutData(3)))
 
             ' Only the first character of the Bin string for byte 11 selects the control setting.
             ' The other positions of that byte are ignored here.
