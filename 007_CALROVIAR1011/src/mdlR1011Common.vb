@@ -49,7 +49,11 @@ Public Module mdlR1011Common
     Public strApplicationStartTime As String
 
     Public iRetVal As Integer                'RETURN Value of commands
-    Public _blnReadModBus(32) As Boolean
+    ''' <summary>
+    ''' Read result per bus address, 0 to 32. A list rather than an array, because callers use both
+    ''' _blnReadModBus(n) and _blnReadModBus.Item(n).
+    ''' </summary>
+    Public _blnReadModBus As New List(Of Boolean)(New Boolean(32) {})
 
     Public ArrReceivedData1(32) As Array
     Public ArrReceivedData2(32) As Array
