@@ -9,7 +9,8 @@ Partial Public Class XtraUserControl_R1011
     ''' <summary>
     ''' Copies the configuration fields of the screen into a config object in display units:
     ''' temperatures in ° F (converted when the screen shows ° C), times in minutes, coefficients as
-    ''' entered. Short cycling and the open-circuit delay are halved, as the ECT frame holds them.
+    ''' entered, low voltage in hundredths. Short cycling and the open-circuit delay are halved, as
+    ''' the ECT frame holds them.
     ''' A temperature set or reset point shown as "NA" or blank is left Nothing.
     ''' </summary>
     Private Function ConfigFromScreen_R1011() As clsR1011_Config
@@ -19,7 +20,8 @@ Partial Public Class XtraUserControl_R1011
         With objR1011Config
             .DLTWaitTime = CStr(Single.Parse(txtDLTWaittime.Text))
             .OpenCircuitWarningDelayTime = CStr(Single.Parse(txtOpenCircuitAlarmDelayTime.Text) / 2)
-            .LowVoltageTripSetPoint = CStr(Single.Parse(txtLowVoltageTripSetPoint.Text))
+            ' The encoder sends the low-voltage value as it is and the decoder divides it by 100.
+            .LowVoltageTripSetPoint = CStr(CInt(Single.Parse(txtLowVoltageTripSetPoint.Text) * 100))
             .ShortCycling = CStr(Single.Parse(txtShortCycling.Text) / 2)
             .MinONTime = CStr(Single.Parse(txtMinOnTime.Text))
             .MinOFFTime = CStr(Single.Parse(txtMinOffTime.Text))
@@ -170,7 +172,7 @@ Partial Public Class XtraUserControl_R1011
                 .DLTResetTime = CStr(CInt((CDbl(objScreen.DLTResetTime) + 70) * 100))
                 .ShortCycling = CStr(CInt(txtShortCycling.Text))
                 .OpenCircuitWarningDelayTime = CStr(CInt(txtOpenCircuitAlarmDelayTime.Text))
-                .LowVoltageTripSetPoint = CStr(CInt(CDbl(objScreen.LowVoltageTripSetPoint) * 100))
+                .LowVoltageTripSetPoint = objScreen.LowVoltageTripSetPoint
                 .DLTWaitTime = objScreen.DLTWaitTime
                 .EnableHighDischargeTemperatureForR1011 = objScreen.EnableHighDischargeTemperatureForR1011
                 .EnableLockedRotorForR1011 = objScreen.EnableLockedRotorForR1011

@@ -1,6 +1,7 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports CALROVIA.R1011
+Imports Xunit
 
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -12,8 +13,8 @@ Imports CALROVIA.R1011
 Public Module R1011Kit
 
     Public Const PortName As String = "COM9"
-    ''' <summary>Bus address of the R1011 the stand-in plays (stubs/DeviceStandIn/data/R1011.txt).</summary>
-    Public Const Address As Byte = 11
+    ''' <summary>Bus address of the R1011 the stand-in plays (STANDIN_DEVICES in stubs/serial-line/run.sh).</summary>
+    Public Const Address As Byte = 4
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
@@ -46,12 +47,57 @@ Public Module R1011Kit
         Next
     End Sub
 
-    ''' <summary>A new screen control in English units, as the main program shows it.</summary>
+    ''' <summary>
+    ''' A new screen control in English units on a shown form, as the main program shows it (so its
+    ''' Load runs). The jobs open their files beside the program (Application.StartupPath), which
+    ''' under the test runner is the runner's folder, so the part's data files are put there first.
+    ''' Release it with Close.
+    ''' </summary>
     Public Function NewScreen() As XtraUserControl_R1011
+        PlaceDataFiles()
+        Dim frm As New Form With {.Width = 1200, .Height = 900}
         Dim uc As New XtraUserControl_R1011
         uc.ConfigureUI_EnglishUnits()
         uc.Index = 0
+        frm.Controls.Add(uc)
+        frm.Show()
+        Application.DoEvents()
         Return uc
+    End Function
+
+    Public Sub Close(ByVal uc As XtraUserControl_R1011)
+        Dim frm As Form = uc.FindForm()
+        uc.Dispose()
+        If frm IsNot Nothing Then frm.Dispose()
+    End Sub
+
+    Private Sub PlaceDataFiles()
+        Dim src As String = IO.Path.GetDirectoryName(GetType(RuleTests).Assembly.Location)
+        Dim dest As String = Application.StartupPath
+        If String.Equals(IO.Path.GetFullPath(src), IO.Path.GetFullPath(dest), StringComparison.Ordinal) Then Exit Sub
+        For Each strRel As String In {"Templates", "Images"}
+            For Each f As String In IO.Directory.GetFiles(IO.Path.Combine(src, strRel), "*", IO.SearchOption.AllDirectories)
+                CopyIfNewer(f, IO.Path.Combine(dest, f.Substring(src.Length + 1)))
+            Next
+        Next
+        CopyIfNewer(IO.Path.Combine(src, "R1011_AEB.pdf"), IO.Path.Combine(dest, "R1011_AEB.pdf"))
+    End Sub
+
+    Private Sub CopyIfNewer(ByVal f As String, ByVal target As String)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
+        If Not IO.File.Exists(target) OrElse IO.File.GetLastWriteTimeUtc(target) < IO.File.GetLastWriteTimeUtc(f) Then IO.File.Copy(f, target, True)
+    End Sub
+
+    ''' <summary>
+    ''' Sends a raw request on the shared port (the CRC is filled in) and returns the reply, to see
+    ''' what the stand-in now holds.
+    ''' </summary>
+    Public Function Raw(ByVal ParamArray request() As Byte) As Byte()
+        Dim frame(request.Length + 1) As Byte
+        Array.Copy(request, frame, request.Length)
+        Dim reply() As Byte = Nothing
+        Assert.True(objR1011Comm.obj_Communication1.SendFrame(frame, reply, "", -1))
+        Return reply
     End Function
 
     ''' <summary>Polls the device through the screen, the way the main program's refresh does.</summary>

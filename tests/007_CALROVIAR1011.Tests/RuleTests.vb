@@ -143,7 +143,8 @@ Public Class RuleTests
 
     <Fact>
     Public Sub ConfigCheck_RejectsTripPointBelowRangeAndOutOfRangeLockoutOnlyWhenTicked()
-        Using uc As XtraUserControl_R1011 = NewScreen()
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Try
             Dim c As clsR1011_Config = ValidConfig()
             Assert.True(CBool(CallPrivate(uc, "Validate_R1011_Data", ValidFrame(c))))
 
@@ -157,22 +158,28 @@ Public Class RuleTests
             Assert.True(CBool(CallPrivate(uc, "Validate_R1011_Data", ValidFrame(c))))
             Ctl(Of DevExpress.XtraEditors.CheckEdit)(uc, "chkHighDischargeLineTemperature").Checked = True
             Assert.False(CBool(CallPrivate(uc, "Validate_R1011_Data", ValidFrame(c))))
-        End Using
+        Finally
+            Close(uc)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Units_CelsiusIsClampedToTheLabelledRangeAndConvertsBack()
-        Using uc As XtraUserControl_R1011 = NewScreen()
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Try
             Assert.Equal(121.1, CDbl(CallPrivate(uc, "ConvertToCelsius", 250.0)))
             Assert.Equal(-56.66, CDbl(CallPrivate(uc, "ConvertToCelsius", -100.0)))
             Assert.Equal(307.41, CDbl(CallPrivate(uc, "ConvertToCelsius", 600.0)))
             Assert.Equal(250.0, CDbl(CallPrivate(uc, "ConvertToFarenheit", 121.11)))
-        End Using
+        Finally
+            Close(uc)
+        End Try
     End Sub
 
     <Fact>
     Public Sub CommandByte_ClearHistoryRemoteResetAndRunAreBits765()
-        Using uc As XtraUserControl_R1011 = NewScreen()
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Try
             Dim chkRun = Ctl(Of DevExpress.XtraEditors.CheckEdit)(uc, "chkCompressorRunStop")
             Dim chkReset = Ctl(Of DevExpress.XtraEditors.CheckEdit)(uc, "chkRemoteReset")
             Dim chkClear = Ctl(Of DevExpress.XtraEditors.CheckEdit)(uc, "chkClearHistory")
@@ -184,7 +191,9 @@ Public Class RuleTests
             chkClear.Checked = True
             chkRun.Checked = False
             Assert.Equal(CByte(192), CByte(CallPrivate(uc, "CommandByte_R1011")))
-        End Using
+        Finally
+            Close(uc)
+        End Try
     End Sub
 
     <Fact>
