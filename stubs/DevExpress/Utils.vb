@@ -247,7 +247,6 @@ Namespace DevExpress.Utils
         Inherits System.ComponentModel.Component
         Public Event BeforeShow As EventHandler(Of ToolTipControllerShowEventArgs)
         Private ReadOnly _tip As New ToolTip()
-        Private ReadOnly _bound As New List(Of Control)
         Public Property Appearance As New AppearanceObject
         Public Property AppearanceTitle As New AppearanceObject
         Public Property AllowHtmlText As Boolean
@@ -285,16 +284,14 @@ Namespace DevExpress.Utils
             End Get
         End Property
 
-        ''' <summary>Ties a control: on mouse enter, BeforeShow is raised and the control's current tip shown.</summary>
-        Public Sub Bind(c As Control, getTip As Func(Of String), getTitle As Func(Of String))
-            If _bound.Contains(c) Then Return
-            _bound.Add(c)
-            AddHandler c.MouseEnter, Sub(s, e)
-                                         Dim a As New ToolTipControllerShowEventArgs With {.SelectedControl = c, .ToolTip = getTip(), .Title = getTitle()}
-                                         RaiseEvent BeforeShow(Me, a)
-                                         _tip.ToolTipTitle = StripTags(getTitle())
-                                         _tip.SetToolTip(c, StripTags(getTip()))
-                                     End Sub
+        ''' <summary>Called as the mouse enters an editor: raises BeforeShow, then shows the editor's
+        ''' current tip and title (read after the handlers ran).</summary>
+        Public Sub ShowFor(c As Control, getTip As Func(Of String), getTitle As Func(Of String))
+            Dim a As New ToolTipControllerShowEventArgs With {.SelectedControl = c, .ToolTip = getTip(), .Title = getTitle()}
+            RaiseEvent BeforeShow(Me, a)
+            If _default IsNot Nothing AndAlso _default IsNot Me Then _default._tip.SetToolTip(c, Nothing)
+            _tip.ToolTipTitle = StripTags(getTitle())
+            _tip.SetToolTip(c, StripTags(getTip()))
         End Sub
 
         ''' <summary>Tool tip markup such as &lt;b&gt; and &lt;color=...&gt; is dropped; the plain text shows.</summary>

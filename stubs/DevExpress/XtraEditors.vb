@@ -203,7 +203,7 @@ Namespace DevExpress.XtraEditors
         Inherits Label
         Private _mode As LabelAutoSizeMode
         Private _border As BorderStyles = BorderStyles.Default
-        Private _tip As String, _ctl As ToolTipController
+        Private _ctl As ToolTipController
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property AllowHtmlString As Boolean
@@ -244,28 +244,23 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Property ToolTip As String
-            Get
-                Return _tip
-            End Get
-            Set(v As String)
-                _tip = v
-                If Not String.IsNullOrEmpty(v) Then ToolTipController.Bind(Me, Function() _tip, Function() ToolTipTitle)
-            End Set
-        End Property
         Public Property ToolTipController As ToolTipController
             Get
                 Return If(_ctl, ToolTipController.DefaultController)
             End Get
             Set(v As ToolTipController)
                 _ctl = v
-                If v IsNot Nothing Then v.Bind(Me, Function() _tip, Function() ToolTipTitle)
             End Set
         End Property
+        Protected Overrides Sub OnMouseEnter(e As EventArgs)
+            MyBase.OnMouseEnter(e)
+            If _ctl IsNot Nothing OrElse Not String.IsNullOrEmpty(ToolTip) Then ToolTipController.ShowFor(Me, Function() ToolTip, Function() ToolTipTitle)
+        End Sub
     End Class
 
     Partial Public Class SimpleButton
         Inherits Button
-        Private _tip As String, _ctl As ToolTipController
+        Private _ctl As ToolTipController
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ToolTipTitle As String
@@ -279,23 +274,18 @@ Namespace DevExpress.XtraEditors
             If Appearance.Options.UseTextOptions Then TextAlign = Appearance.TextOptions.ToContentAlignment(ContentAlignment.MiddleCenter)
         End Sub
         Public Property ToolTip As String
-            Get
-                Return _tip
-            End Get
-            Set(v As String)
-                _tip = v
-                If Not String.IsNullOrEmpty(v) Then ToolTipController.Bind(Me, Function() _tip, Function() ToolTipTitle)
-            End Set
-        End Property
         Public Property ToolTipController As ToolTipController
             Get
                 Return If(_ctl, ToolTipController.DefaultController)
             End Get
             Set(v As ToolTipController)
                 _ctl = v
-                If v IsNot Nothing Then v.Bind(Me, Function() _tip, Function() ToolTipTitle)
             End Set
         End Property
+        Protected Overrides Sub OnMouseEnter(e As EventArgs)
+            MyBase.OnMouseEnter(e)
+            If _ctl IsNot Nothing OrElse Not String.IsNullOrEmpty(ToolTip) Then ToolTipController.ShowFor(Me, Function() ToolTip, Function() ToolTipTitle)
+        End Sub
     End Class
 
     ''' <summary>A text box whose Properties (ReadOnly, MaxLength, appearance) take effect on it.</summary>
