@@ -367,10 +367,16 @@ Namespace FarPoint.Win.Spread
             _Default = New Row With {.Owner = owner}
         End Sub
 
+        ''' <summary>The row's settings if any were made, else the default row.</summary>
+        Friend Function Peek(index As Integer) As Row
+            Dim r As Row = Nothing
+            Return If(Store.TryGetValue(index, r), r, _Default)
+        End Function
+
         Public Function [Get](index As Integer) As Row
             Dim r As Row = Nothing
             If Not Store.TryGetValue(index, r) Then
-                r = New Row With {.Owner = Owner, .Height = _Default.Height}
+                r = New Row With {.Height = _Default.Height, .Owner = Owner}
                 Store(index) = r
             End If
             Return r
@@ -424,10 +430,16 @@ Namespace FarPoint.Win.Spread
             _Default = New Column With {.Owner = owner}
         End Sub
 
+        ''' <summary>The column's settings if any were made, else the default column.</summary>
+        Friend Function Peek(index As Integer) As Column
+            Dim c As Column = Nothing
+            Return If(Store.TryGetValue(index, c), c, _Default)
+        End Function
+
         Public Function [Get](index As Integer) As Column
             Dim c As Column = Nothing
             If Not Store.TryGetValue(index, c) Then
-                c = New Column With {.Owner = Owner, .Width = _Default.Width}
+                c = New Column With {.Width = _Default.Width, .Owner = Owner}
                 Store(index) = c
             End If
             Return c
@@ -640,7 +652,7 @@ Namespace FarPoint.Win.Spread
 
         ''' <summary>Text shown for a column header: the column label, else the last header row's cell, else the auto text.</summary>
         Friend Function ColumnHeaderText(column As Integer) As String
-            Dim label = Columns.Get(column).Label
+            Dim label = Columns.Peek(column).Label
             If Not String.IsNullOrEmpty(label) Then Return label
             For r = ColumnHeader.RowCount - 1 To 0 Step -1
                 Dim c = ColumnHeader.Cells.Peek(r, column)
@@ -658,7 +670,7 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Friend Function RowHeaderText(row As Integer) As String
-            Dim label = Rows.Get(row).Label
+            Dim label = Rows.Peek(row).Label
             If Not String.IsNullOrEmpty(label) Then Return label
             For c = RowHeader.ColumnCount - 1 To 0 Step -1
                 Dim cell = RowHeader.Cells.Peek(row, c)
@@ -666,6 +678,31 @@ Namespace FarPoint.Win.Spread
             Next
             Return If(RowHeader.AutoText = HeaderAutoText.Blank, "", CStr(row + 1))
         End Function
+    End Class
+
+    ''' <summary>A block of cells (Cells(row, column, row2, column2), declared beside this file): colours set on it go to every cell.</summary>
+    Partial Public Class CellBlock
+        Public Property BackColor As Color
+            Get
+                Return All().First().BackColor
+            End Get
+            Set(value As Color)
+                For Each c In All()
+                    c.BackColor = value
+                Next
+            End Set
+        End Property
+
+        Public Property ForeColor As Color
+            Get
+                Return All().First().ForeColor
+            End Get
+            Set(value As Color)
+                For Each c In All()
+                    c.ForeColor = value
+                Next
+            End Set
+        End Property
     End Class
 
 End Namespace

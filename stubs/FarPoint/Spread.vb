@@ -266,18 +266,22 @@ Namespace FarPoint.Win.Spread
                     Dim used = ws.RangeUsed()
                     Dim lastRow = If(used Is Nothing, 0, used.LastRow().RowNumber())
                     Dim lastCol = If(used Is Nothing, 0, used.LastColumn().ColumnNumber())
+                    For Each mr In ws.MergedRanges
+                        lastRow = Math.Max(lastRow, mr.RangeAddress.LastAddress.RowNumber)
+                        lastCol = Math.Max(lastCol, mr.RangeAddress.LastAddress.ColumnNumber)
+                    Next
                     sheet.RowCount = lastRow
                     sheet.ColumnCount = lastCol
                     For c = 1 To lastCol
                         sheet.Columns.Get(c - 1).Width = CSng(ws.Column(c).Width * 7)
                     Next
                     For Each xc In ws.CellsUsed()
-                        Dim cell = sheet.Cells.Get(xc.Address.RowNumber - 1, xc.Address.ColumnNumber - 1)
-                        If xc.IsMerged() AndAlso xc.MergedRange().FirstCell().Address.Equals(xc.Address) Then
-                            cell.RowSpan = xc.MergedRange().RowCount()
-                            cell.ColumnSpan = xc.MergedRange().ColumnCount()
-                        End If
-                        cell.Value = If(xc.IsEmpty(), Nothing, xc.Value)
+                        sheet.Cells.Get(xc.Address.RowNumber - 1, xc.Address.ColumnNumber - 1).Value = xc.Value
+                    Next
+                    For Each mr In ws.MergedRanges
+                        Dim cell = sheet.Cells.Get(mr.RangeAddress.FirstAddress.RowNumber - 1, mr.RangeAddress.FirstAddress.ColumnNumber - 1)
+                        cell.RowSpan = mr.RowCount()
+                        cell.ColumnSpan = mr.ColumnCount()
                     Next
                     Sheets.Add(sheet)
                 Next
@@ -322,17 +326,18 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub SyncGrid()
-            _syncPending = False
             Dim sheet = ActiveSheet
             If sheet Is Nothing Then
                 Grid.RowCount = 0 : Grid.ColumnCount = 0
+                _syncPending = False
                 Return
             End If
             If Grid.ColumnCount <> sheet.ColumnCount Then
                 If Grid.ColumnCount > sheet.ColumnCount Then Grid.RowCount = 0
                 Grid.ColumnCount = sheet.ColumnCount
             End If
-            If Grid.RowCount <> sheet.RowCount Then Grid.RowCount = sheet.RowCount
+            Dim rowCount = If(Grid.ColumnCount = 0, 0, sheet.RowCount)
+            If Grid.RowCount <> rowCount Then Grid.RowCount = rowCount
             Grid.ColumnHeadersVisible = sheet.ColumnHeader.Visible
             Grid.RowHeadersVisible = sheet.RowHeader.Visible
             Grid.ReadOnly = sheet.OperationMode = OperationMode.ReadOnly
@@ -341,14 +346,14 @@ Namespace FarPoint.Win.Spread
                               If(VerticalScrollBarPolicy = ScrollBarPolicy.Never, ScrollBars.None, ScrollBars.Vertical)
             If Font IsNot Nothing Then Grid.Font = Font
             For c = 0 To sheet.ColumnCount - 1
-                Dim col = sheet.Columns.Get(c), gc = Grid.Columns(c)
+                Dim col = sheet.Columns.Peek(c), gc = Grid.Columns(c)
                 gc.SortMode = DataGridViewColumnSortMode.NotSortable
                 gc.HeaderText = sheet.ColumnHeaderText(c)
                 gc.Width = Math.Max(2, CInt(col.Width))
                 gc.Visible = col.Visible
                 gc.Frozen = c < sheet.FrozenColumnCount
             Next
-            For r = 0 To sheet.RowCount - 1
+            For r = 0 To rowCount - 1
                 Dim row As Row = Nothing
                 Dim gr = Grid.Rows(r)
                 If sheet.Rows.Store.TryGetValue(r, row) Then
@@ -361,7 +366,7 @@ Namespace FarPoint.Win.Spread
             For Each kv In sheet.Cells.Store
                 Dim r = CInt(kv.Key >> 24), c = CInt(kv.Key And &HFFFFFF)
                 If r >= Grid.RowCount OrElse c >= Grid.ColumnCount Then Continue For
-                Dim combo = TryCast(If(kv.Value.CellType, sheet.Columns.Get(c).CellType), CellType.ComboBoxCellType)
+                Dim combo = TryCast(If(kv.Value.CellType, sheet.Columns.Peek(c).CellType), CellType.ComboBoxCellType)
                 If combo IsNot Nothing AndAlso Not TypeOf Grid.Rows(r).Cells(c) Is DataGridViewComboBoxCell Then
                     Dim gc As New DataGridViewComboBoxCell With {.FlatStyle = FlatStyle.Flat}
                     gc.Items.AddRange(combo.Items)
@@ -370,6 +375,7 @@ Namespace FarPoint.Win.Spread
                 End If
             Next
             Grid.Invalidate()
+            _syncPending = False
         End Sub
 
         Private Function SheetCell(r As Integer, c As Integer) As Cell
@@ -391,14 +397,14 @@ Namespace FarPoint.Win.Spread
             Dim sheet = ActiveSheet
             If sheet Is Nothing Then Return
             Dim cell = sheet.Cells.Peek(e.RowIndex, e.ColumnIndex)
-            Dim locked = If(If(cell?.LockedSet, sheet.Rows.Get(e.RowIndex).LockedSet), If(sheet.Columns.Get(e.ColumnIndex).LockedSet, sheet.DefaultStyle.LockedSet))
+            Dim locked = If(If(cell?.LockedSet, sheet.Rows.Peek(e.RowIndex).LockedSet), If(sheet.Columns.Peek(e.ColumnIndex).LockedSet, sheet.DefaultStyle.LockedSet))
             If sheet.Protect AndAlso locked.GetValueOrDefault() Then e.Cancel = True
         End Sub
 
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
             Dim sheet = ActiveSheet
             If sheet Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-            Dim levels As StyleInfo() = {sheet.Cells.Peek(e.RowIndex, e.ColumnIndex), sheet.Rows.Get(e.RowIndex), sheet.Columns.Get(e.ColumnIndex), sheet.DefaultStyle}
+            Dim levels As StyleInfo() = {sheet.Cells.Peek(e.RowIndex, e.ColumnIndex), sheet.Rows.Peek(e.RowIndex), sheet.Columns.Peek(e.ColumnIndex), sheet.DefaultStyle}
             Dim back = Color.Empty, fore = Color.Empty, fnt As Font = Nothing
             Dim h = CellHorizontalAlignment.General, v = CellVerticalAlignment.General, wrap = False
             For Each s In levels
@@ -412,6 +418,9 @@ Namespace FarPoint.Win.Spread
             Next
             If Not back.IsEmpty Then e.CellStyle.BackColor = back
             If Not fore.IsEmpty Then e.CellStyle.ForeColor = fore
+            ' The active cell keeps its colours (the spread marks it with the focus frame only).
+            e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
+            e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
             If fnt IsNot Nothing Then e.CellStyle.Font = fnt
             If wrap Then e.CellStyle.WrapMode = DataGridViewTriState.True
             Dim hi = If(h = CellHorizontalAlignment.Center, 1, If(h = CellHorizontalAlignment.Right, 2, 0))

@@ -37,21 +37,24 @@ Namespace FlexCel.XlsAdapter
             Open(fileName)
         End Sub
 
-        ''' <summary>Loads a workbook (read through a stream, so the file's extension does not matter).</summary>
+        ''' <summary>Loads a workbook (read from memory, so the file's extension does not matter and the file is not kept open).</summary>
         Public Sub Open(fileName As String)
-            Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-                Workbook = New XLWorkbook(fs)
-            End Using
+            Workbook = New XLWorkbook(New MemoryStream(File.ReadAllBytes(fileName)))
             _activeSheet = 1
         End Sub
 
+        ''' <summary>The loaded workbook; a new one with one empty sheet when none was opened.</summary>
+        Private Function Book() As XLWorkbook
+            If Workbook Is Nothing Then
+                Workbook = New XLWorkbook()
+                Workbook.Worksheets.Add("Sheet1")
+            End If
+            Return Workbook
+        End Function
+
         Private ReadOnly Property Sheet As IXLWorksheet
             Get
-                If Workbook Is Nothing Then
-                    Workbook = New XLWorkbook()
-                    Workbook.Worksheets.Add("Sheet1")
-                End If
-                Return Workbook.Worksheet(_activeSheet)
+                Return Book().Worksheet(_activeSheet)
             End Get
         End Property
 
@@ -95,11 +98,11 @@ Namespace FlexCel.XlsAdapter
             Return cell.Value
         End Function
 
-        ''' <summary>Writes the workbook (through a stream, so the file's extension does not matter).</summary>
+        ''' <summary>Writes the workbook (through memory, so the file's extension does not matter).</summary>
         Public Sub Save(fileName As String)
-            Using fs As New FileStream(fileName, FileMode.Create, FileAccess.Write)
-                Sheet.GetType()
-                Workbook.SaveAs(fs)
+            Using ms As New MemoryStream()
+                Book().SaveAs(ms)
+                File.WriteAllBytes(fileName, ms.ToArray())
             End Using
         End Sub
     End Class

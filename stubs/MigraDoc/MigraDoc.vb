@@ -92,7 +92,7 @@ Namespace MigraDoc.DocumentObjectModel
             If ImageSource.ImageSourceImpl Is Nothing Then
                 ImageSource.ImageSourceImpl = New PdfSharpCore.Utils.ImageSharpImageSource(Of SixLabors.ImageSharp.PixelFormats.Rgba32)()
             End If
-            Return New Shapes.Image(Core.AddImage(ImageSource.FromFile(fileName, Nothing)))
+            Return New Shapes.Image(Core.AddImage(ImageSource.FromFile(fileName, 75)))
         End Function
 
         Public Function AddTable() As Tables.Table
