@@ -26,19 +26,6 @@ Namespace DevExpress.XtraEditors.Controls
         Style2
         Style3
         Style4
-        Style5
-        Style6
-        Style7
-        Style8
-        Style9
-        Style10
-        Style11
-        Style12
-        Style13
-        Style14
-        Style15
-        Style16
-        UserDefined
     End Enum
 
     Public Enum ExceptionMode
@@ -56,27 +43,9 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum ButtonPredefines
         Glyph
-        Close
-        Right
-        Left
-        Up
-        Down
         Ellipsis
         Combo
         DropDown
-        Plus
-        Minus
-        Delete
-        OK
-        SpinUp
-        SpinDown
-        SpinRight
-        SpinLeft
-        Undo
-        Redo
-        Search
-        Clear
-        Separator
     End Enum
 
     ''' <summary>Raised when an editor's Validating handler cancels; ExceptionMode says what follows.</summary>
@@ -107,9 +76,6 @@ Namespace DevExpress.XtraEditors.Controls
     Partial Public Class RadioGroupItem
         Public Property Value As Object
         Public Property Description As String
-        Public Property Enabled As Boolean = True
-        Public Sub New()
-        End Sub
         Public Sub New(value As Object, description As String)
             Me.Value = value
             Me.Description = description
@@ -148,19 +114,9 @@ Namespace DevExpress.XtraEditors.Controls
         Private _state As CheckState
         Public Property Value As Object
         Public Property Description As String
-        Public Property Enabled As Boolean = True
-        Public Sub New()
-        End Sub
-        Public Sub New(value As Object)
-            Me.Value = value
-        End Sub
         Public Sub New(value As Object, description As String)
             Me.Value = value
             Me.Description = description
-        End Sub
-        Public Sub New(value As Object, description As String, checkState As CheckState)
-            Me.New(value, description)
-            _state = checkState
         End Sub
         Public Property CheckState As CheckState
             Get

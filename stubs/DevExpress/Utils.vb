@@ -239,7 +239,6 @@ Namespace DevExpress.Utils
         Public Property SelectedControl As Control
         Public Property ToolTip As String
         Public Property Title As String
-        Public Property IconType As ToolTipIconType
     End Class
 
     ''' <summary>Shows the ToolTip/ToolTipTitle of the editors tied to it, raising BeforeShow first.</summary>
@@ -323,10 +322,6 @@ Namespace DevExpress.LookAndFeel
     Partial Public Class UserLookAndFeel
         Public Property SkinName As String = "DevExpress Style"
         Public Property UseDefaultLookAndFeel As Boolean = True
-        Public Property UseWindowsXPTheme As Boolean
-        Public Sub SetSkinStyle(skinName As String)
-            Me.SkinName = skinName
-        End Sub
     End Class
 End Namespace
 

@@ -51,7 +51,6 @@ Namespace DevExpress.XtraBars
 
     Partial Public Class BarItem
         Inherits Component
-        Public Event ItemClick As EventHandler
         Private _caption As String = ""
         Friend Manager As BarManager
         Public Property Id As Integer
@@ -68,9 +67,6 @@ Namespace DevExpress.XtraBars
                 If Manager IsNot Nothing Then Manager.RedrawBars()
             End Set
         End Property
-        Friend Sub PerformClick()
-            RaiseEvent ItemClick(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Partial Public Class BarStaticItem
@@ -223,9 +219,6 @@ Namespace DevExpress.XtraBars.Docking
     Partial Public Class DockPanelOptions
         Public Property AllowDockBottom As Boolean = True
         Public Property AllowDockTop As Boolean = True
-        Public Property AllowDockLeft As Boolean = True
-        Public Property AllowDockRight As Boolean = True
-        Public Property AllowFloating As Boolean = True
         Public Property ShowCloseButton As Boolean = True
     End Class
 

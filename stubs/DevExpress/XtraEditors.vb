@@ -68,9 +68,6 @@ Namespace DevExpress.XtraEditors
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
             Return MessageBox.Show(text, caption, buttons, icon)
         End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon)
-        End Function
     End Class
 
     Partial Public Class XtraForm
@@ -366,7 +363,6 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A numeric up-down box; MinValue and MaxValue both 0 mean no limits.</summary>
     Partial Public Class SpinEdit
         Inherits NumericUpDown
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemSpinEdit()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
@@ -405,20 +401,13 @@ Namespace DevExpress.XtraEditors
                 Value = If(v Is Nothing OrElse TypeOf v Is DBNull, 0D, CDec(v))
             End Set
         End Property
-        Protected Overrides Sub OnValueChanged(e As EventArgs)
-            MyBase.OnValueChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
     End Class
 
     ''' <summary>A combo box; Properties.Items are its items, DisableTextEditor makes it a drop-down list.</summary>
     Partial Public Class ComboBoxEdit
         Inherits ComboBox
-        Public Event EditValueChanged As EventHandler
-        Public Event InvalidValue As EventHandler(Of InvalidValueExceptionEventArgs)
         Private ReadOnly _props As RepositoryItemComboBox
         Private _pending As Object
-        Private _old As Object
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
             _props = New RepositoryItemComboBox(Me)
@@ -453,26 +442,12 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             If SelectedIndex >= 0 Then _pending = Nothing
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            If SelectedIndex < 0 Then RaiseEvent EditValueChanged(Me, e)
-        End Sub
-        Protected Overrides Sub OnEnter(e As EventArgs)
-            _old = Text
-            MyBase.OnEnter(e)
-        End Sub
-        Protected Overrides Sub OnValidating(e As CancelEventArgs)
-            MyBase.OnValidating(e)
-            AfterValidating(Me, e, _old, Sub(a) RaiseEvent InvalidValue(Me, a), Sub(o) Text = CStr(o))
         End Sub
     End Class
 
     ''' <summary>A read-only box showing the ticked items; a click opens a menu of items to tick.</summary>
     Partial Public Class CheckedComboBoxEdit
         Inherits TextBox
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemCheckedComboBoxEdit()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
@@ -501,10 +476,6 @@ Namespace DevExpress.XtraEditors
                 ShowChecked()
             End Set
         End Property
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             If _props.ReadOnly Then Return
@@ -554,7 +525,6 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
         Implements ISupportInitialize
         Public Event SelectedIndexChanged As EventHandler
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemRadioGroup()
         Private ReadOnly _buttons As New List(Of RadioButton)
         Private _index As Integer = -1
@@ -617,7 +587,6 @@ Namespace DevExpress.XtraEditors
         End Property
         Protected Overridable Sub OnSelectedIndexChanged(e As EventArgs)
             RaiseEvent SelectedIndexChanged(Me, e)
-            RaiseEvent EditValueChanged(Me, e)
         End Sub
         Public Property EditValue As Object
             Get

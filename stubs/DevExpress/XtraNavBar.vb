@@ -197,10 +197,6 @@ Namespace DevExpress.XtraNavBar
         Public Sub New()
             ItemLinks = New NavLinkCollection(Me)
         End Sub
-        Public Sub New(caption As String)
-            Me.New()
-            Me.Caption = caption
-        End Sub
         Public Property Expanded As Boolean
             Get
                 Return _expanded
@@ -251,7 +247,6 @@ Namespace DevExpress.XtraNavBar
     Partial Public Class NavBarAppearances
         Public ReadOnly Property Background As New AppearanceObject
         Public ReadOnly Property GroupHeader As New AppearanceObject
-        Public ReadOnly Property GroupHeaderActive As New AppearanceObject
         Public ReadOnly Property Item As New AppearanceObject
         Public ReadOnly Property ItemActive As New AppearanceObject
         Public ReadOnly Property ItemHotTracked As New AppearanceObject
