@@ -49,7 +49,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     ''' <summary>Raised when an editor's Validating handler cancels; ExceptionMode says what follows.</summary>
-    Public Class InvalidValueExceptionEventArgs
+    Partial Public Class InvalidValueExceptionEventArgs
         Inherits EventArgs
         Public Property ExceptionMode As ExceptionMode = ExceptionMode.DisplayError
         Public Property ErrorText As String = "Invalid Value"

@@ -234,7 +234,7 @@ Namespace DevExpress.Utils
         End Sub
     End Class
 
-    Public Class ToolTipControllerShowEventArgs
+    Partial Public Class ToolTipControllerShowEventArgs
         Inherits EventArgs
         Public Property SelectedControl As Control
         Public Property ToolTip As String

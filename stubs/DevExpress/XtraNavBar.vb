@@ -35,7 +35,7 @@ Namespace DevExpress.XtraNavBar
         AllowOuterDrop
     End Enum
 
-    Public Class NavBarLinkEventArgs
+    Partial Public Class NavBarLinkEventArgs
         Inherits EventArgs
         Public ReadOnly Property Link As NavBarItemLink
         Public Sub New(link As NavBarItemLink)
@@ -480,7 +480,7 @@ Namespace DevExpress.XtraNavBar.ViewInfo
         End Sub
     End Class
 
-    Public Class CustomDrawNavBarElementEventArgs
+    Partial Public Class CustomDrawNavBarElementEventArgs
         Inherits EventArgs
         Public ReadOnly Property Graphics As Graphics
         Public ReadOnly Property ObjectInfo As ObjectInfoArgs

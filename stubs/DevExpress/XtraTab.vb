@@ -8,7 +8,7 @@ Imports DevExpress.LookAndFeel
 
 Namespace DevExpress.XtraTab
 
-    Public Class TabPageChangingEventArgs
+    Partial Public Class TabPageChangingEventArgs
         Inherits CancelEventArgs
         Public ReadOnly Property Page As XtraTabPage
         Public ReadOnly Property PrevPage As XtraTabPage
@@ -18,7 +18,7 @@ Namespace DevExpress.XtraTab
         End Sub
     End Class
 
-    Public Class TabPageChangedEventArgs
+    Partial Public Class TabPageChangedEventArgs
         Inherits EventArgs
         Public ReadOnly Property Page As XtraTabPage
         Public ReadOnly Property PrevPage As XtraTabPage
@@ -159,7 +159,7 @@ Namespace DevExpress.XtraTab
                     Finally
                         _syncing = was
                     End Try
-                    If Not was Then OnSelectedIndexChanged(EventArgs.Empty)
+                    If Not was Then RaiseChanged()
                 ElseIf v Is Nothing OrElse Not _pages.Contains(v) Then
                     _pending = v
                 End If
@@ -191,7 +191,10 @@ Namespace DevExpress.XtraTab
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            If _syncing Then Return
+            If Not _syncing Then RaiseChanged()
+        End Sub
+
+        Private Sub RaiseChanged()
             Dim prev = _prev
             _prev = SelectedTabPage
             If prev IsNot _prev Then RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(prev, _prev))
