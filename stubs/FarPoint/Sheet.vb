@@ -205,7 +205,6 @@ Namespace FarPoint.Win.Spread
         Private _value As Object
 
         Public Property Border As FarPoint.Win.ComplexBorder
-        Public Property Note As String
         Public Property ColumnSpan As Integer = 1
         Public Property RowSpan As Integer = 1
 
@@ -236,7 +235,6 @@ Namespace FarPoint.Win.Spread
         Private _height As Single = 20
         Private _visible As Boolean = True
 
-        Public Property Label As String
         Public Property Resizable As Boolean = True
 
         Public Property Height As Single
@@ -342,18 +340,6 @@ Namespace FarPoint.Win.Spread
             Store = moved
         End Sub
 
-        Friend Sub ShiftColumns(index As Integer, delta As Integer)
-            Dim moved As New Dictionary(Of Long, Cell)
-            For Each kv In Store
-                Dim r = CInt(kv.Key >> 24), c = CInt(kv.Key And &HFFFFFF)
-                If c >= index Then
-                    If delta < 0 AndAlso c < index - delta Then Continue For
-                    c += delta
-                End If
-                moved(Key(r, c)) = kv.Value
-            Next
-            Store = moved
-        End Sub
     End Class
 
     Partial Public Class Rows
@@ -460,26 +446,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Sub Add(index As Integer, count As Integer)
-            Owner.AddColumns(index, count)
-        End Sub
-
-        Public Sub Remove(index As Integer, count As Integer)
-            Owner.RemoveColumns(index, count)
-        End Sub
-
-        Friend Sub Shift(index As Integer, delta As Integer)
-            Dim moved As New Dictionary(Of Integer, Column)
-            For Each kv In Store
-                Dim i = kv.Key
-                If i >= index Then
-                    If delta < 0 AndAlso i < index - delta Then Continue For
-                    i += delta
-                End If
-                moved(i) = kv.Value
-            Next
-            Store = moved
-        End Sub
     End Class
 
     ''' <summary>A column header (rows of header cells over the data columns) or a row header (columns of header cells beside the data rows).</summary>
@@ -530,11 +496,9 @@ Namespace FarPoint.Win.Spread
         Public Property SheetName As String = "Sheet1"
         Public Property ReferenceStyle As Model.ReferenceStyle
         Public Property FrozenRowCount As Integer
-        Public Property FrozenColumnCount As Integer
         Public Property FrozenTrailingRowCount As Integer
         Public Property FrozenTrailingColumnCount As Integer
         Public Property Protect As Boolean = True
-        Public Property Tag As Object
 
         Public Property Cells As Cells
         Public Property Rows As Rows
@@ -606,16 +570,6 @@ Namespace FarPoint.Win.Spread
             RowCount = _rowCount - count
         End Sub
 
-        Friend Sub AddColumns(index As Integer, count As Integer)
-            Cells.ShiftColumns(index, count) : Columns.Shift(index, count) : ColumnHeader.Cells.ShiftColumns(index, count)
-            ColumnCount = _columnCount + count
-        End Sub
-
-        Friend Sub RemoveColumns(index As Integer, count As Integer)
-            Cells.ShiftColumns(index, -count) : Columns.Shift(index, -count) : ColumnHeader.Cells.ShiftColumns(index, -count)
-            ColumnCount = _columnCount - count
-        End Sub
-
         Public Function GetText(row As Integer, column As Integer) As String
             Dim c = Cells.Peek(row, column)
             Return If(c Is Nothing, "", c.Text)
@@ -623,15 +577,6 @@ Namespace FarPoint.Win.Spread
 
         Public Sub SetText(row As Integer, column As Integer, value As String)
             Cells.Get(row, column).Text = value
-        End Sub
-
-        Public Function GetValue(row As Integer, column As Integer) As Object
-            Dim c = Cells.Peek(row, column)
-            Return If(c Is Nothing, Nothing, c.Value)
-        End Function
-
-        Public Sub SetValue(row As Integer, column As Integer, value As Object)
-            Cells.Get(row, column).Value = value
         End Sub
 
         Public Sub SetRowHeight(row As Integer, height As Single)
@@ -670,8 +615,6 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Friend Function RowHeaderText(row As Integer) As String
-            Dim label = Rows.Peek(row).Label
-            If Not String.IsNullOrEmpty(label) Then Return label
             For c = RowHeader.ColumnCount - 1 To 0 Step -1
                 Dim cell = RowHeader.Cells.Peek(row, c)
                 If cell IsNot Nothing AndAlso cell.Text <> "" Then Return cell.Text

@@ -9,7 +9,6 @@ Namespace FarPoint.Excel
     <Flags>
     Public Enum ExcelOpenFlags
         NoFlagsSet = 0
-        TruncateEmptyRowsAndColumns = 1
     End Enum
 
     <Flags>
@@ -229,7 +228,7 @@ Namespace FarPoint.Win.Spread
             Grid.ClearSelection()
         End Sub
 
-        ''' <summary>Looks for searchString in the cells of a sheet range, row by row; the found cell goes to rowFound/columnFound (-1 when none).</summary>
+        ''' <summary>Looks for searchString in the cells' text or tags of a sheet range, row by row (cells keep no notes); the found cell goes to rowFound/columnFound (-1 when none).</summary>
         Public Function Search(sheetIndex As Integer, searchString As String, matchCase As Boolean, matchWord As Boolean, useWildCards As Boolean, searchNotes As Boolean, searchCellText As Boolean, searchTags As Boolean, rowStart As Integer, columnStart As Integer, rowEnd As Integer, columnEnd As Integer, ByRef rowFound As Integer, ByRef columnFound As Integer) As SearchFoundFlags
             Dim sheet = Sheets(sheetIndex)
             Dim cmp = If(matchCase, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
@@ -245,7 +244,6 @@ Namespace FarPoint.Win.Spread
                     If cell Is Nothing Then Continue For
                     Dim found = SearchFoundFlags.None
                     If searchCellText AndAlso hit(cell.Text) Then found = found Or SearchFoundFlags.CellText
-                    If searchNotes AndAlso hit(cell.Note) Then found = found Or SearchFoundFlags.CellNote
                     If searchTags AndAlso cell.Tag IsNot Nothing AndAlso hit(Convert.ToString(cell.Tag)) Then found = found Or SearchFoundFlags.CellTag
                     If found <> SearchFoundFlags.None Then
                         rowFound = r : columnFound = c
@@ -351,7 +349,6 @@ Namespace FarPoint.Win.Spread
                 gc.HeaderText = sheet.ColumnHeaderText(c)
                 gc.Width = Math.Max(2, CInt(col.Width))
                 gc.Visible = col.Visible
-                gc.Frozen = c < sheet.FrozenColumnCount
             Next
             For r = 0 To rowCount - 1
                 Dim row As Row = Nothing
