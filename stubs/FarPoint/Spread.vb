@@ -153,6 +153,8 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly Grid As New DataGridView()
         Private _activeSheetIndex As Integer
         Private _syncPending As Boolean
+        ' Every cell under a span (its first cell included) to that first cell, as Cells.Key values.
+        Private ReadOnly _spanOf As New Dictionary(Of Long, Long)
 
         Public ReadOnly Property Sheets As SheetViewCollection
         Public ReadOnly Property HorizontalScrollBar As New SpreadScrollBar
@@ -186,6 +188,7 @@ Namespace FarPoint.Win.Spread
             AddHandler Grid.CellValueNeeded, AddressOf Grid_CellValueNeeded
             AddHandler Grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler Grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler Grid.CellPainting, AddressOf Grid_CellPainting
             AddHandler Grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler Grid.CellMouseClick, AddressOf Grid_CellMouseClick
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
@@ -360,8 +363,16 @@ Namespace FarPoint.Win.Spread
                 If r < sheet.FrozenRowCount AndAlso Not gr.Frozen Then gr.Frozen = True
                 If sheet.RowHeader.Visible Then gr.HeaderCell.Value = sheet.RowHeaderText(r)
             Next
+            _spanOf.Clear()
             For Each kv In sheet.Cells.Store
                 Dim r = CInt(kv.Key >> 24), c = CInt(kv.Key And &HFFFFFF)
+                If kv.Value.ColumnSpan > 1 OrElse kv.Value.RowSpan > 1 Then
+                    For sr = r To r + kv.Value.RowSpan - 1
+                        For sc = c To c + kv.Value.ColumnSpan - 1
+                            _spanOf(Cells.Key(sr, sc)) = kv.Key
+                        Next
+                    Next
+                End If
                 If r >= Grid.RowCount OrElse c >= Grid.ColumnCount Then Continue For
                 Dim combo = TryCast(If(kv.Value.CellType, sheet.Columns.Peek(c).CellType), CellType.ComboBoxCellType)
                 If combo IsNot Nothing AndAlso Not TypeOf Grid.Rows(r).Cells(c) Is DataGridViewComboBoxCell Then
@@ -401,7 +412,12 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
             Dim sheet = ActiveSheet
             If sheet Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-            Dim levels As StyleInfo() = {sheet.Cells.Peek(e.RowIndex, e.ColumnIndex), sheet.Rows.Peek(e.RowIndex), sheet.Columns.Peek(e.ColumnIndex), sheet.DefaultStyle}
+            ApplyStyle(sheet, e.RowIndex, e.ColumnIndex, e.CellStyle)
+        End Sub
+
+        ''' <summary>Puts the cell's colours, font and alignment (cell, else row, else column, else sheet default) into a grid style.</summary>
+        Private Sub ApplyStyle(sheet As SheetView, row As Integer, column As Integer, style As DataGridViewCellStyle)
+            Dim levels As StyleInfo() = {sheet.Cells.Peek(row, column), sheet.Rows.Peek(row), sheet.Columns.Peek(column), sheet.DefaultStyle}
             Dim back = Color.Empty, fore = Color.Empty, fnt As Font = Nothing
             Dim h = CellHorizontalAlignment.General, v = CellVerticalAlignment.General, wrap = False
             For Each s In levels
@@ -413,16 +429,54 @@ Namespace FarPoint.Win.Spread
                 If v = CellVerticalAlignment.General Then v = s.VerticalAlignment
                 If TypeOf s.CellType Is CellType.TextCellType Then wrap = wrap Or DirectCast(s.CellType, CellType.TextCellType).WordWrap
             Next
-            If Not back.IsEmpty Then e.CellStyle.BackColor = back
-            If Not fore.IsEmpty Then e.CellStyle.ForeColor = fore
-            ' The active cell keeps its colours (the spread marks it with the focus frame only).
-            e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
-            e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
-            If fnt IsNot Nothing Then e.CellStyle.Font = fnt
-            If wrap Then e.CellStyle.WrapMode = DataGridViewTriState.True
+            If Not back.IsEmpty Then style.BackColor = back
+            If Not fore.IsEmpty Then style.ForeColor = fore
+            If fnt IsNot Nothing Then style.Font = fnt
+            If wrap Then style.WrapMode = DataGridViewTriState.True
             Dim hi = If(h = CellHorizontalAlignment.Center, 1, If(h = CellHorizontalAlignment.Right, 2, 0))
             Dim vi = If(v = CellVerticalAlignment.Top, 0, If(v = CellVerticalAlignment.Bottom, 2, 1))
-            e.CellStyle.Alignment = CType(New Integer(,) {{1, 2, 4}, {16, 32, 64}, {256, 512, 1024}}(vi, hi), DataGridViewContentAlignment)
+            style.Alignment = CType(New Integer(,) {{1, 2, 4}, {16, 32, 64}, {256, 512, 1024}}(vi, hi), DataGridViewContentAlignment)
+            ' The active cell keeps its colours (the spread marks it with the focus frame only).
+            style.SelectionBackColor = style.BackColor
+            style.SelectionForeColor = style.ForeColor
+        End Sub
+
+        ''' <summary>Cells under a row or column span: each paints its part of the span's first cell (background, text, outer grid lines).</summary>
+        Private Sub Grid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+            Dim sheet = ActiveSheet
+            Dim anchor As Long
+            If sheet Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not _spanOf.TryGetValue(Cells.Key(e.RowIndex, e.ColumnIndex), anchor) Then Return
+            Dim ar = CInt(anchor >> 24), ac = CInt(anchor And &HFFFFFF)
+            Dim cell = sheet.Cells.Peek(ar, ac)
+            Dim area = e.CellBounds
+            For c = ac To ac + cell.ColumnSpan - 1
+                If c < Grid.ColumnCount AndAlso Grid.Columns(c).Visible Then
+                    If c < e.ColumnIndex Then area.X -= Grid.Columns(c).Width
+                    If c <> e.ColumnIndex Then area.Width += Grid.Columns(c).Width
+                End If
+            Next
+            For r = ar To ar + cell.RowSpan - 1
+                If r < Grid.RowCount AndAlso Grid.Rows(r).Visible Then
+                    If r < e.RowIndex Then area.Y -= Grid.Rows(r).Height
+                    If r <> e.RowIndex Then area.Height += Grid.Rows(r).Height
+                End If
+            Next
+            Dim style As New DataGridViewCellStyle(Grid.DefaultCellStyle)
+            ApplyStyle(sheet, ar, ac, style)
+            Dim g = e.Graphics, saved = g.Clip
+            g.SetClip(e.CellBounds)
+            Using b As New SolidBrush(style.BackColor), pen As New Pen(Grid.GridColor)
+                g.FillRectangle(b, e.CellBounds)
+                g.DrawLine(pen, area.Right - 1, area.Top, area.Right - 1, area.Bottom - 1)
+                g.DrawLine(pen, area.Left, area.Bottom - 1, area.Right - 1, area.Bottom - 1)
+            End Using
+            Dim a = CInt(style.Alignment)
+            Dim flags = If(style.WrapMode = DataGridViewTriState.True, TextFormatFlags.WordBreak, TextFormatFlags.EndEllipsis) Or
+                        If((a And &H444) <> 0, TextFormatFlags.Right, If((a And &H222) <> 0, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left)) Or
+                        If(a >= 256, TextFormatFlags.Bottom, If(a >= 16, TextFormatFlags.VerticalCenter, TextFormatFlags.Top))
+            TextRenderer.DrawText(g, cell.Text, If(style.Font, Grid.Font), Rectangle.Inflate(area, -2, -1), style.ForeColor, flags)
+            g.Clip = saved
+            e.Handled = True
         End Sub
 
         Private Sub Grid_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
