@@ -303,7 +303,11 @@ Namespace FarPoint.Win.Spread
                     For Each kv In sheet.Cells.Store
                         Dim r = CInt(kv.Key >> 24) + 1, c = CInt(kv.Key And &HFFFFFF) + 1
                         Dim v = kv.Value.Value
-                        If v IsNot Nothing AndAlso Not TypeOf v Is DBNull Then ws.Cell(r, c).Value = v
+                        If TypeOf v Is String Then
+                            ws.Cell(r, c).SetValue(Of String)(CStr(v)) ' text stays text
+                        ElseIf v IsNot Nothing AndAlso Not TypeOf v Is DBNull Then
+                            ws.Cell(r, c).Value = v
+                        End If
                         If kv.Value.RowSpan > 1 OrElse kv.Value.ColumnSpan > 1 Then
                             ws.Range(r, c, r + kv.Value.RowSpan - 1, c + kv.Value.ColumnSpan - 1).Merge()
                         End If

@@ -86,6 +86,8 @@ Namespace FlexCel.XlsAdapter
             Dim cell = Sheet.Cell(row, col)
             If value Is Nothing OrElse TypeOf value Is DBNull Then
                 cell.Clear(XLClearOptions.Contents)
+            ElseIf TypeOf value Is String Then
+                cell.SetValue(Of String)(CStr(value)) ' kept as text, as given (no number or date guessing)
             Else
                 cell.Value = value
             End If
