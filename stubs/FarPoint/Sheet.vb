@@ -1,4 +1,4 @@
-' Stand-in for the FarPoint Spread control (FarPoint.Win.Spread, FarPoint.Win, FarPoint.Excel): the sheet model.
+' Stand-in for the FarPoint Spread control (FarPoint.Win.Spread, FarPoint.Win): the sheet model.
 ' A SheetView keeps its cells, rows, columns, headers and styles; FpSpread (Spread.vb) shows the active sheet.
 Imports System.Drawing
 
