@@ -105,6 +105,9 @@ Public Class XtraUserControl_HistoryCharts
         ' With AllowUserToAddRows off there is no extra new-row line, so Rows.Count is exactly 20.
         ' ViewHistory uses that count as a loop bound.
         dgvSevenDayHistory.Rows.Add(20)
+        ' DataGridView1 is an empty grid that lies first in Controls, over all three views, and would
+        ' hide them; nothing fills it, so it is kept out of sight.
+        DataGridView1.Visible = False
 
         dgvSevenDayHistory.Rows(0).HeaderCell.Value = "Compressor Starts"
         dgvSevenDayHistory.Rows(1).HeaderCell.Value = "Compressor Run Time"
@@ -263,7 +266,7 @@ Public Class XtraUserControl_HistoryCharts
                                 dgvSevenDayHistory.Rows(i).Cells(j).Style.BackColor = Nothing
                                 dgvSevenDayHistory.Rows(i).Cells(j).ToolTipText = ""
                             Else
-                                ' The colour bands go by grid row, not by code value: rows 3 to 6
+                                ' The colour bands go by grid row, not by code value: rows 4 to 6
                                 ' are green, rows 7 to 12 gold, and rows 13 to 19 red.
                                 If i <= 6 Then
                                     dgvSevenDayHistory.Rows(i).Cells(j).Style.BackColor = Color.Green
