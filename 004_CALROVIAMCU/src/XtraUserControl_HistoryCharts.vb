@@ -111,7 +111,7 @@ Public Class XtraUserControl_HistoryCharts
 
         dgvSevenDayHistory.Rows(0).HeaderCell.Value = "Compressor Starts"
         dgvSevenDayHistory.Rows(1).HeaderCell.Value = "Compressor Run Time"
-        dgvSevenDayHistory.Rows(2).HeaderCell.Value = "SOL Run History"""
+        dgvSevenDayHistory.Rows(2).HeaderCell.Value = "SOL Run History"
         dgvSevenDayHistory.Rows(3).HeaderCell.Value = "CCH Run History"
         dgvSevenDayHistory.Rows(4).HeaderCell.Value = "Locked Rotor Trip"
         dgvSevenDayHistory.Rows(5).HeaderCell.Value = "Locked Rotor LockOut"
