@@ -192,4 +192,20 @@ Public Class P47Jobs
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TechnicalInformation_TheBulletinShipsBesideThePart()
+        Dim pdf As String = Path.Combine(Path.GetDirectoryName(GetType(XtraUserControl_P47).Assembly.Location), "P47_AEB.pdf")
+        Assert.True(File.Exists(pdf))
+        Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub DemoMode_ShowsTheSampleValues()
+        Dim c = NewScreen()
+        c.SimulationMode = True
+        c.UpdateUIForSimulationMode()
+        Assert.Equal("Not Running", Text(c, "lblCompressorStatusValue"))
+        Assert.Equal(" Normal Operation", Text(c, "lblAlertCodeValue"))
+    End Sub
+
 End Class
