@@ -192,10 +192,10 @@ Partial Public Class XtraUserControl_Galtatro
             dataSend(8) = &H1
             Status = PortCommunication.SendFrame(dataSend, dataReply, "", -1)
             If Status And dataReply IsNot Nothing And dataReply.Length > 0 Then
-                Return False
+                Return True
                 'i.e. Sucessfull
             Else
-                Return True
+                Return False
             End If
 
         Catch ex As Exception

@@ -90,8 +90,8 @@ Partial Public Class XtraUserControl_Galtatro
                 fpSpreadDigitalOutput.Sheets(0).Cells(3, 1).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD3" Select x).Single.StatusValue
                 fpSpreadDigitalOutput.Sheets(0).Cells(4, 0).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD4" Select x).Single.ParameterValue & ":"
                 fpSpreadDigitalOutput.Sheets(0).Cells(4, 1).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD4" Select x).Single.StatusValue
-                fpSpreadDigitalOutput.Sheets(0).Cells(5, 0).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD4" Select x).Single.ParameterValue & ":"
-                fpSpreadDigitalOutput.Sheets(0).Cells(5, 1).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD4" Select x).Single.StatusValue
+                fpSpreadDigitalOutput.Sheets(0).Cells(5, 0).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD5" Select x).Single.ParameterValue & ":"
+                fpSpreadDigitalOutput.Sheets(0).Cells(5, 1).Text = (From x In lstGaltatroCoreDevice Where x.ParameterNumber = "OD5" Select x).Single.StatusValue
             End If
 
             If (mdlGaltatroCommon.lstActiveAlarms.Count > 0) Then

@@ -24,44 +24,44 @@ Partial Public Class XtraUserControl_Galtatro
             lstGaltatroParametersNew = objCoreGaltatroDevice.lstGaltatroParameters
 
             ' Each .Single lookup needs exactly one parameter with that name, matched exactly and
-            ' case-sensitively (for example "Max Set point" with a lowercase p). A missing or
+            ' case-sensitively (for example "CoU" with its mixed case). A missing or
             ' duplicated name throws, and the rest of the update is skipped.
             With lstGaltatroParametersNew
                 ' Column 2 of each grid holds the value and column 3 holds the unit, starting at
                 ' row 2. Checking Sheets.Count first keeps Sheets(0) from throwing on a grid with
                 ' no sheets.
                 If fpSpreadSetupSection.Sheets.Count > 0 Then
-                    fpSpreadSetupSection.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Differential").ParameterValue()
-                    fpSpreadSetupSection.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Set Point").ParameterValue()
-                    fpSpreadSetupSection.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Set point").ParameterValue()
-                    fpSpreadSetupSection.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Min Set Point").ParameterValue()
+                    fpSpreadSetupSection.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Cin").ParameterValue()
+                    fpSpreadSetupSection.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "CoU").ParameterValue()
+                    fpSpreadSetupSection.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "rEF").ParameterValue()
+                    fpSpreadSetupSection.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "SEt").ParameterValue()
 
-                    fpSpreadSetupSection.Sheets(0).Cells(2, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Differential").Unit()
-                    fpSpreadSetupSection.Sheets(0).Cells(3, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Set Point").Unit()
-                    fpSpreadSetupSection.Sheets(0).Cells(4, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Set point").Unit()
-                    fpSpreadSetupSection.Sheets(0).Cells(5, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Min Set Point").Unit()
+                    fpSpreadSetupSection.Sheets(0).Cells(2, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Cin").Unit()
+                    fpSpreadSetupSection.Sheets(0).Cells(3, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "CoU").Unit()
+                    fpSpreadSetupSection.Sheets(0).Cells(4, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "rEF").Unit()
+                    fpSpreadSetupSection.Sheets(0).Cells(5, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "SEt").Unit()
                 End If
 
                 If fpLockoutControl.Sheets.Count > 0 Then
-                    fpLockoutControl.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "High page Protected").ParameterValue()
-                    fpLockoutControl.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Unit Model").ParameterValue()
-                    fpLockoutControl.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Digital Input Number").ParameterValue()
-                    fpLockoutControl.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Auxiliary Configuration").ParameterValue()
-                    fpLockoutControl.Sheets(0).Cells(6, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Outlet Enable").ParameterValue()
+                    fpLockoutControl.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "oCn").ParameterValue()
+                    fpLockoutControl.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "PEn").ParameterValue()
+                    fpLockoutControl.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Utn").ParameterValue()
+                    fpLockoutControl.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "dLn").ParameterValue()
+                    fpLockoutControl.Sheets(0).Cells(6, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "HPn").ParameterValue()
 
                 End If
 
                 If fpSpreadDefrostSection.Sheets.Count > 0 Then
-                    fpSpreadDefrostSection.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Differential").ParameterValue()
-                    fpSpreadDefrostSection.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Set Point Defrost").ParameterValue()
-                    fpSpreadDefrostSection.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Set Point Defrost").ParameterValue()
-                    fpSpreadDefrostSection.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Min Set Point Defrost").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(2, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "EdF").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(3, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Hd1").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(4, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Hd2").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(5, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "idF").ParameterValue()
 
                     ' The rows read through ActiveSheet take the combo cell type from the active
                     ' sheet but write Tags to Sheets(0), so both must be the same sheet. The cell
                     ' must be a ComboBoxCellType or the assignment to cb fails.
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(6, 2).CellType()
-                    Dim defrostMode As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Mode").ParameterValue()
+                    Dim defrostMode As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld1").ParameterValue()
                     ' An empty value keeps the previous selection. Otherwise the value is a
                     ' zero-based index into the combo items, so "2" selects the third item. A
                     ' non-numeric value or an index past the last item throws and stops the
@@ -71,107 +71,107 @@ Partial Public Class XtraUserControl_Galtatro
                     End If
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(7, 2).CellType()
-                    Dim lastDefrost As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Last Defrost").ParameterValue()
+                    Dim lastDefrost As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld2").ParameterValue()
                     If Not String.IsNullOrEmpty(lastDefrost) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(7, 2).Value = cb.Items(CInt(lastDefrost))
                     End If
                     ' The Tag keeps the raw index string as read, even when it is empty and no
                     ' item was selected.
-                    fpSpreadDefrostSection.Sheets(0).Cells(7, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Last Defrost").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(7, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld2").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(8, 2).CellType()
-                    Dim defrostInterval As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Interval").ParameterValue()
+                    Dim defrostInterval As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld3").ParameterValue()
                     If Not String.IsNullOrEmpty(defrostInterval) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(8, 2).Value = cb.Items(CInt(defrostInterval))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(8, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Interval").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(8, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld3").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(9, 2).CellType()
-                    Dim strDefrostTermination As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Termination").ParameterValue()
+                    Dim strDefrostTermination As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld4").ParameterValue()
                     If Not String.IsNullOrEmpty(strDefrostTermination) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(9, 2).Value = cb.Items(CInt(strDefrostTermination))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(9, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Termination").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(9, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld4").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(10, 2).CellType()
-                    Dim strMaxDefrostDuration As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Defrost Duration").ParameterValue()
+                    Dim strMaxDefrostDuration As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld5").ParameterValue()
                     If Not String.IsNullOrEmpty(strMaxDefrostDuration) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(10, 2).Value = cb.Items(CInt(strMaxDefrostDuration))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(10, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Defrost Duration").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(10, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld5").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(11, 2).CellType()
-                    Dim strDefrostDisplay As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Display").ParameterValue()
+                    Dim strDefrostDisplay As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld6").ParameterValue()
                     If Not String.IsNullOrEmpty(strDefrostDisplay) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(11, 2).Value = cb.Items(CInt(strDefrostDisplay))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(11, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Display").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(11, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld6").ParameterValue()
 
                     ' Dripping Duration is shown as plain text, not through a combo, so its raw
                     ' value is written directly.
-                    fpSpreadDefrostSection.Sheets(0).Cells(12, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Dripping Duration").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(12, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "MdF").ParameterValue()
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(13, 2).CellType()
-                    Dim strDefrostPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Prior to Defrost Priority").ParameterValue()
+                    Dim strDefrostPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd1").ParameterValue()
                     If Not String.IsNullOrEmpty(strDefrostPriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(13, 2).Value = cb.Items(CInt(strDefrostPriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(13, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Prior to Defrost Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(13, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd1").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(14, 2).CellType()
-                    Dim strEvaporatorDrainagePriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Evaporator Drainage Priority").ParameterValue()
+                    Dim strEvaporatorDrainagePriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd2").ParameterValue()
                     If Not String.IsNullOrEmpty(strEvaporatorDrainagePriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(14, 2).Value = cb.Items(CInt(strEvaporatorDrainagePriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(14, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Evaporator Drainage Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(14, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd2").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(15, 2).CellType()
-                    Dim strCompressorTimeMaskPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Compressor Time Mask Priority").ParameterValue()
+                    Dim strCompressorTimeMaskPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd3").ParameterValue()
                     If Not String.IsNullOrEmpty(strCompressorTimeMaskPriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(15, 2).Value = cb.Items(CInt(strCompressorTimeMaskPriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(15, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Compressor Time Mask Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(15, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd3").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(16, 2).CellType()
-                    Dim strLockoutTempPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "High Temperature Lockout Priority").ParameterValue()
+                    Dim strLockoutTempPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd4").ParameterValue()
                     If Not String.IsNullOrEmpty(strLockoutTempPriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(16, 2).Value = cb.Items(CInt(strLockoutTempPriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(16, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "High Temperature Lockout Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(16, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd4").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(17, 2).CellType()
-                    Dim strLowerTMPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Low Temperature Lockout Priority").ParameterValue()
+                    Dim strLowerTMPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd5").ParameterValue()
                     If Not String.IsNullOrEmpty(strLowerTMPriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(17, 2).Value = cb.Items(CInt(strLowerTMPriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(17, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Low Temperature Lockout Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(17, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd5").ParameterValue()
 
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(18, 2).CellType()
-                    Dim strDoorOpendPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Door Open Priority").ParameterValue()
+                    Dim strDoorOpendPriority As String = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd6").ParameterValue()
                     If Not String.IsNullOrEmpty(strDoorOpendPriority) Then
                         fpSpreadDefrostSection.ActiveSheet.Cells(18, 2).Value = cb.Items(CInt(strDoorOpendPriority))
                     End If
-                    fpSpreadDefrostSection.Sheets(0).Cells(18, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Door Open Priority").ParameterValue()
+                    fpSpreadDefrostSection.Sheets(0).Cells(18, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd6").ParameterValue()
 
                     ' Units are written only after every value above has been found. An earlier
                     ' lookup failure leaves all of this grid's units unchanged.
-                    fpSpreadDefrostSection.Sheets(0).Cells(2, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Differential").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(3, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Set Point Defrost").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(4, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Set Point Defrost").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(5, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Min Set Point Defrost").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(6, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Mode").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(7, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Last Defrost").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(2, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "EdF").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(3, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Hd1").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(4, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Hd2").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(5, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "idF").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(6, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld1").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(7, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld2").Unit()
 
-                    fpSpreadDefrostSection.Sheets(0).Cells(8, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Interval").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(9, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Termination").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(10, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Max Defrost Duration").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(11, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Defrost Display").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(12, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Dripping Duration").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(13, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Prior to Defrost Priority").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(14, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Evaporator Drainage Priority").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(15, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Compressor Time Mask Priority").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(16, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "High Temperature Lockout Priority").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(17, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Low Temperature Lockout Priority").Unit()
-                    fpSpreadDefrostSection.Sheets(0).Cells(18, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Door Open Priority").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(8, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld3").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(9, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld4").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(10, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld5").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(11, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld6").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(12, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "MdF").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(13, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd1").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(14, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd2").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(15, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd3").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(16, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd4").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(17, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd5").Unit()
+                    fpSpreadDefrostSection.Sheets(0).Cells(18, 3).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Sd6").Unit()
 
                 End If
 

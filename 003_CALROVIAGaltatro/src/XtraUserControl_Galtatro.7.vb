@@ -152,13 +152,13 @@ Partial Public Class XtraUserControl_Galtatro
             Dim MBoxResult1 As DialogResult = MessageBox.Show("Do you wish to update with new values? This will restart the controller", GaltatroTitle + " - " + Format(SelectedDeviceNo, "01"), MessageBoxButtons.YesNo, MessageBoxIcon.Information)
             Me.Cursor = Cursors.WaitCursor
             If MBoxResult1 = DialogResult.Yes Then
-                ' Yes only raises the request flags for the selected device. This handler sends
-                ' nothing to the controller itself.
+                ' Yes raises the request flags for the selected device, then writes the grids to it.
                 WriteCommandInitialized = True
 
                 WritableModule = SelectedDeviceNo
 
                 WriteDataRequest = True
+                WriteToModule_FuncConfig_StandardModbus_Galtatro()
 
             Else
                 WriteDataRequest = False
@@ -227,7 +227,7 @@ Partial Public Class XtraUserControl_Galtatro
             Dim CFKSetupKeyValue As String = Single.Parse(fpSpreadSetupSection.ActiveSheet.Cells(2, 2).Text)
 
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = CFKSetupKeyValue).ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(2, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "Cin").ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(2, 2).Text Then
 
                 blnReturnValue = False
 
@@ -244,7 +244,7 @@ Partial Public Class XtraUserControl_Galtatro
             Dim TolbandSetupValue As String = Single.Parse(fpSpreadSetupSection.ActiveSheet.Cells(3, 2).Text)
             Dim TolbandTempStr As String
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = TolbandSetupValue).ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(3, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "CoU").ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(3, 2).Text Then
 
                 blnReturnValue = False
 
@@ -259,15 +259,15 @@ Partial Public Class XtraUserControl_Galtatro
 
             Dim SelectonCounter As String = ""
 
-            If Not objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue.Equals(String.Empty)).ParameterValue.Equals(String.Empty) Then
+            If Not objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "CPb").ParameterValue.Equals(String.Empty) Then
 
-                SelectonCounter = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue).ParameterValue
+                SelectonCounter = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "CPb").ParameterValue
 
             End If
 
             Dim MinSelectoncounterValue As String = fpSpreadSetupSection.ActiveSheet.Cells(4, 2).Text
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(4, 2).Text).ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(4, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "rEF").ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(4, 2).Text Then
                 blnReturnValue = False
             Else
 
@@ -282,7 +282,7 @@ Partial Public Class XtraUserControl_Galtatro
             Dim SelectiontimehalfTemp As String = Single.Parse(fpSpreadSetupSection.ActiveSheet.Cells(5, 2).Text)
             Dim SelectiontimehalfTempStr As String
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = SelectiontimehalfTemp).ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(5, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "SEt").ParameterValue = fpSpreadSetupSection.ActiveSheet.Cells(5, 2).Text Then
 
                 blnReturnValue = False
 
@@ -313,9 +313,9 @@ Partial Public Class XtraUserControl_Galtatro
 
             Cin = fpLockoutControl.ActiveSheet.Cells(2, 2).Text
 
-            Dim RxdCinvalue1 As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = Cin).ParameterValue
+            Dim RxdCinvalue1 As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "diC").ParameterValue
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpLockoutControl.ActiveSheet.Cells(2, 2).Text).ParameterValue = fpLockoutControl.ActiveSheet.Cells(2, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "oCn").ParameterValue = fpLockoutControl.ActiveSheet.Cells(2, 2).Text Then
                 blnReturnValue = False
             Else
 
@@ -329,9 +329,9 @@ Partial Public Class XtraUserControl_Galtatro
 
             VSetVal = fpLockoutControl.ActiveSheet.Cells(3, 2).Text
 
-            Dim RxdVSetValue As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = VSetVal).ParameterValue
+            Dim RxdVSetValue As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "dUA").ParameterValue
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpLockoutControl.ActiveSheet.Cells(3, 2).Text).ParameterValue = fpLockoutControl.ActiveSheet.Cells(3, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "PEn").ParameterValue = fpLockoutControl.ActiveSheet.Cells(3, 2).Text Then
                 blnReturnValue = False
             Else
 
@@ -343,9 +343,9 @@ Partial Public Class XtraUserControl_Galtatro
             Dim RxdMinsetval As String
             RxdMinsetval = fpLockoutControl.ActiveSheet.Cells(4, 2).Text
 
-            Dim RxdUtn As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = RxdMinsetval).ParameterValue
+            Dim RxdUtn As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "Uot").ParameterValue
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpLockoutControl.ActiveSheet.Cells(4, 2).Text).ParameterValue = fpLockoutControl.ActiveSheet.Cells(4, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "Utn").ParameterValue = fpLockoutControl.ActiveSheet.Cells(4, 2).Text Then
                 blnReturnValue = False
             Else
 
@@ -358,9 +358,9 @@ Partial Public Class XtraUserControl_Galtatro
 
             RxdHwparameterval = fpLockoutControl.ActiveSheet.Cells(5, 2).Text
 
-            Dim RxdHestaParameter As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = RxdHwparameterval).ParameterValue
+            Dim RxdHestaParameter As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "dLi").ParameterValue
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpLockoutControl.ActiveSheet.Cells(5, 2).Text).ParameterValue = fpLockoutControl.ActiveSheet.Cells(5, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "dLn").ParameterValue = fpLockoutControl.ActiveSheet.Cells(5, 2).Text Then
                 blnReturnValue = False
             Else
 
@@ -372,9 +372,9 @@ Partial Public Class XtraUserControl_Galtatro
 
             hwalthalfselection = fpLockoutControl.ActiveSheet.Cells(6, 2).Text
 
-            Dim hwalthalfvalue As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = hwalthalfselection).ParameterValue
+            Dim hwalthalfvalue As String = objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "HPF").ParameterValue
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterValue = fpLockoutControl.ActiveSheet.Cells(6, 2).Text).ParameterValue = fpLockoutControl.ActiveSheet.Cells(6, 2).Text Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(X) X.ParameterCode = "HPn").ParameterValue = fpLockoutControl.ActiveSheet.Cells(6, 2).Text Then
                 blnReturnValue = False
             Else
 

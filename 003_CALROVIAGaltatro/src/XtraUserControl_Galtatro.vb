@@ -41,7 +41,7 @@ Partial Public Class XtraUserControl_Galtatro
     Friend WithEvents btnExportToExcel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents XtratbTechInfo As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents PanelControl15 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lblP470NORVITIX As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblP470AEB As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblP470Website As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblSelDeviceNo As DevExpress.XtraEditors.LabelControl
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
@@ -51,7 +51,7 @@ Partial Public Class XtraUserControl_Galtatro
     Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents rdGrpLocation As DevExpress.XtraEditors.RadioGroup
-    Friend WithEvents picNORVITIX As System.Windows.Forms.PictureBox
+    Friend WithEvents picAEB As System.Windows.Forms.PictureBox
     Friend WithEvents PanelControl12 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents chkRemoteReset As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl

@@ -127,6 +127,91 @@ Public Class clsGaltatroParameters
             _maxrange = value
         End Set
     End Property
+
+    ' The decoders and screens look an entry up by one of several key names. Each key is the
+    ' parameter code unless the entry carries a key of its own (a status row or a decoder bit).
+    Private _parameterNumber As String = ""
+    Private _parameterNo As String = ""
+    Public Property ParameterCode() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property ParameterID() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property ParameterName() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property RegisterValue() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property Command() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property DisplayCode() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property DecimalCode() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property ParameterNumber() As String
+        Get
+            Return If(_parameterNumber = "", _code, _parameterNumber)
+        End Get
+        Set(ByVal value As String)
+            _parameterNumber = value
+        End Set
+    End Property
+    Public Property ParameterNo() As String
+        Get
+            Return If(_parameterNo = "", _code, _parameterNo)
+        End Get
+        Set(ByVal value As String)
+            _parameterNo = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Numeric key used by some decoders; 0 when the entry has none.
+    ''' </summary>
+    Public Property ID As Integer
+    ''' <summary>
+    ''' Bit of the digital input register this entry shows; -1 when none.
+    ''' </summary>
+    Public Property Bit_Position As Integer = -1
 End Class
 
 'Entry of the latest 50 alarms

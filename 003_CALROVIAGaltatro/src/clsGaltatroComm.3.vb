@@ -208,7 +208,7 @@ Partial Public Class clsGaltatroComm
             Day = Convert.ToByte(BinaryString.Substring(19, 5), 2)
 
             Dim writer As System.IO.StreamWriter
-            Dim rootpath As String = "C:\Alarm Details.txt"
+            Dim rootpath As String = Application.StartupPath & "\Alarm Details.txt"
             ' The file is opened in append mode, so every alarm read adds a new block after the
             ' earlier ones.
             writer = My.Computer.FileSystem.OpenTextFileWriter(rootpath, True)
