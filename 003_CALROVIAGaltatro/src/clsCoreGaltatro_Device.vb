@@ -17,15 +17,17 @@ Public Class clsCoreGaltatro_Device
     Public Property lstGaltatroParameters As New List(Of clsGaltatroParameters)
 
     ''' <summary>
-    ''' Keys some decoders and the status grids use instead of the code:
-    ''' code|status row key (ParameterNumber)|decoder key (ParameterNo)|ID|digital input bit.
+    ''' Keys under which a decoder or a status grid looks a parameter up when it is not the code:
+    ''' code|property=value|...
     ''' </summary>
-    Private Shared ReadOnly StatusKeys As String() = {
-        "P1F|AI1", "P2F|AI2", "P3F|AI3", "P4F|AI4", "P5F|AI5", "P6F|AI6", "P7F|AI7",
-        "i1P|DI1|||0", "i2P|DI2|||1", "i3P|DI3|||2",
-        "oA6|YV1|abS", "oA7|YV2|cPF", "oA8|YV3|pFS",
-        "oA1|OC1|d1", "oA2|OC2|d2", "oA3|OD3|d3", "oA4|OD4|d5", "oA5|OD5|d6",
-        "CPb|||128", "rEF|||129", "Unt|||195", "tdF|||196", "ALC|||197", "EdF|||198"}
+    Private Shared ReadOnly ParameterKeys As String() = {
+        "P1F|ParameterNumber=AI1", "P2F|ParameterNumber=AI2", "P3F|ParameterNumber=AI3", "P4F|ParameterNumber=AI4",
+        "P5F|ParameterNumber=AI5", "P6F|ParameterNumber=AI6", "P7F|ParameterNumber=AI7",
+        "i1P|ParameterNumber=DI1|Bit_Position=0", "i2P|ParameterNumber=DI2|Bit_Position=1", "i3P|ParameterNumber=DI3|Bit_Position=2",
+        "oA6|ParameterNumber=YV1|ParameterNo=abS", "oA7|ParameterNumber=YV2|ParameterNo=cPF", "oA8|ParameterNumber=YV3|ParameterNo=pFS",
+        "oA1|ParameterNumber=OC1|ParameterNo=d1", "oA2|ParameterNumber=OC2|ParameterNo=d2", "oA3|ParameterNumber=OD3|ParameterNo=d3",
+        "oA4|ParameterNumber=OD4|ParameterNo=d5", "oA5|ParameterNumber=OD5|ParameterNo=d6",
+        "CF|ParameterID=DO5", "CPb|ID=128", "rEF|ID=129", "Unt|ID=195", "tdF|ID=196", "ALC|ID=197", "EdF|ID=198"}
 
     ''' <summary>
     ''' Code and description of each parameter, one a line, as the User and Admin sheets list them.
@@ -397,13 +399,12 @@ PAS	Enter into PR2 level"
             objParameter.Description = strField(1)
             lstGaltatroParameters.Add(objParameter)
         Next
-        For Each strKeys As String In StatusKeys
-            Dim strKey As String() = (strKeys & "||||").Split("|"c)
+        For Each strKeys As String In ParameterKeys
+            Dim strKey As String() = strKeys.Split("|"c)
             Dim objParameter As clsGaltatroParameters = lstGaltatroParameters.Single(Function(p) p.Code = strKey(0))
-            objParameter.ParameterNumber = strKey(1)
-            objParameter.ParameterNo = strKey(2)
-            If strKey(3) <> "" Then objParameter.ID = CInt(strKey(3))
-            If strKey(4) <> "" Then objParameter.Bit_Position = CInt(strKey(4))
+            For Each strPair As String In strKey.Skip(1)
+                CallByName(objParameter, strPair.Split("="c)(0), CallType.Let, strPair.Split("="c)(1))
+            Next
         Next
     End Sub
 

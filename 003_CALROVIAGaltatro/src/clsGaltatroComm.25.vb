@@ -130,8 +130,10 @@ Public Class clsGaltatroParameters
 
     ' The decoders and screens look an entry up by one of several key names. Each key is the
     ' parameter code unless the entry carries a key of its own (a status row or a decoder bit).
-    Private _parameterNumber As String = ""
-    Private _parameterNo As String = ""
+    Private _keys As New Dictionary(Of String, String)
+    Private Function Key(ByVal strName As String) As String
+        Return If(_keys.ContainsKey(strName), _keys(strName), _code)
+    End Function
     Public Property ParameterCode() As String
         Get
             Return _code
@@ -142,66 +144,66 @@ Public Class clsGaltatroParameters
     End Property
     Public Property ParameterID() As String
         Get
-            Return _code
+            Return Key("ParameterID")
         End Get
         Set(ByVal value As String)
-            _code = value
+            _keys("ParameterID") = value
         End Set
     End Property
     Public Property ParameterName() As String
         Get
-            Return _code
+            Return Key("ParameterName")
         End Get
         Set(ByVal value As String)
-            _code = value
+            _keys("ParameterName") = value
         End Set
     End Property
     Public Property RegisterValue() As String
         Get
-            Return _code
+            Return Key("RegisterValue")
         End Get
         Set(ByVal value As String)
-            _code = value
-        End Set
-    End Property
-    Public Property Command() As String
-        Get
-            Return _code
-        End Get
-        Set(ByVal value As String)
-            _code = value
-        End Set
-    End Property
-    Public Property DisplayCode() As String
-        Get
-            Return _code
-        End Get
-        Set(ByVal value As String)
-            _code = value
-        End Set
-    End Property
-    Public Property DecimalCode() As String
-        Get
-            Return _code
-        End Get
-        Set(ByVal value As String)
-            _code = value
+            _keys("RegisterValue") = value
         End Set
     End Property
     Public Property ParameterNumber() As String
         Get
-            Return If(_parameterNumber = "", _code, _parameterNumber)
+            Return Key("ParameterNumber")
         End Get
         Set(ByVal value As String)
-            _parameterNumber = value
+            _keys("ParameterNumber") = value
+        End Set
+    End Property
+    Public Property Command() As String
+        Get
+            Return Key("Command")
+        End Get
+        Set(ByVal value As String)
+            _keys("Command") = value
+        End Set
+    End Property
+    Public Property DisplayCode() As String
+        Get
+            Return Key("DisplayCode")
+        End Get
+        Set(ByVal value As String)
+            _keys("DisplayCode") = value
+        End Set
+    End Property
+    Public Property DecimalCode() As String
+        Get
+            Return Key("DecimalCode")
+        End Get
+        Set(ByVal value As String)
+            _keys("DecimalCode") = value
         End Set
     End Property
     Public Property ParameterNo() As String
         Get
-            Return If(_parameterNo = "", _code, _parameterNo)
+            Return Key("ParameterNo")
         End Get
         Set(ByVal value As String)
-            _parameterNo = value
+            _keys("ParameterNo") = value
         End Set
     End Property
     ''' <summary>

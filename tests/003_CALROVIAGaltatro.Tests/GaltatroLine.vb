@@ -1,0 +1,98 @@
+Imports System.IO.Ports
+Imports CALROVIA.Galtatro
+Imports Xunit
+
+' One serial line for the whole run: the tests talk to the device stand-in one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: the line to the Galtatro of the device stand-in (COM9, address 1), a read
+''' through the control as the program makes it, the grids of the control, and an answer to the
+''' dialogs the jobs open.
+''' </summary>
+Friend Module GaltatroLine
+
+    Private objPort As ECTSerialPortComm.SerialPortCommunication
+
+    Function Port() As ECTSerialPortComm.SerialPortCommunication
+        If objPort Is Nothing Then
+            objPort = New ECTSerialPortComm.SerialPortCommunication
+            Dim strError As String = ""
+            Assert.True(objPort.COMConnect("COM9", 9600, Parity.None, strError), strError)
+            ' The program hands the shared port to the part this way.
+            mdlGaltatroCommon.objGaltatroComm.obj_Communication = objPort
+        End If
+        Return objPort
+    End Function
+
+    ''' <summary>
+    ''' Reads the device afresh through the control, as the program does for the selected device.
+    ''' </summary>
+    Function ReadDevice(ByVal ctl As XtraUserControl_Galtatro) As Boolean
+        Port()
+        mdlGaltatroCommon.objCoreGaltatroDevice = New clsCoreGaltatro_Device
+        mdlGaltatroCommon.lstLatest50Alarms = New List(Of clsLatest50Alarms)
+        Return ctl.ReadModbus_StandardModbus(1, 0, "Galtatro", "")
+    End Function
+
+    Function Parameter(ByVal strCode As String) As clsGaltatroParameters
+        Return mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = strCode)
+    End Function
+
+    Function Find(ByVal ctl As Control, ByVal strName As String) As Control
+        Return ctl.Controls.Find(strName, True)(0)
+    End Function
+
+    Function Grid(ByVal ctl As Control, ByVal strName As String) As FarPoint.Win.Spread.SheetView
+        Return CType(Find(ctl, strName), FarPoint.Win.Spread.FpSpread).Sheets(0)
+    End Function
+
+    ''' <summary>
+    ''' Opens a tab as a click on it does.
+    ''' </summary>
+    Sub ClickTab(ByVal ctl As XtraUserControl_Galtatro, ByVal strCaption As String)
+        ctl.XtraTabControl.SelectedTabPage = ctl.XtraTabControl.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage).Single(Function(t) t.Text.Trim = strCaption)
+        ctl.XtraTabControl_Click(ctl.XtraTabControl, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the dialogs the next step opens, in order: each answer is the text of the button to
+    ''' press, after typing strFileName in a file dialog's name box when one is given.
+    ''' </summary>
+    Sub Answer(ByVal ParamArray strButtons As String())
+        Dim queue As New Queue(Of String)(strButtons)
+        Dim objTimer As New Timer With {.Interval = 300}
+        AddHandler objTimer.Tick,
+            Sub()
+                If queue.Count = 0 Then objTimer.Stop() : Return
+                For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList
+                    If Not objForm.Modal Then Continue For
+                    Dim strAnswer As String = queue.Peek
+                    Dim strFile As String = Nothing
+                    If strAnswer.Contains("|") Then strFile = strAnswer.Split("|"c)(1) : strAnswer = strAnswer.Split("|"c)(0)
+                    Dim lstControls As List(Of Control) = AllControls(objForm)
+                    If strFile IsNot Nothing Then
+                        Dim objName As Control = lstControls.FirstOrDefault(Function(c) TypeOf c Is ComboBox AndAlso c.Visible)
+                        If objName Is Nothing Then Continue For
+                        objName.Text = strFile
+                    End If
+                    Dim objButton As Button = lstControls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = strAnswer)
+                    If objButton Is Nothing Then Continue For
+                    queue.Dequeue()
+                    objButton.PerformClick()
+                    Exit For
+                Next
+            End Sub
+        objTimer.Start()
+    End Sub
+
+    Private Function AllControls(ByVal ctl As Control) As List(Of Control)
+        Dim lst As New List(Of Control)
+        For Each c As Control In ctl.Controls
+            lst.Add(c)
+            lst.AddRange(AllControls(c))
+        Next
+        Return lst
+    End Function
+
+End Module
