@@ -18,7 +18,8 @@ Public Class clsCoreGaltatro_Device
 
     ''' <summary>
     ''' Keys under which a decoder or a status grid looks a parameter up when it is not the code:
-    ''' code|property=value|...
+    ''' code|property=value|... The weekday Hd1 (register 108) is not the Hd1 in minutes that
+    ''' FillByte_152 looks up by ParameterNumber.
     ''' </summary>
     Private Shared ReadOnly ParameterKeys As String() = {
         "P1F|ParameterNumber=AI1", "P2F|ParameterNumber=AI2", "P3F|ParameterNumber=AI3", "P4F|ParameterNumber=AI4",
@@ -27,7 +28,8 @@ Public Class clsCoreGaltatro_Device
         "oA6|ParameterNumber=YV1|ParameterNo=abS", "oA7|ParameterNumber=YV2|ParameterNo=cPF", "oA8|ParameterNumber=YV3|ParameterNo=pFS",
         "oA1|ParameterNumber=OC1|ParameterNo=d1", "oA2|ParameterNumber=OC2|ParameterNo=d2", "oA3|ParameterNumber=OD3|ParameterNo=d3",
         "oA4|ParameterNumber=OD4|ParameterNo=d5", "oA5|ParameterNumber=OD5|ParameterNo=d6",
-        "CF|ParameterID=DO5", "CPb|ID=128", "rEF|ID=129", "Unt|ID=195", "tdF|ID=196", "ALC|ID=197", "EdF|ID=198"}
+        "CF|ParameterID=DO5", "CPb|ID=128", "rEF|ID=129", "Unt|ID=195", "tdF|ID=196", "ALC|ID=197", "EdF|ID=198",
+        "Hd1|ParameterNumber="}
 
     ''' <summary>
     ''' Code and description of each parameter, one a line, as the User and Admin sheets list them.
