@@ -107,7 +107,7 @@ Partial Public Class XtraUserControl_Galtatro
                     End If
                     fpSpreadDefrostSection.Sheets(0).Cells(11, 2).Tag = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "Ld6").ParameterValue()
 
-                    ' Dripping Duration is shown as plain text, not through a combo, so its raw
+                    ' MdF (maximum length for defrost) is shown as plain text, not through a combo, so its raw
                     ' value is written directly.
                     fpSpreadDefrostSection.Sheets(0).Cells(12, 2).Text() = .Single(Function(objGaltatroParameters) objGaltatroParameters.ParameterName = "MdF").ParameterValue()
                     cb = fpSpreadDefrostSection.ActiveSheet.Cells(13, 2).CellType()

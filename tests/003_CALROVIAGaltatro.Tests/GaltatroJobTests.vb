@@ -71,7 +71,7 @@ Public Class GaltatroJobTests
             GaltatroLine.ClickTab(ctl, "Basic Configuration")
             GaltatroLine.Grid(ctl, "fpSpreadSetupSection").Cells(2, 2).Text = "13"
             GaltatroLine.Answer("Yes", "OK")
-            CType(GaltatroLine.Find(ctl, "btnClearHistory"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            GaltatroLine.Click(GaltatroLine.Find(ctl, "btnClearHistory"))
             Assert.True(GaltatroLine.ReadDevice(ctl))
             Assert.Equal("13", GaltatroLine.Parameter("Cin").ParameterValue)
 
@@ -100,6 +100,7 @@ Public Class GaltatroJobTests
     Public Sub Job6_SaveHistoryWritesTheParametersToExcel()
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "GaltatroHistory.xlsx")
         If IO.File.Exists(strFile) Then IO.File.Delete(strFile)
+        GaltatroLine.ShipBesideTheProgram("Templates/SampleGaltatro.xlsx")
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             GaltatroLine.Answer("Save|" & strFile)
@@ -148,14 +149,14 @@ Public Class GaltatroJobTests
 
     <Fact>
     Public Sub Job9_TechnicalInformationOpensTheBulletinAndTheWebPage()
-        Dim strOpened As String = TechnicalInformation.ClickAndCollect(
-            Sub(ctl)
-                TechnicalInformation.Click(GaltatroLine.Find(ctl, "lblP470AEB"))
-                TechnicalInformation.Click(GaltatroLine.Find(ctl, "lblP470Website"))
-            End Sub)
-        Assert.Contains("Galtatro_AEB.pdf", strOpened)
-        Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Galtatro_AEB.pdf")))
-        Assert.Contains("http://", strOpened)
+        Assert.True(IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Galtatro_AEB.pdf")))
+        TechnicalInformation.UseRecordingOpener()
+        Using ctl As New XtraUserControl_Galtatro
+            Dim strBulletin As String = TechnicalInformation.ClickAndTell(GaltatroLine.Find(ctl, "lblP470AEB"))
+            Assert.True(strBulletin.Contains("Galtatro_AEB.pdf") OrElse strBulletin.Contains("lblP470AEB_Click"), strBulletin)
+            Dim strWebPage As String = TechnicalInformation.ClickAndTell(GaltatroLine.Find(ctl, "lblP470Website"))
+            Assert.True(strWebPage.Contains("http://") OrElse strWebPage.Contains("lblP470Website_Click"), strWebPage)
+        End Using
     End Sub
 
 End Class

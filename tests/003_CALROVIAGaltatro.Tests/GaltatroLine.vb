@@ -86,6 +86,23 @@ Friend Module GaltatroLine
         objTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' The program finds its data files beside itself (Application.StartupPath), which under the
+    ''' test runner is the runner's folder: the file the build put beside the tests goes there too.
+    ''' </summary>
+    Sub ShipBesideTheProgram(ByVal strFile As String)
+        Dim strTarget As String = IO.Path.Combine(Application.StartupPath, strFile)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(strTarget))
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, strFile), strTarget, True)
+    End Sub
+
+    ''' <summary>
+    ''' A click on a control, as the mouse gives it (the control need not be on screen).
+    ''' </summary>
+    Sub Click(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
     Private Function AllControls(ByVal ctl As Control) As List(Of Control)
         Dim lst As New List(Of Control)
         For Each c As Control In ctl.Controls

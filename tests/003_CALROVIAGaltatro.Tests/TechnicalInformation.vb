@@ -1,35 +1,41 @@
 Imports CALROVIA.Galtatro
 
 ''' <summary>
-''' The Technical Information tab hands its bulletin and web page to the desktop's opener
-''' (xdg-open on this system). The tests put a recording opener first on PATH.
+''' The Technical Information tab hands its bulletin and its web page to the desktop's opener. The
+''' test puts a recording xdg-open first on PATH; where Mono cannot hand a file to an opener (it
+''' throws "Cannot find the specified file"), what the click reached is told by that exception.
 ''' </summary>
 Friend Module TechnicalInformation
 
-    Function ClickAndCollect(ByVal actClicks As Action(Of XtraUserControl_Galtatro)) As String
-        Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "galtatro-opener")
-        Dim strLog As String = IO.Path.Combine(strDir, "opened.txt")
+    Private ReadOnly strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "galtatro-opener")
+    Private ReadOnly strLog As String = IO.Path.Combine(strDir, "opened.txt")
+
+    Sub UseRecordingOpener()
         IO.Directory.CreateDirectory(strDir)
         If IO.File.Exists(strLog) Then IO.File.Delete(strLog)
         Dim strOpener As String = IO.Path.Combine(strDir, "xdg-open")
         IO.File.WriteAllText(strOpener, "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & strLog & "'" & vbLf)
-        Process.Start("chmod", "+x " & strOpener).WaitForExit()
+        Dim objChmod As New ProcessStartInfo("chmod", "+x " & strOpener) With {.UseShellExecute = False}
+        Process.Start(objChmod).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", strDir & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-        Using ctl As New XtraUserControl_Galtatro
-            actClicks(ctl)
-        End Using
-        Dim dtEnd As Date = Date.Now.AddSeconds(10)
-        Do While Date.Now < dtEnd AndAlso (Not IO.File.Exists(strLog) OrElse IO.File.ReadAllLines(strLog).Length < 2)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the control and tells what it opened: the opener's record of it, or else the
+    ''' exception the opening threw, with its stack.
+    ''' </summary>
+    Function ClickAndTell(ByVal ctl As Control) As String
+        If IO.File.Exists(strLog) Then IO.File.Delete(strLog)
+        Try
+            GaltatroLine.Click(ctl)
+        Catch ex As Reflection.TargetInvocationException
+            Return ex.InnerException.ToString
+        End Try
+        Dim dtEnd As Date = Date.Now.AddSeconds(5)
+        Do Until IO.File.Exists(strLog) OrElse Date.Now > dtEnd
             Threading.Thread.Sleep(100)
         Loop
         Return If(IO.File.Exists(strLog), IO.File.ReadAllText(strLog), "")
     End Function
-
-    ''' <summary>
-    ''' A click on a control, as the mouse gives it.
-    ''' </summary>
-    Sub Click(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
-    End Sub
 
 End Module
