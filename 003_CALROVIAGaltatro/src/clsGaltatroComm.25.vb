@@ -127,6 +127,93 @@ Public Class clsGaltatroParameters
             _maxrange = value
         End Set
     End Property
+
+    ' The decoders and screens look an entry up by one of several key names. Each key is the
+    ' parameter code unless the entry carries a key of its own (a status row or a decoder bit).
+    Private _keys As New Dictionary(Of String, String)
+    Private Function Key(ByVal strName As String) As String
+        Return If(_keys.ContainsKey(strName), _keys(strName), _code)
+    End Function
+    Public Property ParameterCode() As String
+        Get
+            Return _code
+        End Get
+        Set(ByVal value As String)
+            _code = value
+        End Set
+    End Property
+    Public Property ParameterID() As String
+        Get
+            Return Key("ParameterID")
+        End Get
+        Set(ByVal value As String)
+            _keys("ParameterID") = value
+        End Set
+    End Property
+    Public Property ParameterName() As String
+        Get
+            Return Key("ParameterName")
+        End Get
+        Set(ByVal value As String)
+            _keys("ParameterName") = value
+        End Set
+    End Property
+    Public Property RegisterValue() As String
+        Get
+            Return Key("RegisterValue")
+        End Get
+        Set(ByVal value As String)
+            _keys("RegisterValue") = value
+        End Set
+    End Property
+    Public Property ParameterNumber() As String
+        Get
+            Return Key("ParameterNumber")
+        End Get
+        Set(ByVal value As String)
+            _keys("ParameterNumber") = value
+        End Set
+    End Property
+    Public Property Command() As String
+        Get
+            Return Key("Command")
+        End Get
+        Set(ByVal value As String)
+            _keys("Command") = value
+        End Set
+    End Property
+    Public Property DisplayCode() As String
+        Get
+            Return Key("DisplayCode")
+        End Get
+        Set(ByVal value As String)
+            _keys("DisplayCode") = value
+        End Set
+    End Property
+    Public Property DecimalCode() As String
+        Get
+            Return Key("DecimalCode")
+        End Get
+        Set(ByVal value As String)
+            _keys("DecimalCode") = value
+        End Set
+    End Property
+    Public Property ParameterNo() As String
+        Get
+            Return Key("ParameterNo")
+        End Get
+        Set(ByVal value As String)
+            _keys("ParameterNo") = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Numeric key used by some decoders; 0 when the entry has none.
+    ''' </summary>
+    Public Property ID As Integer
+    ''' <summary>
+    ''' Bit of the digital input register this entry shows; -1 when none.
+    ''' </summary>
+    Public Property Bit_Position As Integer = -1
 End Class
 
 'Entry of the latest 50 alarms
