@@ -20,7 +20,7 @@ Partial Public Class XtraUserControl_510
             ' The Device History page refreshes both the history and the alarm history.
             AlarmHistorySelected()
 
-        ElseIf e.Page.Text.Trim = "DataLog" Then
+        ElseIf e.Page.Text.Trim = "Data Logging" Then
             UpdateDatalogSettings()
             DataLogSelected()
 

@@ -26,7 +26,7 @@ Partial Public Class XtraUserControl_510
                 If txtLockOutonLockRotor.Text.Trim() = "" Or txtLockOutonLockRotor.Text.Trim() = "0" Then
                     ' The loop does not stop at the first match, so if several entries share the
                     ' device number, the last one wins.
-                    For index = 0 To lstCoreP510Device.Count - 1
+                    For index As Integer = 0 To lstCoreP510Device.Count - 1
                         ' Device numbers are compared as bytes, so both sides must convert to a
                         ' value from 0 to 255.
                         If CByte(lstCoreP510Device.Item(index).P510_Status.DeviceID) = CByte(SelectedDeviceNo) Then
@@ -58,7 +58,7 @@ Partial Public Class XtraUserControl_510
                     ' device number; otherwise the stored value below replaces it.
                     txtReversePhase.Text = 1 '-- Enabled
 
-                    For index = 0 To lstCoreP510Device.Count - 1
+                    For index As Integer = 0 To lstCoreP510Device.Count - 1
                         If CByte(lstCoreP510Device.Item(index).P510_Status.DeviceID) = CByte(SelectedDeviceNo) Then
                             txtReversePhase.Text = lstCoreP510Device.Item(index).P510_Config.ReversePhase
                         End If
