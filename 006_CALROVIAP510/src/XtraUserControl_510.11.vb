@@ -258,12 +258,13 @@ Partial Public Class XtraUserControl_510
             For Each fi In aryFi
                 Parts = fi.Name.Split(New Char() {"_"c})
                 ' Only names that split on "_" into exactly four parts, begin with "P510" and
-                ' "DataLogging", and carry today's date in the third part are merged. A third part
-                ' CDate cannot parse ends the whole report through the Catch.
+                ' "DataLogging", and carry today's date (ddMMMyy, as SaveDataLoggingFile names them)
+                ' in the third part are merged. A third part of another form ends the whole report
+                ' through the Catch.
                 If Parts.Length = 4 Then
                     If Parts(0) = "P510" And Parts(1) = "DataLogging" Then
 
-                        If CDate(Parts(2)) = Today Then
+                        If Date.ParseExact(Parts(2), "ddMMMyy", Nothing) = Today Then
                             lstRptFiles.Add(fi.Name)
                         End If
                     End If
@@ -299,9 +300,9 @@ Partial Public Class XtraUserControl_510
                     xls.ActiveSheet = ShtCnt
                     E_blnEmptyRow = True
                     E_intRow = 3
-                    ' The output row restarts at 3 for every sheet of every file, so a file
-                    ' processed later writes over the same rows as an earlier one.
+                    ' Rows go below those already copied into this sheet from earlier files.
                     inn = 3
+                    Do While xls.GetCellValue(inn, 1) IsNot Nothing : inn = inn + 1 : Loop
                     ' Rows are copied from row 3 down, columns 1 to 19, stopping at the first row
                     ' whose column 1 is empty.
                     Do While E_blnEmptyRow = True

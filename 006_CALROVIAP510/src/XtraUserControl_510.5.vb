@@ -285,7 +285,7 @@ Partial Public Class XtraUserControl_510
         If SelectedDevice = "P510" Then
             ' Image.FromFile throws when the file is missing and keeps the file locked while the
             ' image is in use. Any other SelectedDevice leaves the current picture in place.
-            picAEB.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\P510.png")
+            picAEB.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Images", "P510.png"))
         ElseIf SelectedDevice = "CPA" Then
             picAEB.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\CPA.JPG")
         End If

@@ -14,12 +14,15 @@ Friend Module Fixture
     ''' <summary>Address the device stand-in plays the P510 at (run.sh, STANDIN_DEVICES).</summary>
     Public Const Addr As Byte = 3
 
-    ''' <summary>Opens COM9 (once) and picks the protocol. The program hands one port to every device part.</summary>
+    ''' <summary>COM9, or the line run.sh made when SERIAL_LINE_PORT picks another.</summary>
+    Public ReadOnly PortName As String = "COM" & If(Environment.GetEnvironmentVariable("SERIAL_LINE_PORT"), "9")
+
+    ''' <summary>Opens the line (once) and picks the protocol. The program hands one port to every device part.</summary>
     Public Sub Connect(ByVal ect As Boolean)
         Dim port = CALROVIA.CPA.mdlCPACommon.objCPAComm.obj_Communication1
         If Not port.COMPORT.IsOpen Then
             Dim err As String = ""
-            Assert.True(port.COMConnect("COM9", 19200, Parity.None, err), err)
+            Assert.True(port.COMConnect(PortName, 19200, Parity.None, err), err)
         End If
         objP510Comm.obj_Communication1 = port
         ECTModbus = ect
