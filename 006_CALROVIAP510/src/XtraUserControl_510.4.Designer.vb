@@ -2009,6 +2009,10 @@ Partial Class XtraUserControl_510
         Me.lblP510AEB.Size = New System.Drawing.Size(185, 15)
         Me.lblP510AEB.Text = "Application Engineering Bulletin"
         '
+        'BackgroundWorkerForDataLogging
+        '
+        Me.BackgroundWorkerForDataLogging.WorkerSupportsCancellation = True
+        '
         'XtraUserControl_510
         '
         Me.Controls.Add(Me.pnlCtrlMainUserCtrl)
