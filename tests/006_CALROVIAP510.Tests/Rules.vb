@@ -251,6 +251,19 @@ Public Class Rules
     End Sub
 
     <Fact>
+    Public Sub DataLoggingTabShowsTheDevicesSettings()
+        Dim c = NewScreen(False)
+        With Device.P510_Status
+            .DataLoggingEnabled = True : .ManualLog = True : .LogIntervalSetting = 300
+        End With
+        c.XtraTabControl.SelectedTabPage = c.XtratbDataLog
+        Assert.Equal(1, c.rbtnLoggingType.SelectedIndex)
+        Assert.Equal(8, c.cboDataLogTimeInterval.SelectedIndex)
+        Assert.True(c.chkLoggingEnable.Checked)
+        c.chkLoggingEnable.Checked = False
+    End Sub
+
+    <Fact>
     Public Sub DailyReportTakesTodaysLogFilesOnly()
         Dim c = NewScreen(False)
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p510daily")
