@@ -534,6 +534,7 @@ Partial Class XtraUserControl_510
         Me.btnAlertHelp.Name = "btnAlertHelp"
         Me.btnAlertHelp.Size = New System.Drawing.Size(24, 22)
         Me.btnAlertHelp.Text = "?"
+        Me.btnAlertHelp.Visible = False
         Me.btnAlertHelp.ToolTipController = Me.tlpAlert
         '
         'lblPreviousAlert
