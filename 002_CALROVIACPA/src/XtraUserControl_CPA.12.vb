@@ -71,8 +71,10 @@ Partial Public Class XtraUserControl_CPA
                     Dim blnRowHasValue As Boolean = True
                     Dim row As Integer = 3
                     Dim cell As Integer
-                    ' Rows 1 and 2 are left as headers, and copying starts at row 3.
+                    ' Rows 1 and 2 are left as headers; rows go below those already copied into this
+                    ' sheet from earlier files.
                     CurRow = 3
+                    Do While xlsMaster.GetCellValue(CurRow, 1) IsNot Nothing : CurRow += 1 : Loop
 
                     While (blnRowHasValue = True)
                         ' Copying stops at the first row whose column A is empty.

@@ -349,7 +349,7 @@ Partial Public Class XtraUserControl_CPA
             ' other device type, the current picture is kept.
             Me.picAEB.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\P510.png")
         ElseIf SelectedDevice = "CPA" Then
-            Me.picAEB.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\CPA.JPG")
+            Me.picAEB.Image = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Images", "CPA.JPG"))
 
         End If
     End Sub

@@ -12,11 +12,12 @@ Imports Xunit
 Friend Module Cpa
 
     ''' <summary>Address the device stand-in plays the CPA at (stubs/DeviceStandIn/data/CPA.txt).</summary>
-    Public Const Addr As Byte = 1
+    Public Const Addr As Byte = 2
 
-    ''' <summary>Opens COM9 (once) and picks the protocol.</summary>
+    ''' <summary>Opens COM9 at 19200 baud, no parity and picks the protocol.</summary>
     Public Sub Connect(ByVal ect As Boolean)
         With objCPAComm.obj_Communication1
+            ' Opened once: closing the pty would end the serial line.
             If Not .COMPORT.IsOpen Then
                 Dim err As String = ""
                 Assert.True(.COMConnect("COM9", 19200, Parity.None, err), err)
@@ -27,8 +28,29 @@ Friend Module Cpa
         CommuncationMode = If(ect, Communication.ECT, Communication.Standard)
     End Sub
 
-    ''' <summary>A device list holding the CPA at Addr, made as the program makes it, and the CPA control showing it.</summary>
+    Private m_Host As Form
+
+    ''' <summary>
+    ''' The screens open their files beside the program (Application.StartupPath); under the test
+    ''' runner that is the runner's folder, so the files the build put beside the tests go there too.
+    ''' </summary>
+    Public Sub FilesBesideProgram()
+        Dim from As String = IO.Path.GetDirectoryName(GetType(Cpa).Assembly.Location)
+        Dim dest As String = Application.StartupPath
+        If String.Equals(IO.Path.GetFullPath(from).TrimEnd("/"c), IO.Path.GetFullPath(dest).TrimEnd("/"c)) Then Return
+        Dim files As New List(Of String)(IO.Directory.GetFiles(IO.Path.Combine(from, "Templates"), "*CPA*", IO.SearchOption.AllDirectories))
+        files.Add(IO.Path.Combine(from, "Images", "CPA.JPG"))
+        files.Add(IO.Path.Combine(from, "CPA_AEB.pdf"))
+        For Each f In files
+            Dim target As String = IO.Path.Combine(dest, f.Substring(from.Length).TrimStart("/"c, "\"c))
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
+            If Not IO.File.Exists(target) OrElse IO.File.GetLastWriteTimeUtc(target) < IO.File.GetLastWriteTimeUtc(f) Then IO.File.Copy(f, target, True)
+        Next
+    End Sub
+
+    ''' <summary>A device list holding the CPA at Addr, made as the program makes it, and the CPA control showing it in a window.</summary>
     Public Function NewScreen(ByVal ect As Boolean, Optional ByVal metric As Boolean = False) As XtraUserControl_CPA
+        FilesBesideProgram()
         Connect(ect)
         lstCoreCPADevice.Clear()
         Dim dev As New clsCoreCPA_Device
@@ -41,7 +63,13 @@ Friend Module Cpa
         SelectedDeviceNo = Addr
         Array.Clear(_blnReadModBus, 0, _blnReadModBus.Length)
         WriteCommandInitialized = False
-        Dim c As New XtraUserControl_CPA
+        blnDataLoggingFileOpened = False
+        If m_Host IsNot Nothing Then m_Host.Dispose()
+        m_Host = New Form With {.Width = 1100, .Height = 800}
+        Dim c As New XtraUserControl_CPA With {.Dock = DockStyle.Fill}
+        m_Host.Controls.Add(c)
+        m_Host.Show()                   ' Load opens the data-logging template and lays out the grids
+        Application.DoEvents()
         If metric Then c.ConfigureUI_MetricUnits_CPA() Else c.ConfigureUI_EnglishUnits_CPA()
         c.Index = 0
         Return c
