@@ -71,7 +71,7 @@ Public Class CopyclsSettings_New
         Try
             With XtraFinalMainMenuForm
                 ' From here on, cross-thread access to controls no longer throws.
-                CheckForIllegalCrossThreadCalls = False
+                Control.CheckForIllegalCrossThreadCalls = False
                 ' UserType is reset to 0 in the registry every time settings are displayed.
                 SaveSetting("P55", "UserInformation", "UserType", 0)
                 

@@ -1,5 +1,5 @@
 Imports CALROVIA.P510
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.R1011
 Imports CALROVIA.Galtatro
 Imports CALROVIA.Galtatro.mdlGaltatroCommon

@@ -1,7 +1,7 @@
 Imports System.Management
 Imports ErrorHandler
 Imports System.Threading
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports CALROVIA.R1011
@@ -52,16 +52,16 @@ Partial Public Class XtraFinalMainMenuForm
                     ' "Address 07" gives 7. A caption shorter than two characters, or one ending
                     ' in a non-number, throws here. That exception is logged below, after the
                     ' screen has already been switched and the status caption set.
-                    mdlP470Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
 
                     'Clear all the P470 selected addresses
-                    For i = 0 To mdlP470Common.lstCoreP470Device.Count - 1
+                    For i = 0 To mdlP47Common.lstCoreP47Device.Count - 1
                         ' The loop does not stop at the first match. If two devices share an ID,
                         ' the last one becomes the screen's Index, and every match has its edit
                         ' flag cleared.
-                        If Integer.Parse(mdlP470Common.lstCoreP470Device.Item(i).P470_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(i).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
                             XtraUserControl_4701.Index = i
-                            mdlP470Common.lstCoreP470Device.Item(i).P470_Config.EditConfigurationInfo = False
+                            mdlP47Common.lstCoreP47Device.Item(i).P47_Config.EditConfigurationInfo = False
                         End If
                     Next
 
@@ -82,7 +82,7 @@ Partial Public Class XtraFinalMainMenuForm
                     SelectedDeviceType = Device_Type.CSP
 
                     'Get the selected device tab index 
-                    mdlP470Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("510") Then
                     MakeScreenVisible(XtraUserControl_5101)
@@ -154,12 +154,12 @@ Partial Public Class XtraFinalMainMenuForm
 
                     BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
                     'Get the select device address
-                    mdlP470Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
 
-                    For P470 = 0 To mdlP470Common.lstCoreP470Device.Count - 1
-                        If Integer.Parse(mdlP470Common.lstCoreP470Device.Item(P470).P470_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                    For P470 = 0 To mdlP47Common.lstCoreP47Device.Count - 1
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(P470).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
                             XtraUserControl_4701.Index = P470
-                            mdlP470Common.lstCoreP470Device.Item(P470).P470_Config.EditConfigurationInfo = False
+                            mdlP47Common.lstCoreP47Device.Item(P470).P47_Config.EditConfigurationInfo = False
                         End If
                     Next
 
@@ -167,7 +167,7 @@ Partial Public Class XtraFinalMainMenuForm
                     SelectedDeviceType = Device_Type.CSP
                     XtraUserControl_4701.ConfigureUI_EUR()
                     'Get the selected device tab index 
-                    mdlP470Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("P47") Then
 
@@ -376,7 +376,7 @@ Partial Public Class XtraFinalMainMenuForm
 
         ' No poll is started while a P510 or P470 module is being written. The countdown display
         ' above still refreshes on these ticks because it runs before this check.
-        If (mdlP510Common.WritableModule > 0) Or (mdlP470Common.WritableModule > 0) Then
+        If (mdlP510Common.WritableModule > 0) Or (mdlP47Common.WritableModule > 0) Then
             Exit Sub
         End If
         ' A poll starts only once the countdown has gone below zero and no earlier poll is still
@@ -444,7 +444,7 @@ Partial Public Class XtraFinalMainMenuForm
         ' Exceptions here are dropped, so the caller still goes on to stop the countdown timer.
         Try
             'Added Feb-17-2013
-            If mdlP470Common.lstCoreP470Device.Count > 0 Then
+            If mdlP47Common.lstCoreP47Device.Count > 0 Then
                 XtraTroubleshooting1.TransmittedFrames_New(P470_Frames)
             End If
             If mdlP510Common.lstCoreP510Device.Count > 0 Then

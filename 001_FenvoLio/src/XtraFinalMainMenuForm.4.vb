@@ -6,7 +6,7 @@ Imports System.IO
 Imports ECTSerialPortComm
 Imports System.Management
 Imports CALROVIA.P510
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.CPA
 Imports CALROVIA.R1011
 Imports FarPoint.Win.Spread
@@ -74,7 +74,7 @@ Partial Public Class XtraFinalMainMenuForm
                 ' A new device gets the row after all known devices, which overrides the search
                 ' result. The index is the summed count of the five device lists. With two P470
                 ' and one CPA device it is row 3.
-                iCurRowIndx = CALROVIA.P470.mdlP470Common.lstCoreP470Device.Count + CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count
+                iCurRowIndx = CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count
             End If
 
             ' The address has no row yet, so the first row with an empty label column is claimed.

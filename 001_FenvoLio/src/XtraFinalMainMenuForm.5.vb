@@ -1,7 +1,7 @@
 #Region " Imports "
 
 Imports CALROVIA
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.CPA
 Imports CALROVIA.P510
 Imports CALROVIA.R1011
@@ -42,27 +42,25 @@ Partial Public Class XtraFinalMainMenuForm
                 XtraUserControl_4701.SimulationMode = False
 
                 Select Case SelectedDeviceType
-                    Case Device_Type.P470
-                        ' The tab index picks which page of the P470 control is refreshed. Tabs 3
-                        ' and 4 both refresh history.
-                        Select Case mdlP470Common.SelectedTabIndex
+                    Case Device_Type.CSP
+                        ' The tab index picks which page of the P47 control is refreshed, in its
+                        ' tab order: status, configuration, history, data logging, device information.
+                        Select Case mdlP47Common.SelectedTabIndex
                             Case 0
-                                XtraUserControl_4701.UpdateUI_StatusP470()
+                                XtraUserControl_4701.UpdateUI_Status()
                             Case 1
-                                XtraUserControl_4701.UpdateUI_ConfigP470()
-                            Case 2
-                                XtraUserControl_4701.UpdateUI_DeviceInfoP470()
-                            Case 3
-                                XtraUserControl_4701.UpdateUI_HistoryP470()
+                                XtraUserControl_4701.UpdateUI_Config()
                             Case 4
-                                XtraUserControl_4701.UpdateUI_HistoryP470()
-                            Case 5
+                                XtraUserControl_4701.UpdateUI_DeviceInfo()
+                            Case 2
+                                XtraUserControl_4701.UpdateUI_History()
+                            Case 3
                                 XtraUserControl_4701.UpdateDatalogSettings()
                                 XtraUserControl_4701.DataLogSelected()
                             Case 6
-                                XtraUserControl_4701.UpdateUI_DebugInfoP470()
+                                XtraUserControl_4701.UpdateUI_DebugInfo()
                             Case 7
-                                XtraUserControl_4701.UpdateUI_EOLCommandsP470()
+                                XtraUserControl_4701.UpdateUI_EOLCommands()
                         End Select
 
                     Case Device_Type.P510
@@ -304,7 +302,7 @@ Partial Public Class XtraFinalMainMenuForm
                 ' AddModuleToList, such as "Address - 07". A caption whose last two characters are
                 ' not numeric makes CInt throw. The catch then logs it and the function returns
                 ' False, so the address is treated as absent.
-                If CInt(Right(CSPItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(CSPItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     ' This sets the shared flag as a side effect. Callers reset blnIsModulePresent
                     ' to False before the check, as AddModuleToList does.
                     blnIsModulePresent = True
@@ -314,7 +312,7 @@ Partial Public Class XtraFinalMainMenuForm
             Next
 
             For Each P510Item As DevExpress.XtraNavBar.NavBarItemLink In P510NavLinkItms
-                If CInt(Right(P510Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(P510Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn
@@ -322,7 +320,7 @@ Partial Public Class XtraFinalMainMenuForm
             Next
 
             For Each CPAItem As DevExpress.XtraNavBar.NavBarItemLink In CPANavLinkItms
-                If CInt(Right(CPAItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(CPAItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn
@@ -330,14 +328,14 @@ Partial Public Class XtraFinalMainMenuForm
             Next
 
             For Each P47Item As DevExpress.XtraNavBar.NavBarItemLink In P47NavLinkItms
-                If CInt(Right(P47Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(P47Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn
                 End If
             Next
             For Each R1011Item As DevExpress.XtraNavBar.NavBarItemLink In R1011NavLinkItms
-                If CInt(Right(R1011Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(R1011Item.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn
@@ -345,7 +343,7 @@ Partial Public Class XtraFinalMainMenuForm
             Next
 
             For Each GaltatroItem As DevExpress.XtraNavBar.NavBarItemLink In GaltatroNavLinkItms
-                If CInt(Right(GaltatroItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(GaltatroItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn
@@ -353,7 +351,7 @@ Partial Public Class XtraFinalMainMenuForm
             Next
 
             For Each MCUItem As DevExpress.XtraNavBar.NavBarItemLink In MCUNavLinkItms
-                If CInt(Right(MCUItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
+                If CInt(Strings.Right(MCUItem.Caption.Trim(), 2).Trim()) = SelectedDeviceNo Then
                     blnIsModulePresent = True
                     funcReturn = True
                     Return funcReturn

@@ -12,7 +12,7 @@ Partial Public Class XtraFinalMainMenuForm
             ' including P47, and switches no units.
             If selectedLocation.Equals(LocationInfo.US) Then
                 Me.navBarGrpCSP.Visible = True
-                Me.navBarGrpCSP.Caption = CALROVIA.P470.mdlP470Common.P470USTitle
+                Me.navBarGrpCSP.Caption = CALROVIA.P47.mdlP47Common.P47USTitle
                 Me.navBarGrpPrj510.Visible = True
                 Me.navBarGrpCPA.Visible = True
                 Me.XtraUserControl_4701.ConfigureUI_US()
@@ -28,7 +28,7 @@ Partial Public Class XtraFinalMainMenuForm
                 Next
             ElseIf selectedLocation.Equals(LocationInfo.EU) Then
                 Me.navBarGrpCSP.Visible = True
-                Me.navBarGrpCSP.Caption = CALROVIA.P470.mdlP470Common.P470EURTitle
+                Me.navBarGrpCSP.Caption = CALROVIA.P47.mdlP47Common.P47EURTitle
                 Me.navBarGrpPrj510.Visible = True
                 ' CPA is hidden in EU, but its units are still switched to metric below.
                 Me.navBarGrpCPA.Visible = False
@@ -206,12 +206,12 @@ Partial Public Class XtraFinalMainMenuForm
 
             ' CSP
             For intDeviceCnt = 0 To My.Settings.P470DeviceAddress.Count - 1
-                Dim objCSP As New CALROVIA.P470.clsCoreP470_Device
+                Dim objCSP As New CALROVIA.P47.clsCoreP47_Device
                 AddModuleToList("CSP", My.Settings.P470DeviceAddress.Item(intDeviceCnt))
-                objCSP = New CALROVIA.P470.clsCoreP470_Device
-                objCSP.P470_Status.DeviceID = My.Settings.P470DeviceAddress.Item(intDeviceCnt)
-                objCSP.P470_Config.ReadConfigStatus = True
-                CALROVIA.P470.mdlP470Common.lstCoreP470Device.Add(objCSP)
+                objCSP = New CALROVIA.P47.clsCoreP47_Device
+                objCSP.P47_Status.DeviceID = My.Settings.P470DeviceAddress.Item(intDeviceCnt)
+                objCSP.P47_Config.ReadConfigStatus = True
+                CALROVIA.P47.mdlP47Common.lstCoreP47Device.Add(objCSP)
                 strDevicesFound.Add("CSP - " & My.Settings.P470DeviceAddress.Item(intDeviceCnt))
 
             Next intDeviceCnt
@@ -270,7 +270,7 @@ Partial Public Class XtraFinalMainMenuForm
             ' Last row index, not a count: one less than the total of devices in the five lists.
             ' The loop below expects strDevicesFound to hold one entry per device, in the same
             ' order the rows are filled.
-            Dim intLstVewCnt As Integer = CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P470.mdlP470Common.lstCoreP470Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count - 1
+            Dim intLstVewCnt As Integer = CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count - 1
 
             For intDeviceCnt = 0 To intLstVewCnt
 
@@ -292,24 +292,24 @@ Partial Public Class XtraFinalMainMenuForm
             If My.Settings.app_CommunicationProtocol = "StandardModbus" Then
                 ECTModbus = False
                 StandardModbus = True
-                CALROVIA.P470.mdlP470Common.ECTModbus = False
+                CALROVIA.P47.mdlP47Common.ECTModbus = False
                 CALROVIA.P510.mdlP510Common.ECTModbus = False
                 CALROVIA.CPA.mdlCPACommon.ECTModbus = False
                 CALROVIA.R1011.mdlR1011Common.ECTModbus = False
                 StandardModbus = True
-                CALROVIA.P470.mdlP470Common.StandardModbus = True
+                CALROVIA.P47.mdlP47Common.StandardModbus = True
                 CALROVIA.P510.mdlP510Common.StandardModbus = True
                 CALROVIA.CPA.mdlCPACommon.StandardModbus = True
                 CALROVIA.R1011.mdlR1011Common.StandardModbus = True
             Else
                 ECTModbus = True
                 StandardModbus = False
-                CALROVIA.P470.mdlP470Common.ECTModbus = True
+                CALROVIA.P47.mdlP47Common.ECTModbus = True
                 CALROVIA.P510.mdlP510Common.ECTModbus = True
                 CALROVIA.R1011.mdlR1011Common.ECTModbus = True
                 CALROVIA.CPA.mdlCPACommon.ECTModbus = True
                 StandardModbus = False
-                CALROVIA.P470.mdlP470Common.StandardModbus = False
+                CALROVIA.P47.mdlP47Common.StandardModbus = False
                 CALROVIA.P510.mdlP510Common.StandardModbus = False
                 CALROVIA.R1011.mdlR1011Common.StandardModbus = False
                 CALROVIA.CPA.mdlCPACommon.StandardModbus = False
@@ -338,7 +338,7 @@ Partial Public Class XtraFinalMainMenuForm
 
             ' All four module types share this one port object. Galtatro devices get no port
             ' assignment here.
-            CALROVIA.P470.mdlP470Common.objP470Comm.obj_Communication1 = objPort
+            CALROVIA.P47.mdlP47Common.objP47Comm.obj_Communication1 = objPort
             CALROVIA.P510.mdlP510Common.objP510Comm.obj_Communication1 = objPort
             CALROVIA.CPA.mdlCPACommon.objCPAComm.obj_Communication1 = objPort
             CALROVIA.R1011.mdlR1011Common.objR1011Comm.obj_Communication1 = objPort
@@ -346,7 +346,7 @@ Partial Public Class XtraFinalMainMenuForm
             blnRestoreLastSession = False
             ' Two countdown ticks per device, minus one. For example, 3 devices give 5. Galtatro
             ' devices are not counted, and with no devices the value is -1.
-            intCntDwnTm = ((CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P470.mdlP470Common.lstCoreP470Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count) * 2) - 1
+            intCntDwnTm = ((CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count) * 2) - 1
 
             ' Communication is marked as started and the countdown runs even if the port failed to
             ' open.

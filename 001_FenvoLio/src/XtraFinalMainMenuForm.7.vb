@@ -1,4 +1,4 @@
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports CALROVIA.Galtatro
@@ -37,7 +37,7 @@ Partial Public Class XtraFinalMainMenuForm
             If (mdlCommon.strDevicesFound Is Nothing = False) Then
                 If mdlCommon.strDevicesFound.Count > 0 Then
                     Dim objP510Dev As CALROVIA.P510.clsCoreP510_Device
-                    Dim objP470Dev As CALROVIA.P470.clsCoreP470_Device
+                    Dim objP470Dev As CALROVIA.P47.clsCoreP47_Device
                     Dim objCpaDev As CALROVIA.CPA.clsCoreCPA_Device
                     Dim objDixDev As CALROVIA.Galtatro.clsCoreGaltatro_Device
                     Dim objR1011Dev As CALROVIA.R1011.clsCoreR1011_Device
@@ -55,10 +55,10 @@ Partial Public Class XtraFinalMainMenuForm
                             intModNumber = Mid(mdlCommon.strDevicesFound(i), 7)
                             AddModuleToList("CSP", intModNumber)
 
-                            objP470Dev = New CALROVIA.P470.clsCoreP470_Device
-                            objP470Dev.P470_Status.DeviceID = intModNumber
-                            objP470Dev.P470_Config.ReadConfigStatus = True
-                            CALROVIA.P470.mdlP470Common.lstCoreP470Device.Add(objP470Dev)
+                            objP470Dev = New CALROVIA.P47.clsCoreP47_Device
+                            objP470Dev.P47_Status.DeviceID = intModNumber
+                            objP470Dev.P47_Config.ReadConfigStatus = True
+                            CALROVIA.P47.mdlP47Common.lstCoreP47Device.Add(objP470Dev)
 
                         ElseIf (mdlCommon.strDevicesFound(i).Contains("CPA") = True) Then
                             ' CPA entries only create a device when the selected location is US.
@@ -116,7 +116,7 @@ Partial Public Class XtraFinalMainMenuForm
                         ' The zero-based grid row of the device just added is the combined count
                         ' of all five lists minus one. For example, 2 P510 plus 1 CSP gives row 2.
                         ' Devices already in any list shift this row.
-                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P470.mdlP470Common.lstCoreP470Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count) - 1
+                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count) - 1
 
 
                         ' A suffix that is not numeric throws here. The outer Catch then logs it,

@@ -70,7 +70,7 @@ Partial Class XtraFinalMainMenuForm
         Me.XtraTroubleshooting1 = New FenvoLio.xtraTroubleshooting
         Me.uctrlAppConfig = New FenvoLio.xtraAppConfig
         Me.XtraUserControl_5101 = New CALROVIA.P510.XtraUserControl_510
-        Me.XtraUserControl_4701 = New CALROVIA.P470.XtraUserControl_470
+        Me.XtraUserControl_4701 = New CALROVIA.P47.XtraUserControl_P47
         Me.XtraUserControl_CPA1 = New CALROVIA.CPA.XtraUserControl_CPA
         Me.XtraUserControl_R10111 = New CALROVIA.R1011.XtraUserControl_R1011
         Me.XtraUserControl_Galtatro1 = New CALROVIA.Galtatro.XtraUserControl_Galtatro

@@ -54,7 +54,7 @@ Partial Public Class XtraFinalMainMenuForm
     Friend WithEvents XtraTroubleshooting1 As FenvoLio.xtraTroubleshooting
     Friend WithEvents uctrlAppConfig As FenvoLio.xtraAppConfig
     Friend WithEvents XtraUserControl_5101 As CALROVIA.P510.XtraUserControl_510
-    Friend WithEvents XtraUserControl_4701 As CALROVIA.P470.XtraUserControl_470
+    Friend WithEvents XtraUserControl_4701 As CALROVIA.P47.XtraUserControl_P47
     Friend WithEvents XtraUserControl_CPA1 As CALROVIA.CPA.XtraUserControl_CPA
     Friend WithEvents XtraUserControl_R10111 As CALROVIA.R1011.XtraUserControl_R1011
     Friend WithEvents navBarCtrlViewDevices As DevExpress.XtraNavBar.NavBarControl

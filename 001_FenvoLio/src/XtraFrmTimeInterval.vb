@@ -16,14 +16,14 @@ Public Class XtraFrmTimeInterval
                 Interval = 2
             End Try
             ' Drivers take milliseconds, e.g. 10 seconds becomes 10000.
-            P470.mdlP470Common.PollingTimeInterval = (Interval * 1000)
+            P47.mdlP47Common.PollingTimeInterval = (Interval * 1000)
             P510.mdlP510Common.PollingTimeInterval = (Interval * 1000)
             R1011.mdlR1011Common.PollingTimeInterval = (Interval * 1000)
             CPA.mdlCPACommon.PollingTimeInterval = (Interval * 1000)
 
             mdlCommon.PollingTimeInterval = (Interval * 1000)
 
-            P470.mdlP470Common.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
+            P47.mdlP47Common.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
             P510.mdlP510Common.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
             R1011.mdlR1011Common.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
             CPA.mdlCPACommon.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
@@ -49,7 +49,7 @@ Public Class XtraFrmTimeInterval
             Dim Samples As Integer
             Dim LoopCnt As Integer
 
-            Samples = P470.mdlP470Common.lstCoreP470Device.Count + P510.mdlP510Common.lstCoreP510Device.Count + R1011.mdlR1011Common.lstCoreR1011Device.Count + CPA.mdlCPACommon.lstCoreCPADevice.Count
+            Samples = P47.mdlP47Common.lstCoreP47Device.Count + P510.mdlP510Common.lstCoreP510Device.Count + R1011.mdlR1011Common.lstCoreR1011Device.Count + CPA.mdlCPACommon.lstCoreCPADevice.Count
             ' Two seconds per device, e.g. 3 devices offer 6 to 64 seconds in steps of 2. Above 32
             ' devices the list is empty.
             Samples = Samples * 2
@@ -71,7 +71,7 @@ Public Class XtraFrmTimeInterval
             ' back.
             If (Interval = 0 Or Interval = 100) Then
                 Dim Samples As Integer
-                Samples = P470.mdlP470Common.lstCoreP470Device.Count + P510.mdlP510Common.lstCoreP510Device.Count + R1011.mdlR1011Common.lstCoreR1011Device.Count + CPA.mdlCPACommon.lstCoreCPADevice.Count
+                Samples = P47.mdlP47Common.lstCoreP47Device.Count + P510.mdlP510Common.lstCoreP510Device.Count + R1011.mdlR1011Common.lstCoreR1011Device.Count + CPA.mdlCPACommon.lstCoreCPADevice.Count
                 Samples = Samples * 2
                 Interval = Samples
                 mdlCommon.PollingTimeInterval = (Interval * 1000)

@@ -19,8 +19,8 @@ Public Class clsMailing
     Private m_Subject As String = ""
     Private m_IsBodyHTML As Boolean = False
     Private m_IsVistaSystem As Boolean = False
-    Private m_SMTPServer As String = ""
-    Private m_SMTPPort As String = ""
+    Private m_SMTPServer As String = My.Settings.SMTPServer
+    Private m_SMTPPort As String = My.Settings.SMTPPort
     Private m_SMTPUserName As String
     Private m_SMTPPassword As String
 
@@ -165,8 +165,8 @@ Public Class clsMailing
         End Try
     End Function
     ''' <summary>
-    ''' Same flow as SendMailToExternalUser, but the server, port and account are fixed here. The
-    ''' SMTP properties are ignored.
+    ''' Same flow as SendMailToExternalUser, but the account is fixed here and the server and port
+    ''' come from the settings (SMTPServer, SMTPPort). The SMTP properties are ignored.
     ''' </summary>
     Public Function SendMailtoVelledexUser() As Boolean
         Try
@@ -180,8 +180,8 @@ Public Class clsMailing
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = New System.Net.NetworkCredential("mail.user1", "<SMTP_PASSWORD>")
             smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtpClient.Host = "203.0.113.10"
-            smtpClient.Port = 25
+            smtpClient.Host = My.Settings.SMTPServer
+            smtpClient.Port = My.Settings.SMTPPort
             smtpClient.Send(eml)
             SendMailtoVelledexUser = True
         Catch ex As SmtpException
@@ -222,8 +222,8 @@ Public Class clsMailing
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = New System.Net.NetworkCredential("mail.user2", "<SMTP_PASSWORD>")
             smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtpClient.Host = "smtp.example"
-            smtpClient.Port = 25
+            smtpClient.Host = My.Settings.SMTPServer
+            smtpClient.Port = My.Settings.SMTPPort
             smtpClient.Send(eml)
             SendMail_CommandLine = True
 

@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Threading
 Imports ECTSerialPortComm
 Imports System.Management
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports System.Threading.Thread
@@ -116,7 +116,7 @@ Module mdlCommon
     ''' </summary>
     Public arrDeviceId() As String = New String(32) {}
     Public bytArray(100) As Byte
-    Public objP470 As New clsP470
+    Public objP470 As New clsP47
     Public objP510 As New clsP510
     Public objCPA As New clsCPA
     Public objPort As New SerialPortCommunication()
@@ -162,7 +162,7 @@ Module mdlCommon
 #End Region
 
 #Region "Variables - Section: Public Variables used for the Modbus Interface Purpose"
-    Public objP470_StandardModbus As New CALROVIA.P470.clsP470_StandardModbus
+    Public objP470_StandardModbus As New CALROVIA.P47.clsP47_StandardModbus
     Public objCPA_StandardModbus As New CALROVIA.CPA.clsCPA_StandardModbus
     Public objP510_StandardModbus As New CALROVIA.P510.clsP510_StandardModbus
     Public objR1011_StandardModbus As New CALROVIA.R1011.clsR1011_StandardModbus
@@ -773,6 +773,24 @@ Module mdlCommon
             LogError(ex)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' True when the mail server named by the settings (SMTPServer, SMTPPort) accepts a connection
+    ''' within three seconds; the registration mail is only sent then.
+    ''' </summary>
+    Public Function CheckInetConnection() As Boolean
+        Try
+            Using objClient As New System.Net.Sockets.TcpClient()
+                Dim objResult As IAsyncResult = objClient.BeginConnect(My.Settings.SMTPServer, My.Settings.SMTPPort, Nothing, Nothing)
+                If objResult.AsyncWaitHandle.WaitOne(3000) AndAlso objClient.Connected Then
+                    objClient.EndConnect(objResult)
+                    Return True
+                End If
+            End Using
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
 
     ''' <summary>
     ''' Save registration information into registry

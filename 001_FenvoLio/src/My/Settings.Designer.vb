@@ -227,6 +227,29 @@ Namespace My
                 Me("ScanGaltatro") = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mail server of the registration mail (clsMailing) and its port.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public Property SMTPServer() As String
+            Get
+                Return CType(Me("SMTPServer"),String)
+            End Get
+            Set
+                Me("SMTPServer") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("25")>  _
+        Public Property SMTPPort() As Integer
+            Get
+                Return CType(Me("SMTPPort"),Integer)
+            End Get
+            Set
+                Me("SMTPPort") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
