@@ -91,7 +91,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Sub
 
 
-    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
 
             ' When the form is closing, return before restarting the timer or touching the device
@@ -119,7 +119,7 @@ Partial Public Class XtraFinalMainMenuForm
 
     'Draw the hot or pressed address links
     'with uniform colour
-    Private Sub navBarCtrlViewDevices_CustomDrawLink(sender As Object, e As DevExpress.XtraNavBar.ViewInfo.CustomDrawNavBarElementEventArgs)
+    Private Sub navBarCtrlViewDevices_CustomDrawLink(sender As Object, e As DevExpress.XtraNavBar.ViewInfo.CustomDrawNavBarElementEventArgs) Handles navBarCtrlViewDevices.CustomDrawLink
         Try
             ' Only links whose caption contains "Address" are custom drawn. All other links keep
             ' the default look.

@@ -22,7 +22,7 @@ Partial Public Class XtraFinalMainMenuForm
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub navBarCtrlViewDevices_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub navBarCtrlViewDevices_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navBarCtrlViewDevices.LinkClicked
         Dim i As Integer
         Dim P470 As Integer
         Dim P510 As Integer
@@ -341,7 +341,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetInterval.Click, navbarSetInterval.LinkClicked
 
 
         Try
@@ -357,7 +357,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click, navbarAbout.LinkClicked
 
         Try
             Dim frmabt As New frmNewABout()
@@ -368,7 +368,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub tmrCountDown_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrCountDown_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrCountDown.Tick
 
         ' The countdown is converted and shown on every tick, whether or not a poll can start.
         ConvertToHrsMinSec()
@@ -427,7 +427,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Sub
 
 
-    Private Sub tmrShowTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrShowTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrShowTime.Tick
         ' The time of day is turned into a Date through its string form. "h:mm:ss" is a 12-hour
         ' format with no AM/PM marker, so 14:05:09 shows as 2:05:09.
         Dim sttime As Date = CDate(Date.Now.TimeOfDay.ToString)

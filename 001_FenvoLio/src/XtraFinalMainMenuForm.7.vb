@@ -199,7 +199,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Function
 
 
-    Private Sub navbarUnits_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub navbarUnits_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navbarUnits.LinkClicked
 
         Dim frm As New XtraFrmUnits
         ' Places the dialog 400 pixels below and 600 pixels right of the main form's corner.
@@ -212,7 +212,7 @@ Partial Public Class XtraFinalMainMenuForm
 
 
 
-    Private Sub NavBarItemUpdates_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub NavBarItemUpdates_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItemUpdates.LinkClicked
 
     End Sub
 End Class

@@ -15,18 +15,25 @@ Partial Public Class XtraFinalMainMenuForm
 #Region "Load / Closing / Keys"
 
     ''' <summary>
-    ''' Stamps the start time the runtime caption reads, fills the Galtatro alarm map and joins the
-    ''' initial screen's bulletin buttons.
+    ''' Stamps the start time the runtime caption reads, fills the Galtatro alarm map, empties the
+    ''' device groups and joins the initial screen's bulletin buttons.
     ''' </summary>
     Private Sub XtraFinalMainMenuForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             strApplicationStartTime = Format(Now(), "HH:mm:ss")
             strApplicationStartDtTime = Format(Now(), "dd-MMM-yyyy HH:mm")
             InitialiseTbALmId()
+            ' The device groups list only the devices found: the designer's sample links go.
+            For Each grp As DevExpress.XtraNavBar.NavBarGroup In New DevExpress.XtraNavBar.NavBarGroup() {navBarGrpCSP, navBarGrpPrj510, navBarGrpCPA, navBarGrpP47, navBarGrpR1011, navBarGrpGaltatro, navBarGrpMCU}
+                grp.ItemLinks.Clear()
+            Next
             AddHandler XtraInitialScreen1.btnCSPAEB.Click, AddressOf btnCSPAEB_Click
             AddHandler XtraInitialScreen1.btnP510AEB.Click, AddressOf btnP510AEB_Click
             MakeScreenVisible(XtraInitialScreen1)
             ShowTroubleShootingInNavBar()
+            ' Registration: the form checks for a second instance, then asks for the user's details
+            ' once, or shows the About box when a registration outcome is stored.
+            frmUserInformation.Show()
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
         End Try
@@ -92,7 +99,8 @@ Partial Public Class XtraFinalMainMenuForm
 
     ''' <summary>
     ''' Ctrl+Shift+T authenticates the user for troubleshooting: the Troubleshooting link and the
-    ''' frame copies to it follow blnIsAuthenticated (pressed again, it hides them).
+    ''' frame copies to it follow blnIsAuthenticated (pressed again, it hides them). Ctrl+Shift+A asks
+    ''' for the Galtatro administrator login that shows the Galtatro screen's Admin List.
     ''' </summary>
     Private Sub XtraFinalMainMenuForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
@@ -100,6 +108,11 @@ Partial Public Class XtraFinalMainMenuForm
                 blnIsAuthenticated = Not blnIsAuthenticated
                 blnIsPwdValidated = blnIsAuthenticated
                 ShowTroubleShootingInNavBar()
+                e.Handled = True
+            ElseIf e.Control And e.Shift And e.KeyCode = Keys.A Then
+                Dim frmPassword As New XtrafrmGaltatroPassword
+                frmPassword.ScreenName = "Admin"
+                frmPassword.ShowDialog()
                 e.Handled = True
             End If
         Catch ex As Exception
@@ -116,7 +129,7 @@ Partial Public Class XtraFinalMainMenuForm
     ''' module type chosen in XtraFrmSelectModulesToScan, and lists what answers
     ''' (UpdateScannedResultsinUI), which starts polling.
     ''' </summary>
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimple.Click, navbarAutoScan.LinkClicked
         Dim frmScan As New XtraFrmScanning
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -191,26 +204,6 @@ Partial Public Class XtraFinalMainMenuForm
         mdlR1011Common.objR1011Comm.obj_Communication1 = objPort
         mdlGaltatroCommon.PortCommunication = objPort
         objGaltatro_StandardModbus.obj_Communication = objPort
-    End Sub
-
-#End Region
-
-#Region "Joined handlers"
-
-    Private Sub btnSimple_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimple.Click
-        SimpleButton1_Click(sender, e)
-    End Sub
-
-    Private Sub navbarAutoScan_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navbarAutoScan.LinkClicked
-        SimpleButton1_Click(sender, e)
-    End Sub
-
-    Private Sub navbarSetInterval_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navbarSetInterval.LinkClicked
-        SimpleButton2_Click(sender, e)
-    End Sub
-
-    Private Sub navbarAbout_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navbarAbout.LinkClicked
-        SimpleButton3_Click(sender, e)
     End Sub
 
 #End Region

@@ -11,6 +11,7 @@ Public Class XtraFrmLocation
                 selectedLocation = LocationInfo.EU
         End Select
 
+        My.Settings.app_Location = GUI_Location
         My.Settings.Save()
         Me.Close()
     End Sub

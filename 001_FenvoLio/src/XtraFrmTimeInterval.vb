@@ -34,7 +34,7 @@ Public Class XtraFrmTimeInterval
         End Try
     End Sub
 
-    Private Sub event_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub event_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cmbLogInterval.KeyDown, btnSetValue.KeyDown
         Try
             If (e.KeyCode = Keys.Escape) Then
                 Me.Close()

@@ -43,9 +43,10 @@ Public Class frmUserInformation
             End Try
 
             ' Any stored outcome, even a cancel or an offline save, skips registration on later
-            ' starts.
+            ' starts: the form closes (hiding it in Load does not keep it hidden) and the About box
+            ' shows.
             If blnMailSend = IsMailSend.SENT Or blnMailSend = IsMailSend.CANCEL Or blnMailSend = IsMailSend.NOT_SENT Then
-                Me.Hide()
+                Me.Close()
                 frmNewABout.Show()
             Else
                 Dim oValidateDataTextBox As New TextBoxValidator
@@ -179,6 +180,7 @@ Public Class frmUserInformation
         ' The value is stored as integer text, the form that Load reads back with CInt.
         Call SaveSetting("P55", "RegInfo", "MailSend", CStr(CInt(blnMailSend)))
         frmNewABout.Show()
+        Me.Close()
     End Sub
 
     Private Function IsValidEmail(ByVal UncheckedEmailAddr As String) As Boolean

@@ -894,6 +894,7 @@ Module mdlCommon
         If My.Settings.app_Location.ToString() = "" Then
         Else
             GUI_Location = My.Settings.app_Location
+            selectedLocation = If(GUI_Location = "EU", LocationInfo.EU, LocationInfo.US)
         End If
         GUI_CommunicationProtocol = My.Settings.app_CommunicationProtocol
         If My.Settings.app_COMPort.ToString Is Nothing Then

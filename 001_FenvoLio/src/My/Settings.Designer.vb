@@ -18,6 +18,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Reads every setting before saving: Mono's settings provider writes a setting that was
+        ''' never read as an empty value, which the next start reads back instead of its default.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each objProperty As Global.System.Configuration.SettingsProperty In Me.Properties
+                Dim objValue As Object = Me(objProperty.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property app_Location() As String
             Get
