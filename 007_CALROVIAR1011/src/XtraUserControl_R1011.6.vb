@@ -197,7 +197,8 @@ Partial Class XtraUserControl_R1011
 
             ' A missing or unreadable file throws, is logged, and leaves the previous image in
             ' place.
-            picAEB.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\R1011.png")
+            ' Path.Combine: the picture is read by native GDI+, which (under Mono) does not take "\".
+            picAEB.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Images", "R1011.png"))
 
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
