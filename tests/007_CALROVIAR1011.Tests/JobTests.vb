@@ -340,6 +340,11 @@ Public Class JobTests
             SetText(uc, "txtCurrentPath", strDir)
             Check(uc, "chkLoggingEnable").Checked = True
             Assert.True(lstCoreR1011Device(0).R1011_Status.DataLoggingEnabled)
+            ' Opening the "Data Logging" page shows the device's logging state on the page.
+            Check(uc, "chkLoggingEnable").Checked = False
+            lstCoreR1011Device(0).R1011_Status.DataLoggingEnabled = True
+            Ctl(Of DevExpress.XtraTab.XtraTabControl)(uc, "XtraTabControl").SelectedTabPage = Ctl(Of DevExpress.XtraTab.XtraTabPage)(uc, "XtratbDataLog")
+            Assert.True(Check(uc, "chkLoggingEnable").Checked)
             uc.UpdateUI_DataLogR1011(Address, 0)
             Assert.Equal(1, lstCoreR1011Device(0).R1011_DataLogParameters.LoggedDate.Count)
             Dim fp = Ctl(Of FarPoint.Win.Spread.FpSpread)(uc, "FpDataLogging")

@@ -65,10 +65,15 @@ Public Module R1011Kit
         Return uc
     End Function
 
+    ''' <summary>
+    ''' Closes the screen and the port, so that the other parts' tests in the same run have the line
+    ''' to themselves.
+    ''' </summary>
     Public Sub Close(ByVal uc As XtraUserControl_R1011)
         Dim frm As Form = uc.FindForm()
         uc.Dispose()
         If frm IsNot Nothing Then frm.Dispose()
+        If objR1011Comm.obj_Communication1.COMPORT.IsOpen Then objR1011Comm.obj_Communication1.COMPORT.Close()
     End Sub
 
     Private Sub PlaceDataFiles()
