@@ -68,9 +68,6 @@ Namespace DevExpress.XtraEditors
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
             Return MessageBox.Show(text, caption, buttons, icon)
         End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon)
-        End Function
     End Class
 
     Partial Public Class XtraForm
@@ -78,7 +75,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -87,7 +84,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -97,7 +94,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
             AutoScroll = True
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
     End Class
 
@@ -109,7 +106,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Sub New()
             MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me, False)
         End Sub
         Public Shadows Property BorderStyle As BorderStyles
             Get
@@ -135,14 +132,17 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             MyBase.BorderStyle = BorderStyles.NoBorder
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
-            AddHandler AppearanceCaption.Changed, Sub() Invalidate()
+            AddHandler AppearanceCaption.Changed, Sub()
+                                                      PerformLayout()
+                                                      Invalidate()
+                                                  End Sub
         End Sub
         Public Property CaptionLocation As Locations
             Get
                 Return _loc
             End Get
             Set(v As Locations)
-                _loc = v : Invalidate()
+                _loc = v : PerformLayout() : Invalidate()
             End Set
         End Property
         Private Function CaptionFont() As Font
@@ -151,6 +151,15 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e) : Invalidate()
         End Sub
+        ''' <summary>Docked controls inside keep clear of the caption band.</summary>
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Dim r = MyBase.DisplayRectangle
+                Dim h = If(ShowCaption, CaptionFont().Height + 6, 2)
+                If _loc = Locations.Left Then Return New Rectangle(r.X + h, r.Y + 2, Math.Max(0, r.Width - h - 2), Math.Max(0, r.Height - 4))
+                Return New Rectangle(r.X + 2, r.Y + h, Math.Max(0, r.Width - 4), Math.Max(0, r.Height - h - 2))
+            End Get
+        End Property
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Dim g = e.Graphics
@@ -158,8 +167,8 @@ Namespace DevExpress.XtraEditors
             Dim h = f.Height + 6
             Dim side = (_loc = Locations.Left)
             Dim band = If(side, New Rectangle(0, 0, h, Height), New Rectangle(0, 0, Width, h))
-            Dim back = If(AppearanceCaption.Options.UseBackColor, AppearanceCaption.BackColor, ControlPaint.Dark(BackColor, 0.05F))
-            Dim fore = If(AppearanceCaption.Options.UseForeColor, AppearanceCaption.ForeColor, ForeColor)
+            Dim back = If(AppearanceCaption.Options.UseBackColor, AppearanceCaption.BackColor, Color.FromArgb(214, 223, 236))
+            Dim fore = If(AppearanceCaption.Options.UseForeColor, AppearanceCaption.ForeColor, Color.Black)
             If ShowCaption Then
                 Using b As New SolidBrush(back)
                     g.FillRectangle(b, band)
@@ -169,9 +178,15 @@ Namespace DevExpress.XtraEditors
                     Case HorzAlignment.Center : sf.Alignment = StringAlignment.Center
                     Case HorzAlignment.Far : sf.Alignment = StringAlignment.Far
                 End Select
-                If side Then sf.FormatFlags = StringFormatFlags.DirectionVertical
                 Using b As New SolidBrush(fore)
-                    g.DrawString(Text, f, b, New RectangleF(band.X + 4, band.Y, band.Width - 8, band.Height), sf)
+                    If side Then
+                        g.TranslateTransform(0, Height)
+                        g.RotateTransform(-90)
+                        g.DrawString(Text, f, b, New RectangleF(4, 0, Height - 8, h), sf)
+                        g.ResetTransform()
+                    Else
+                        g.DrawString(Text, f, b, New RectangleF(band.X + 4, band.Y, band.Width - 8, band.Height), sf)
+                    End If
                 End Using
             End If
             Dim bc = If(Appearance.Options.UseBorderColor, Appearance.BorderColor, SystemColors.ControlDark)
@@ -185,7 +200,7 @@ Namespace DevExpress.XtraEditors
         Inherits Label
         Private _mode As LabelAutoSizeMode
         Private _border As BorderStyles = BorderStyles.Default
-        Private _tip As String, _ctl As ToolTipController
+        Private _ctl As ToolTipController
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property AllowHtmlString As Boolean
@@ -226,28 +241,23 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Property ToolTip As String
-            Get
-                Return _tip
-            End Get
-            Set(v As String)
-                _tip = v
-                If Not String.IsNullOrEmpty(v) Then ToolTipController.Bind(Me, Function() _tip, Function() ToolTipTitle)
-            End Set
-        End Property
         Public Property ToolTipController As ToolTipController
             Get
                 Return If(_ctl, ToolTipController.DefaultController)
             End Get
             Set(v As ToolTipController)
                 _ctl = v
-                If v IsNot Nothing Then v.Bind(Me, Function() _tip, Function() ToolTipTitle)
             End Set
         End Property
+        Protected Overrides Sub OnMouseEnter(e As EventArgs)
+            MyBase.OnMouseEnter(e)
+            If _ctl IsNot Nothing OrElse Not String.IsNullOrEmpty(ToolTip) Then ToolTipController.ShowFor(Me, Function() ToolTip, Function() ToolTipTitle)
+        End Sub
     End Class
 
     Partial Public Class SimpleButton
         Inherits Button
-        Private _tip As String, _ctl As ToolTipController
+        Private _ctl As ToolTipController
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ToolTipTitle As String
@@ -261,23 +271,18 @@ Namespace DevExpress.XtraEditors
             If Appearance.Options.UseTextOptions Then TextAlign = Appearance.TextOptions.ToContentAlignment(ContentAlignment.MiddleCenter)
         End Sub
         Public Property ToolTip As String
-            Get
-                Return _tip
-            End Get
-            Set(v As String)
-                _tip = v
-                If Not String.IsNullOrEmpty(v) Then ToolTipController.Bind(Me, Function() _tip, Function() ToolTipTitle)
-            End Set
-        End Property
         Public Property ToolTipController As ToolTipController
             Get
                 Return If(_ctl, ToolTipController.DefaultController)
             End Get
             Set(v As ToolTipController)
                 _ctl = v
-                If v IsNot Nothing Then v.Bind(Me, Function() _tip, Function() ToolTipTitle)
             End Set
         End Property
+        Protected Overrides Sub OnMouseEnter(e As EventArgs)
+            MyBase.OnMouseEnter(e)
+            If _ctl IsNot Nothing OrElse Not String.IsNullOrEmpty(ToolTip) Then ToolTipController.ShowFor(Me, Function() ToolTip, Function() ToolTipTitle)
+        End Sub
     End Class
 
     ''' <summary>A text box whose Properties (ReadOnly, MaxLength, appearance) take effect on it.</summary>
@@ -303,6 +308,7 @@ Namespace DevExpress.XtraEditors
         End Property
         Protected Overridable Sub ApplyProperties(sender As Object, e As EventArgs)
             Dim p = _props
+            If MyBase.ReadOnly <> p.ReadOnly Then ResetBackColor()
             MyBase.ReadOnly = p.ReadOnly
             MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
             PasswordChar = p.PasswordChar
@@ -357,7 +363,6 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A numeric up-down box; MinValue and MaxValue both 0 mean no limits.</summary>
     Partial Public Class SpinEdit
         Inherits NumericUpDown
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemSpinEdit()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
@@ -396,20 +401,13 @@ Namespace DevExpress.XtraEditors
                 Value = If(v Is Nothing OrElse TypeOf v Is DBNull, 0D, CDec(v))
             End Set
         End Property
-        Protected Overrides Sub OnValueChanged(e As EventArgs)
-            MyBase.OnValueChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
     End Class
 
     ''' <summary>A combo box; Properties.Items are its items, DisableTextEditor makes it a drop-down list.</summary>
     Partial Public Class ComboBoxEdit
         Inherits ComboBox
-        Public Event EditValueChanged As EventHandler
-        Public Event InvalidValue As EventHandler(Of InvalidValueExceptionEventArgs)
         Private ReadOnly _props As RepositoryItemComboBox
         Private _pending As Object
-        Private _old As Object
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
             _props = New RepositoryItemComboBox(Me)
@@ -444,26 +442,12 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             If SelectedIndex >= 0 Then _pending = Nothing
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            If SelectedIndex < 0 Then RaiseEvent EditValueChanged(Me, e)
-        End Sub
-        Protected Overrides Sub OnEnter(e As EventArgs)
-            _old = Text
-            MyBase.OnEnter(e)
-        End Sub
-        Protected Overrides Sub OnValidating(e As CancelEventArgs)
-            MyBase.OnValidating(e)
-            AfterValidating(Me, e, _old, Sub(a) RaiseEvent InvalidValue(Me, a), Sub(o) Text = CStr(o))
         End Sub
     End Class
 
     ''' <summary>A read-only box showing the ticked items; a click opens a menu of items to tick.</summary>
     Partial Public Class CheckedComboBoxEdit
         Inherits TextBox
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemCheckedComboBoxEdit()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Sub New()
@@ -492,10 +476,6 @@ Namespace DevExpress.XtraEditors
                 ShowChecked()
             End Set
         End Property
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-        End Sub
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             If _props.ReadOnly Then Return
@@ -545,7 +525,6 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
         Implements ISupportInitialize
         Public Event SelectedIndexChanged As EventHandler
-        Public Event EditValueChanged As EventHandler
         Private ReadOnly _props As New RepositoryItemRadioGroup()
         Private ReadOnly _buttons As New List(Of RadioButton)
         Private _index As Integer = -1
@@ -608,17 +587,17 @@ Namespace DevExpress.XtraEditors
         End Property
         Protected Overridable Sub OnSelectedIndexChanged(e As EventArgs)
             RaiseEvent SelectedIndexChanged(Me, e)
-            RaiseEvent EditValueChanged(Me, e)
         End Sub
         Public Property EditValue As Object
             Get
                 Return If(_index >= 0, _props.Items(_index).Value, Nothing)
             End Get
             Set(v As Object)
-                SelectedIndex = -1
+                Dim found = -1
                 For i = 0 To _props.Items.Count - 1
-                    If Object.Equals(_props.Items(i).Value, v) Then SelectedIndex = i : Exit For
+                    If v IsNot Nothing AndAlso Object.Equals(_props.Items(i).Value, v) Then found = i : Exit For
                 Next
+                SelectedIndex = found
             End Set
         End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -9,7 +9,6 @@ Namespace FarPoint.Excel
     <Flags>
     Public Enum ExcelOpenFlags
         NoFlagsSet = 0
-        TruncateEmptyRowsAndColumns = 1
     End Enum
 
     <Flags>
@@ -154,6 +153,8 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly Grid As New DataGridView()
         Private _activeSheetIndex As Integer
         Private _syncPending As Boolean
+        ' Every cell under a span (its first cell included) to that first cell, as Cells.Key values.
+        Private ReadOnly _spanOf As New Dictionary(Of Long, Long)
 
         Public ReadOnly Property Sheets As SheetViewCollection
         Public ReadOnly Property HorizontalScrollBar As New SpreadScrollBar
@@ -187,6 +188,7 @@ Namespace FarPoint.Win.Spread
             AddHandler Grid.CellValueNeeded, AddressOf Grid_CellValueNeeded
             AddHandler Grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler Grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler Grid.CellPainting, AddressOf Grid_CellPainting
             AddHandler Grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler Grid.CellMouseClick, AddressOf Grid_CellMouseClick
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
@@ -229,7 +231,7 @@ Namespace FarPoint.Win.Spread
             Grid.ClearSelection()
         End Sub
 
-        ''' <summary>Looks for searchString in the cells of a sheet range, row by row; the found cell goes to rowFound/columnFound (-1 when none).</summary>
+        ''' <summary>Looks for searchString in the cells' text or tags of a sheet range, row by row (cells keep no notes); the found cell goes to rowFound/columnFound (-1 when none).</summary>
         Public Function Search(sheetIndex As Integer, searchString As String, matchCase As Boolean, matchWord As Boolean, useWildCards As Boolean, searchNotes As Boolean, searchCellText As Boolean, searchTags As Boolean, rowStart As Integer, columnStart As Integer, rowEnd As Integer, columnEnd As Integer, ByRef rowFound As Integer, ByRef columnFound As Integer) As SearchFoundFlags
             Dim sheet = Sheets(sheetIndex)
             Dim cmp = If(matchCase, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
@@ -245,7 +247,6 @@ Namespace FarPoint.Win.Spread
                     If cell Is Nothing Then Continue For
                     Dim found = SearchFoundFlags.None
                     If searchCellText AndAlso hit(cell.Text) Then found = found Or SearchFoundFlags.CellText
-                    If searchNotes AndAlso hit(cell.Note) Then found = found Or SearchFoundFlags.CellNote
                     If searchTags AndAlso cell.Tag IsNot Nothing AndAlso hit(Convert.ToString(cell.Tag)) Then found = found Or SearchFoundFlags.CellTag
                     If found <> SearchFoundFlags.None Then
                         rowFound = r : columnFound = c
@@ -266,18 +267,22 @@ Namespace FarPoint.Win.Spread
                     Dim used = ws.RangeUsed()
                     Dim lastRow = If(used Is Nothing, 0, used.LastRow().RowNumber())
                     Dim lastCol = If(used Is Nothing, 0, used.LastColumn().ColumnNumber())
+                    For Each mr In ws.MergedRanges
+                        lastRow = Math.Max(lastRow, mr.RangeAddress.LastAddress.RowNumber)
+                        lastCol = Math.Max(lastCol, mr.RangeAddress.LastAddress.ColumnNumber)
+                    Next
                     sheet.RowCount = lastRow
                     sheet.ColumnCount = lastCol
                     For c = 1 To lastCol
                         sheet.Columns.Get(c - 1).Width = CSng(ws.Column(c).Width * 7)
                     Next
                     For Each xc In ws.CellsUsed()
-                        Dim cell = sheet.Cells.Get(xc.Address.RowNumber - 1, xc.Address.ColumnNumber - 1)
-                        If xc.IsMerged() AndAlso xc.MergedRange().FirstCell().Address.Equals(xc.Address) Then
-                            cell.RowSpan = xc.MergedRange().RowCount()
-                            cell.ColumnSpan = xc.MergedRange().ColumnCount()
-                        End If
-                        cell.Value = If(xc.IsEmpty(), Nothing, xc.Value)
+                        sheet.Cells.Get(xc.Address.RowNumber - 1, xc.Address.ColumnNumber - 1).Value = xc.Value
+                    Next
+                    For Each mr In ws.MergedRanges
+                        Dim cell = sheet.Cells.Get(mr.RangeAddress.FirstAddress.RowNumber - 1, mr.RangeAddress.FirstAddress.ColumnNumber - 1)
+                        cell.RowSpan = mr.RowCount()
+                        cell.ColumnSpan = mr.ColumnCount()
                     Next
                     Sheets.Add(sheet)
                 Next
@@ -298,7 +303,11 @@ Namespace FarPoint.Win.Spread
                     For Each kv In sheet.Cells.Store
                         Dim r = CInt(kv.Key >> 24) + 1, c = CInt(kv.Key And &HFFFFFF) + 1
                         Dim v = kv.Value.Value
-                        If v IsNot Nothing AndAlso Not TypeOf v Is DBNull Then ws.Cell(r, c).Value = v
+                        If TypeOf v Is String Then
+                            ws.Cell(r, c).SetValue(Of String)(CStr(v)) ' text stays text
+                        ElseIf v IsNot Nothing AndAlso Not TypeOf v Is DBNull Then
+                            ws.Cell(r, c).Value = v
+                        End If
                         If kv.Value.RowSpan > 1 OrElse kv.Value.ColumnSpan > 1 Then
                             ws.Range(r, c, r + kv.Value.RowSpan - 1, c + kv.Value.ColumnSpan - 1).Merge()
                         End If
@@ -322,17 +331,18 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub SyncGrid()
-            _syncPending = False
             Dim sheet = ActiveSheet
             If sheet Is Nothing Then
                 Grid.RowCount = 0 : Grid.ColumnCount = 0
+                _syncPending = False
                 Return
             End If
             If Grid.ColumnCount <> sheet.ColumnCount Then
                 If Grid.ColumnCount > sheet.ColumnCount Then Grid.RowCount = 0
                 Grid.ColumnCount = sheet.ColumnCount
             End If
-            If Grid.RowCount <> sheet.RowCount Then Grid.RowCount = sheet.RowCount
+            Dim rowCount = If(Grid.ColumnCount = 0, 0, sheet.RowCount)
+            If Grid.RowCount <> rowCount Then Grid.RowCount = rowCount
             Grid.ColumnHeadersVisible = sheet.ColumnHeader.Visible
             Grid.RowHeadersVisible = sheet.RowHeader.Visible
             Grid.ReadOnly = sheet.OperationMode = OperationMode.ReadOnly
@@ -341,14 +351,13 @@ Namespace FarPoint.Win.Spread
                               If(VerticalScrollBarPolicy = ScrollBarPolicy.Never, ScrollBars.None, ScrollBars.Vertical)
             If Font IsNot Nothing Then Grid.Font = Font
             For c = 0 To sheet.ColumnCount - 1
-                Dim col = sheet.Columns.Get(c), gc = Grid.Columns(c)
+                Dim col = sheet.Columns.Peek(c), gc = Grid.Columns(c)
                 gc.SortMode = DataGridViewColumnSortMode.NotSortable
                 gc.HeaderText = sheet.ColumnHeaderText(c)
                 gc.Width = Math.Max(2, CInt(col.Width))
                 gc.Visible = col.Visible
-                gc.Frozen = c < sheet.FrozenColumnCount
             Next
-            For r = 0 To sheet.RowCount - 1
+            For r = 0 To rowCount - 1
                 Dim row As Row = Nothing
                 Dim gr = Grid.Rows(r)
                 If sheet.Rows.Store.TryGetValue(r, row) Then
@@ -358,10 +367,18 @@ Namespace FarPoint.Win.Spread
                 If r < sheet.FrozenRowCount AndAlso Not gr.Frozen Then gr.Frozen = True
                 If sheet.RowHeader.Visible Then gr.HeaderCell.Value = sheet.RowHeaderText(r)
             Next
+            _spanOf.Clear()
             For Each kv In sheet.Cells.Store
                 Dim r = CInt(kv.Key >> 24), c = CInt(kv.Key And &HFFFFFF)
+                If kv.Value.ColumnSpan > 1 OrElse kv.Value.RowSpan > 1 Then
+                    For sr = r To r + kv.Value.RowSpan - 1
+                        For sc = c To c + kv.Value.ColumnSpan - 1
+                            _spanOf(Cells.Key(sr, sc)) = kv.Key
+                        Next
+                    Next
+                End If
                 If r >= Grid.RowCount OrElse c >= Grid.ColumnCount Then Continue For
-                Dim combo = TryCast(If(kv.Value.CellType, sheet.Columns.Get(c).CellType), CellType.ComboBoxCellType)
+                Dim combo = TryCast(If(kv.Value.CellType, sheet.Columns.Peek(c).CellType), CellType.ComboBoxCellType)
                 If combo IsNot Nothing AndAlso Not TypeOf Grid.Rows(r).Cells(c) Is DataGridViewComboBoxCell Then
                     Dim gc As New DataGridViewComboBoxCell With {.FlatStyle = FlatStyle.Flat}
                     gc.Items.AddRange(combo.Items)
@@ -370,6 +387,7 @@ Namespace FarPoint.Win.Spread
                 End If
             Next
             Grid.Invalidate()
+            _syncPending = False
         End Sub
 
         Private Function SheetCell(r As Integer, c As Integer) As Cell
@@ -391,14 +409,19 @@ Namespace FarPoint.Win.Spread
             Dim sheet = ActiveSheet
             If sheet Is Nothing Then Return
             Dim cell = sheet.Cells.Peek(e.RowIndex, e.ColumnIndex)
-            Dim locked = If(If(cell?.LockedSet, sheet.Rows.Get(e.RowIndex).LockedSet), If(sheet.Columns.Get(e.ColumnIndex).LockedSet, sheet.DefaultStyle.LockedSet))
+            Dim locked = If(If(cell?.LockedSet, sheet.Rows.Peek(e.RowIndex).LockedSet), If(sheet.Columns.Peek(e.ColumnIndex).LockedSet, sheet.DefaultStyle.LockedSet))
             If sheet.Protect AndAlso locked.GetValueOrDefault() Then e.Cancel = True
         End Sub
 
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
             Dim sheet = ActiveSheet
             If sheet Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-            Dim levels As StyleInfo() = {sheet.Cells.Peek(e.RowIndex, e.ColumnIndex), sheet.Rows.Get(e.RowIndex), sheet.Columns.Get(e.ColumnIndex), sheet.DefaultStyle}
+            ApplyStyle(sheet, e.RowIndex, e.ColumnIndex, e.CellStyle)
+        End Sub
+
+        ''' <summary>Puts the cell's colours, font and alignment (cell, else row, else column, else sheet default) into a grid style.</summary>
+        Private Sub ApplyStyle(sheet As SheetView, row As Integer, column As Integer, style As DataGridViewCellStyle)
+            Dim levels As StyleInfo() = {sheet.Cells.Peek(row, column), sheet.Rows.Peek(row), sheet.Columns.Peek(column), sheet.DefaultStyle}
             Dim back = Color.Empty, fore = Color.Empty, fnt As Font = Nothing
             Dim h = CellHorizontalAlignment.General, v = CellVerticalAlignment.General, wrap = False
             For Each s In levels
@@ -410,13 +433,54 @@ Namespace FarPoint.Win.Spread
                 If v = CellVerticalAlignment.General Then v = s.VerticalAlignment
                 If TypeOf s.CellType Is CellType.TextCellType Then wrap = wrap Or DirectCast(s.CellType, CellType.TextCellType).WordWrap
             Next
-            If Not back.IsEmpty Then e.CellStyle.BackColor = back
-            If Not fore.IsEmpty Then e.CellStyle.ForeColor = fore
-            If fnt IsNot Nothing Then e.CellStyle.Font = fnt
-            If wrap Then e.CellStyle.WrapMode = DataGridViewTriState.True
+            If Not back.IsEmpty Then style.BackColor = back
+            If Not fore.IsEmpty Then style.ForeColor = fore
+            If fnt IsNot Nothing Then style.Font = fnt
+            If wrap Then style.WrapMode = DataGridViewTriState.True
             Dim hi = If(h = CellHorizontalAlignment.Center, 1, If(h = CellHorizontalAlignment.Right, 2, 0))
             Dim vi = If(v = CellVerticalAlignment.Top, 0, If(v = CellVerticalAlignment.Bottom, 2, 1))
-            e.CellStyle.Alignment = CType(New Integer(,) {{1, 2, 4}, {16, 32, 64}, {256, 512, 1024}}(vi, hi), DataGridViewContentAlignment)
+            style.Alignment = CType(New Integer(,) {{1, 2, 4}, {16, 32, 64}, {256, 512, 1024}}(vi, hi), DataGridViewContentAlignment)
+            ' The active cell keeps its colours (the spread marks it with the focus frame only).
+            style.SelectionBackColor = style.BackColor
+            style.SelectionForeColor = style.ForeColor
+        End Sub
+
+        ''' <summary>Cells under a row or column span: each paints its part of the span's first cell (background, text, outer grid lines).</summary>
+        Private Sub Grid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+            Dim sheet = ActiveSheet
+            Dim anchor As Long
+            If sheet Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not _spanOf.TryGetValue(Cells.Key(e.RowIndex, e.ColumnIndex), anchor) Then Return
+            Dim ar = CInt(anchor >> 24), ac = CInt(anchor And &HFFFFFF)
+            Dim cell = sheet.Cells.Peek(ar, ac)
+            Dim area = e.CellBounds
+            For c = ac To ac + cell.ColumnSpan - 1
+                If c < Grid.ColumnCount AndAlso Grid.Columns(c).Visible Then
+                    If c < e.ColumnIndex Then area.X -= Grid.Columns(c).Width
+                    If c <> e.ColumnIndex Then area.Width += Grid.Columns(c).Width
+                End If
+            Next
+            For r = ar To ar + cell.RowSpan - 1
+                If r < Grid.RowCount AndAlso Grid.Rows(r).Visible Then
+                    If r < e.RowIndex Then area.Y -= Grid.Rows(r).Height
+                    If r <> e.RowIndex Then area.Height += Grid.Rows(r).Height
+                End If
+            Next
+            Dim style As New DataGridViewCellStyle(Grid.DefaultCellStyle)
+            ApplyStyle(sheet, ar, ac, style)
+            Dim g = e.Graphics, saved = g.Clip
+            g.SetClip(e.CellBounds)
+            Using b As New SolidBrush(style.BackColor), pen As New Pen(Grid.GridColor)
+                g.FillRectangle(b, e.CellBounds)
+                g.DrawLine(pen, area.Right - 1, area.Top, area.Right - 1, area.Bottom - 1)
+                g.DrawLine(pen, area.Left, area.Bottom - 1, area.Right - 1, area.Bottom - 1)
+            End Using
+            Dim a = CInt(style.Alignment)
+            Dim flags = If(style.WrapMode = DataGridViewTriState.True, TextFormatFlags.WordBreak, TextFormatFlags.EndEllipsis) Or
+                        If((a And &H444) <> 0, TextFormatFlags.Right, If((a And &H222) <> 0, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left)) Or
+                        If(a >= 256, TextFormatFlags.Bottom, If(a >= 16, TextFormatFlags.VerticalCenter, TextFormatFlags.Top))
+            TextRenderer.DrawText(g, cell.Text, If(style.Font, Grid.Font), Rectangle.Inflate(area, -2, -1), style.ForeColor, flags)
+            g.Clip = saved
+            e.Handled = True
         End Sub
 
         Private Sub Grid_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
