@@ -99,6 +99,7 @@ Partial Public Class XtraFinalMainMenuForm
             If blnCloseApp Then Return
             tmrCountDown.Start()
             Application.UseWaitCursor = False
+            ShowPollResults(e)
 
             ' All four panels are re-enabled together, so none stays locked after the refresh.
             XtraUserControl_4701.EnableDisableButton(True)

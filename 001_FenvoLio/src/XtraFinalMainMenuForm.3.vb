@@ -170,6 +170,21 @@ Partial Public Class XtraFinalMainMenuForm
                     mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("P47") Then
+                    MakeScreenVisible(XtraUserControl_4701)
+                    BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+
+                    For P470 = 0 To mdlP47Common.lstCoreP47Device.Count - 1
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(P470).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                            XtraUserControl_4701.Index = P470
+                            mdlP47Common.lstCoreP47Device.Item(P470).P47_Config.EditConfigurationInfo = False
+                        End If
+                    Next
+
+                    XtraUserControl_4701.StatusSelected(Password)
+                    SelectedDeviceType = Device_Type.CSP
+                    'Get the selected device tab index 
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.ToLower.Contains("r1011") Then
                     MakeScreenVisible(XtraUserControl_R10111)
@@ -208,8 +223,7 @@ Partial Public Class XtraFinalMainMenuForm
                     mdlGaltatroCommon.SelectedDeviceNo = CInt(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
                     For GALTATRO = 0 To mdlGaltatroCommon.lstCoreGaltatroDevice.Count - 1
                         If Integer.Parse(CStr(mdlGaltatroCommon.lstCoreGaltatroDevice.Item(GALTATRO).DeviceID)) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
-                            ' Each match sets the Index of the R1011 screen.
-                            XtraUserControl_R10111.Index = GALTATRO
+                            XtraUserControl_Galtatro1.Index = GALTATRO
                         End If
                     Next
                     SelectedDeviceType = Device_Type.Galtatro
@@ -217,6 +231,20 @@ Partial Public Class XtraFinalMainMenuForm
                     mdlGaltatroCommon.SelectedTabIndex = XtraUserControl_Galtatro1.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("MCU") Then
+                    MakeScreenVisible(XtraUserControl_MCU1)
+                    BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
+                    'Get the select device address
+                    CALROVIA.MCU.mdlMCUCommon.SelectedDeviceNo = CInt(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+
+                    For i = 0 To CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count - 1
+                        If Integer.Parse(CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Item(i).MCU_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                            CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Item(i).MCU_Config.EditConfigurationInfo = False
+                        End If
+                    Next
+
+                    SelectedDeviceType = Device_Type.MCU
+                    'Get the selected device tab index 
+                    CALROVIA.MCU.mdlMCUCommon.SelectedTabIndex = XtraUserControl_MCU1.XtraTabControl.SelectedTabPageIndex
 
                 End If
 
@@ -327,6 +355,7 @@ Partial Public Class XtraFinalMainMenuForm
             XtraUserControl_R10111.Visible = False
             XtraUserControl_CPA1.Visible = False
             XtraUserControl_Galtatro1.Visible = False
+            XtraUserControl_MCU1.Visible = False
             XtraTroubleshooting1.Visible = False
             XtraInitialScreen1.Visible = False
 
@@ -374,9 +403,9 @@ Partial Public Class XtraFinalMainMenuForm
         ConvertToHrsMinSec()
         showCntdwon()
 
-        ' No poll is started while a P510 or P470 module is being written. The countdown display
-        ' above still refreshes on these ticks because it runs before this check.
-        If (mdlP510Common.WritableModule > 0) Or (mdlP47Common.WritableModule > 0) Then
+        ' No poll is started while a module is being written from its screen. The countdown
+        ' display above still refreshes on these ticks because it runs before this check.
+        If (mdlP510Common.WritableModule > 0) Or (mdlP47Common.WritableModule > 0) Or (mdlCPACommon.WritableModule > 0) Or (mdlR1011Common.WritableModule > 0) Or (mdlGaltatroCommon.WritableModule > 0) Then
             Exit Sub
         End If
         ' A poll starts only once the countdown has gone below zero and no earlier poll is still

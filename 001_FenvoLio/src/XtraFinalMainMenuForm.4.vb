@@ -61,6 +61,9 @@ Partial Public Class XtraFinalMainMenuForm
                 Case Device_Type.GALTATRO
                     strPreText = "Galtatro"
 
+                Case Device_Type.MCU
+                    strPreText = "MCU"
+
             End Select
 
             Dim result As FarPoint.Win.Spread.SearchFoundFlags

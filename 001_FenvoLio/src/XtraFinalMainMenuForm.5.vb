@@ -126,6 +126,16 @@ Partial Public Class XtraFinalMainMenuForm
                     Case Device_Type.Galtatro
                         ' Galtatro ignores the selected tab index and always does a full refresh.
                         XtraUserControl_Galtatro1.UpdateUI_Galtatro()
+                    Case Device_Type.MCU
+                        ' Tabs in the MCU screen's order: status, configuration, device history.
+                        Select Case CALROVIA.MCU.mdlMCUCommon.SelectedTabIndex
+                            Case 0
+                                XtraUserControl_MCU1.UpdateUI_Status()
+                            Case 1
+                                XtraUserControl_MCU1.UpdateUI_Config()
+                            Case 2
+                                XtraUserControl_MCU1.UpdateUI_History()
+                        End Select
 
                 End Select
             End If
@@ -522,6 +532,7 @@ Partial Public Class XtraFinalMainMenuForm
                         .AppearancePressed.Font = New Drawing.Font("Arial", 9.0, Drawing.FontStyle.Regular)
                         .AppearancePressed.Options.UseFont = True
                         navBarGrpMCU.ItemLinks.Add(navMCUItem)
+                        navBarGrpMCU.Visible = True
                         navBarGrpMCU.Expanded = True
                     End With
                 End If

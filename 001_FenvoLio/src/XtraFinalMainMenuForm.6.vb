@@ -336,12 +336,13 @@ Partial Public Class XtraFinalMainMenuForm
                 Me.BarStaticItmSelected.Caption = herr
             End If
 
-            ' All four module types share this one port object. Galtatro devices get no port
-            ' assignment here.
+            ' All module types share this one port object.
             CALROVIA.P47.mdlP47Common.objP47Comm.obj_Communication1 = objPort
             CALROVIA.P510.mdlP510Common.objP510Comm.obj_Communication1 = objPort
             CALROVIA.CPA.mdlCPACommon.objCPAComm.obj_Communication1 = objPort
             CALROVIA.R1011.mdlR1011Common.objR1011Comm.obj_Communication1 = objPort
+            CALROVIA.Galtatro.mdlGaltatroCommon.PortCommunication = objPort
+            CALROVIA.MCU.mdlMCUCommon.objMCUComm.obj_Communication1 = objPort
 
             blnRestoreLastSession = False
             ' Two countdown ticks per device, minus one. For example, 3 devices give 5. Galtatro

@@ -41,6 +41,7 @@ Partial Public Class XtraFinalMainMenuForm
                     Dim objCpaDev As CALROVIA.CPA.clsCoreCPA_Device
                     Dim objDixDev As CALROVIA.Galtatro.clsCoreGaltatro_Device
                     Dim objR1011Dev As CALROVIA.R1011.clsCoreR1011_Device
+                    Dim objMCUDev As CALROVIA.MCU.clsCoreMCU_Device
 
                     Dim intModNumber As String
                     For i As Integer = 0 To mdlCommon.strDevicesFound.Count - 1
@@ -110,13 +111,23 @@ Partial Public Class XtraFinalMainMenuForm
                             objDixDev.ProductName = "Galtatro"
                             CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Add(objDixDev)
 
+                        ElseIf (mdlCommon.strDevicesFound(i).Contains("MCU") = True) Then
+                            intModNumber = Mid(mdlCommon.strDevicesFound(i), 7)
+                            AddModuleToList("MCU", intModNumber)
+
+                            objMCUDev = New CALROVIA.MCU.clsCoreMCU_Device
+                            objMCUDev.MCU_Status.DeviceID = intModNumber
+                            objMCUDev.MCU_Config.ReadConfigStatus = True
+                            objMCUDev.MCU_Status.ProductName = "MCU"
+                            CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Add(objMCUDev)
+
                         End If
                         ''For communicating with pc from unit
                         blnCommunicationStarted = True
                         ' The zero-based grid row of the device just added is the combined count
                         ' of all five lists minus one. For example, 2 P510 plus 1 CSP gives row 2.
                         ' Devices already in any list shift this row.
-                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count) - 1
+                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count + CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count) - 1
 
 
                         ' A suffix that is not numeric throws here. The outer Catch then logs it,

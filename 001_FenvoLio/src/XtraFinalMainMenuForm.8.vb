@@ -127,31 +127,53 @@ Partial Public Class XtraFinalMainMenuForm
     ''' <summary>
     ''' Auto scan: opens the port from the settings, asks every address from 1 to MaxDevice for each
     ''' module type chosen in XtraFrmSelectModulesToScan, and lists what answers
-    ''' (UpdateScannedResultsinUI), which starts polling.
+    ''' (UpdateScannedResultsinUI), which starts polling. A listed device that no longer answers is
+    ''' removed. An address that gives no reply at all is passed over after one request, so each
+    ''' empty address costs one reply time-out.
     ''' </summary>
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimple.Click, navbarAutoScan.LinkClicked
         Dim frmScan As New XtraFrmScanning
         Try
             Me.Cursor = Cursors.WaitCursor
             tmrCountDown.Stop()
+            ' A poll still running finishes before the port is opened again.
+            Do While BackgroundWorker1.IsBusy
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
             frmScan.Show()
             frmScan.Refresh()
             ConnectPortFromSettings()
             strDevicesFound.Clear()
             If blnSimulationMode Then
                 ' Demo mode: no line to ask; one CSP device is listed so its screen can be shown.
-                strDevicesFound.Add("CSP - 01")
+                strDevicesFound.Add("CSP - 1")
             Else
                 For intAddress As Integer = 1 To MaxDevice
                     frmScan.lblScanning.Text = "Scanning for devices... Address " & Format(intAddress, "00")
                     frmScan.Refresh()
-                    If CheckDeviceNoInList(intAddress) Then Continue For
+                    Application.DoEvents()
+                    If CheckDeviceNoInList(intAddress) Then
+                        If Not IsAddressAnswering(CByte(intAddress)) Then RemoveListedDevice(intAddress)
+                        Continue For
+                    End If
+                    If Not IsAddressAnswering(CByte(intAddress)) Then Continue For
+                    ' The entries are read back by UpdateScannedResultsinUI with Mid: the number
+                    ' starts at character 7 (9 for Galtatro).
                     If My.Settings.ScanCPA AndAlso objCPA_StandardModbus.Is_CPA_Detected(CByte(intAddress)) Then
-                        strDevicesFound.Add("CPA - " & Format(intAddress, "00"))
+                        strDevicesFound.Add("CPA - " & intAddress)
                     ElseIf My.Settings.ScanP510 AndAlso objP510_StandardModbus.Is_P510_Detected(CByte(intAddress)) Then
-                        strDevicesFound.Add("P510 - " & Format(intAddress, "00"))
+                        strDevicesFound.Add("P510 - " & intAddress)
                     ElseIf My.Settings.ScanGaltatro AndAlso objGaltatro_StandardModbus.IsGaltatroDetected(CByte(intAddress)) Then
-                        strDevicesFound.Add("Galtatro " & Format(intAddress, "00"))
+                        strDevicesFound.Add("Galtatro " & intAddress)
+                    ElseIf My.Settings.ScanP470 AndAlso IsP47Detected(CByte(intAddress)) Then
+                        strDevicesFound.Add("CSP - " & intAddress)
+                    ElseIf My.Settings.ScanR1011 AndAlso IsR1011Detected(CByte(intAddress)) Then
+                        strDevicesFound.Add("R1011 " & intAddress)
+                    ElseIf IsMCUDetected(CByte(intAddress)) Then
+                        ' The module selection has no MCU entry: a unit that answers its read is
+                        ' always listed.
+                        strDevicesFound.Add("MCU - " & intAddress)
                     End If
                 Next
             End If
@@ -163,6 +185,82 @@ Partial Public Class XtraFinalMainMenuForm
             frmScan.Close()
             Me.Cursor = Cursors.Default
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' True when anything answers at the address, a Modbus exception included (one read of input
+    ''' register 0).
+    ''' </summary>
+    Private Function IsAddressAnswering(ByVal bytAddress As Byte) As Boolean
+        objCPA_StandardModbus.CheckDeviceStatus(bytAddress)
+        Return objCPA_StandardModbus.OutData IsNot Nothing AndAlso objCPA_StandardModbus.OutData.Length > 0
+    End Function
+
+    ''' <summary>
+    ''' P47 has no detection of its own: its device information read, whose product name must be
+    ''' the P47's. The device object is only lent for the read.
+    ''' </summary>
+    Private Function IsP47Detected(ByVal bytAddress As Byte) As Boolean
+        Dim objDev As New clsCoreP47_Device
+        mdlP47Common.lstCoreP47Device.Add(objDev)
+        Try
+            Return objP470_StandardModbus.ReadDeviceInformation_StandardModbus_P47(bytAddress, CByte(mdlP47Common.lstCoreP47Device.Count - 1)) AndAlso
+                ("" & objDev.P47_Status.ProductName).ToUpper.Contains("P47")
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+            Return False
+        Finally
+            mdlP47Common.lstCoreP47Device.Remove(objDev)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' R1011 has no detection of its own: its whole read (status, identity, configuration) must
+    ''' succeed. The device object is only lent for the read.
+    ''' </summary>
+    Private Function IsR1011Detected(ByVal bytAddress As Byte) As Boolean
+        Dim objDev As New clsCoreR1011_Device
+        mdlR1011Common.lstCoreR1011Device.Add(objDev)
+        Try
+            Return objR1011_StandardModbus.ReadInputRegister_StandardModbusR1011(bytAddress, CByte(mdlR1011Common.lstCoreR1011Device.Count - 1))
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+            Return False
+        Finally
+            mdlR1011Common.lstCoreR1011Device.Remove(objDev)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' MCU has no detection of its own: its whole read (status, history, configuration) must
+    ''' succeed. The device object is only lent for the read.
+    ''' </summary>
+    Private Function IsMCUDetected(ByVal bytAddress As Byte) As Boolean
+        Dim objDev As New CALROVIA.MCU.clsCoreMCU_Device
+        CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Add(objDev)
+        Try
+            Return objMCU_StandardModbus.ReadInputRegister_StandardModbus_MCU(bytAddress, CByte(CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count - 1))
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+            Return False
+        Finally
+            CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Remove(objDev)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Takes a device that no longer answers off the grid (RemoveDevice), the navigation bar and
+    ''' its part's device list.
+    ''' </summary>
+    Private Sub RemoveListedDevice(ByVal intAddress As Integer)
+        RemoveDevice(Format(intAddress, "00"))
+        RemoveDeviceFromNavBar("Address - " & Format(intAddress, "00"))
+        mdlP47Common.lstCoreP47Device.RemoveAll(Function(d) Integer.Parse(d.P47_Status.DeviceID) = intAddress)
+        mdlP510Common.lstCoreP510Device.RemoveAll(Function(d) Integer.Parse(d.P510_Status.DeviceID) = intAddress)
+        mdlCPACommon.lstCoreCPADevice.RemoveAll(Function(d) Integer.Parse(d.CPA_Status.DeviceID) = intAddress)
+        mdlR1011Common.lstCoreR1011Device.RemoveAll(Function(d) Integer.Parse(d.R1011_Status.DeviceID) = intAddress)
+        mdlGaltatroCommon.lstCoreGaltatroDevice.RemoveAll(Function(d) Integer.Parse(d.DeviceID) = intAddress)
+        CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.RemoveAll(Function(d) Integer.Parse(d.MCU_Status.DeviceID) = intAddress)
     End Sub
 
     ''' <summary>
@@ -193,10 +291,12 @@ Partial Public Class XtraFinalMainMenuForm
         mdlP510Common.StandardModbus = StandardModbus
         mdlCPACommon.StandardModbus = StandardModbus
         mdlR1011Common.StandardModbus = StandardModbus
+        CALROVIA.MCU.mdlMCUCommon.StandardModbus = StandardModbus
         mdlP47Common.ECTModbus = ECTModbus
         mdlP510Common.ECTModbus = ECTModbus
         mdlCPACommon.ECTModbus = ECTModbus
         mdlR1011Common.ECTModbus = ECTModbus
+        CALROVIA.MCU.mdlMCUCommon.ECTModbus = ECTModbus
 
         mdlP47Common.objP47Comm.obj_Communication1 = objPort
         mdlP510Common.objP510Comm.obj_Communication1 = objPort
@@ -204,6 +304,117 @@ Partial Public Class XtraFinalMainMenuForm
         mdlR1011Common.objR1011Comm.obj_Communication1 = objPort
         mdlGaltatroCommon.PortCommunication = objPort
         objGaltatro_StandardModbus.obj_Communication = objPort
+        CALROVIA.MCU.mdlMCUCommon.objMCUComm.obj_Communication1 = objPort
+    End Sub
+
+#End Region
+
+#Region "Polling"
+
+    ''' <summary>
+    ''' One poll (started by tmrCountDown_Tick): every listed device is read through its part's read
+    ''' function for the protocol setting, its frames kept for the troubleshooting page. The
+    ''' addresses and whether each answered go to RunWorkerCompleted, which shows them. A part
+    ''' whose screen is writing to a module is not read.
+    ''' </summary>
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim lstResults As New List(Of KeyValuePair(Of Integer, Boolean))
+        Dim sbFrames As System.Text.StringBuilder
+        Dim strFrame As String
+        Dim bytAddress As Byte
+        Dim blnRead As Boolean
+        Dim i As Integer
+        e.Result = lstResults
+        Try
+            sbFrames = New System.Text.StringBuilder
+            For i = 0 To mdlP47Common.lstCoreP47Device.Count - 1
+                If mdlP47Common.WritableModule > 0 Then Exit For
+                bytAddress = CByte(mdlP47Common.lstCoreP47Device(i).P47_Status.DeviceID)
+                strFrame = ""
+                If StandardModbus Then
+                    blnRead = XtraUserControl_4701.ReadModbus_StandardModbus(objP470_StandardModbus, bytAddress, i, "P47", "", strFrame)
+                Else
+                    blnRead = XtraUserControl_4701.ReadModbus(objP470, bytAddress, i, "P47", "", strFrame)
+                End If
+                sbFrames.Append(strFrame)
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+            P470_Frames = sbFrames.ToString
+
+            sbFrames = New System.Text.StringBuilder
+            For i = 0 To mdlP510Common.lstCoreP510Device.Count - 1
+                If mdlP510Common.WritableModule > 0 Then Exit For
+                bytAddress = CByte(mdlP510Common.lstCoreP510Device(i).P510_Status.DeviceID)
+                strFrame = ""
+                If StandardModbus Then
+                    blnRead = XtraUserControl_5101.ReadModbus_StandardModbusCPA(objP510_StandardModbus, bytAddress, CByte(i), "P510", strFrame)
+                Else
+                    blnRead = XtraUserControl_5101.ReadModbus(objP510, bytAddress, i, "P510", strFrame)
+                End If
+                sbFrames.Append(strFrame)
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+            P510_Frames = sbFrames.ToString
+
+            sbFrames = New System.Text.StringBuilder
+            For i = 0 To mdlCPACommon.lstCoreCPADevice.Count - 1
+                If mdlCPACommon.WritableModule > 0 Then Exit For
+                bytAddress = CByte(mdlCPACommon.lstCoreCPADevice(i).CPA_Status.DeviceID)
+                strFrame = ""
+                If StandardModbus Then
+                    blnRead = XtraUserControl_CPA1.ReadModbus_StandardModbusCPA(objCPA_StandardModbus, bytAddress, CByte(i), "CPA", strFrame)
+                Else
+                    blnRead = XtraUserControl_CPA1.ReadModbus(objCPA, bytAddress, i, "CPA", strFrame)
+                End If
+                sbFrames.Append(strFrame)
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+            CPA_Frames = sbFrames.ToString
+
+            sbFrames = New System.Text.StringBuilder
+            For i = 0 To mdlR1011Common.lstCoreR1011Device.Count - 1
+                If mdlR1011Common.WritableModule > 0 Then Exit For
+                bytAddress = CByte(mdlR1011Common.lstCoreR1011Device(i).R1011_Status.DeviceID)
+                strFrame = ""
+                If StandardModbus Then
+                    blnRead = XtraUserControl_R10111.ReadModbus_StandardModbus(objR1011_StandardModbus, bytAddress, i, "R1011", strFrame)
+                Else
+                    blnRead = XtraUserControl_R10111.ReadModbus(objR1011, bytAddress, i, "R1011", strFrame)
+                End If
+                sbFrames.Append(strFrame)
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+            R1011_Frames = sbFrames.ToString
+
+            ' Galtatro and MCU have one read each (standard Modbus).
+            For i = 0 To mdlGaltatroCommon.lstCoreGaltatroDevice.Count - 1
+                If mdlGaltatroCommon.WritableModule > 0 Then Exit For
+                bytAddress = CByte(mdlGaltatroCommon.lstCoreGaltatroDevice(i).DeviceID)
+                blnRead = XtraUserControl_Galtatro1.ReadModbus_StandardModbus(bytAddress, CByte(i), "Galtatro", Galtatro_Frames)
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+
+            For i = 0 To CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count - 1
+                bytAddress = CByte(CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice(i).MCU_Status.DeviceID)
+                blnRead = XtraUserControl_MCU1.ReadModbus_StandardModbus(objMCU_StandardModbus, bytAddress, i, "MCU")
+                lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
+            Next
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' After a poll: each polled address shows whether it answered in the grid and the navigation
+    ''' bar (ShowCommunicationStatus), and the selected screen shows the new values (UpdateUI).
+    ''' </summary>
+    Private Sub ShowPollResults(ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If e.Error Is Nothing AndAlso TypeOf e.Result Is List(Of KeyValuePair(Of Integer, Boolean)) Then
+            For Each objResult As KeyValuePair(Of Integer, Boolean) In CType(e.Result, List(Of KeyValuePair(Of Integer, Boolean)))
+                ShowCommunicationStatus(objResult.Key, IIf(objResult.Value, Communication_Status.ResponseReceived, Communication_Status.ErrorInReply))
+            Next
+        End If
+        UpdateUI()
     End Sub
 
 #End Region

@@ -74,6 +74,7 @@ Partial Class XtraFinalMainMenuForm
         Me.XtraUserControl_CPA1 = New CALROVIA.CPA.XtraUserControl_CPA
         Me.XtraUserControl_R10111 = New CALROVIA.R1011.XtraUserControl_R1011
         Me.XtraUserControl_Galtatro1 = New CALROVIA.Galtatro.XtraUserControl_Galtatro
+        Me.XtraUserControl_MCU1 = New CALROVIA.MCU.XtraUserControl_MCU
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DockManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.DockPanel1.SuspendLayout()
@@ -649,6 +650,7 @@ Partial Class XtraFinalMainMenuForm
         Me.pnlParent.Controls.Add(Me.XtraUserControl_CPA1)
         Me.pnlParent.Controls.Add(Me.XtraUserControl_R10111)
         Me.pnlParent.Controls.Add(Me.XtraUserControl_Galtatro1)
+        Me.pnlParent.Controls.Add(Me.XtraUserControl_MCU1)
         Me.pnlParent.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlParent.Location = New System.Drawing.Point(230, 0)
         Me.pnlParent.LookAndFeel.SkinName = "Black"
@@ -775,6 +777,16 @@ Partial Class XtraFinalMainMenuForm
         Me.XtraUserControl_Galtatro1.Name = "XtraUserControl_Galtatro1"
         Me.XtraUserControl_Galtatro1.Size = New System.Drawing.Size(172, 135)
         Me.XtraUserControl_Galtatro1.TabIndex = 8
+        '
+        'XtraUserControl_MCU1
+        '
+        Me.XtraUserControl_MCU1.Appearance.BackColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(119, Byte), Integer))
+        Me.XtraUserControl_MCU1.Appearance.Options.UseBackColor = True
+        Me.XtraUserControl_MCU1.AutoScroll = True
+        Me.XtraUserControl_MCU1.Location = New System.Drawing.Point(530, 378)
+        Me.XtraUserControl_MCU1.Name = "XtraUserControl_MCU1"
+        Me.XtraUserControl_MCU1.Size = New System.Drawing.Size(172, 135)
+        Me.XtraUserControl_MCU1.TabIndex = 9
         '
         'XtraFinalMainMenuForm
         '

@@ -86,6 +86,7 @@ Partial Public Class XtraFinalMainMenuForm
     Friend WithEvents navBarGrpGaltatro As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents navbarUnits As DevExpress.XtraNavBar.NavBarItem
     Friend WithEvents XtraUserControl_Galtatro1 As CALROVIA.Galtatro.XtraUserControl_Galtatro
+    Friend WithEvents XtraUserControl_MCU1 As CALROVIA.MCU.XtraUserControl_MCU
     Friend WithEvents navBarGrpMCU As DevExpress.XtraNavBar.NavBarGroup
 
 #Region "** --- Variable Declaration ---**"

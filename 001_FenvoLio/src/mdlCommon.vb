@@ -100,6 +100,7 @@ Module mdlCommon
         P47
         R1011
         Galtatro
+        MCU
     End Enum
 
     Public Enum Communication
@@ -167,6 +168,7 @@ Module mdlCommon
     Public objP510_StandardModbus As New CALROVIA.P510.clsP510_StandardModbus
     Public objR1011_StandardModbus As New CALROVIA.R1011.clsR1011_StandardModbus
     Public objGaltatro_StandardModbus As New CALROVIA.Galtatro.clsGaltatroComm
+    Public objMCU_StandardModbus As New CALROVIA.MCU.clsMCU_StandardModbus
 
     Public P510_Frames As String = ""
     Public P470_Frames As String = ""
