@@ -1,0 +1,66 @@
+' Polling: the countdown starts a poll that reads every listed device through its part and shows
+' the outcome; a configuration written from a device screen is read back by the next poll.
+Imports CALROVIA.CPA
+Imports FenvoLio
+Imports Xunit
+
+Public Class Poll
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseScannedForm()
+    End Sub
+
+    <Fact>
+    Public Sub Poll_ReadsEveryDeviceFillsTheGridAndTheSelectedStatusScreen()
+        Dim frm = ScannedForm()
+        frm.navBarGrpCPA.ItemLinks(0).PerformClick()
+        mdlCPACommon._blnReadModBus(CPAAddr) = False
+        CPA_Frames = ""
+        Assert.True(NextPoll(frm), "no poll")
+        For Each a In {1, 2, 3, 4, 5, 6}
+            With frm.uctrlAppConfig.fpuContApplicationConfig.Sheets(0)
+                Assert.Equal("Response Received", .Cells(GridRow(frm, a), 2).Text)
+            End With
+        Next
+        Assert.True(mdlCPACommon._blnReadModBus(CPAAddr), "CPA not read")
+        Assert.Equal("230", frm.XtraUserControl_CPA1.txtPowerSupplyVoltage.Text)
+        ' The frames of the poll, for the troubleshooting page.
+        Assert.Contains("02 04 00", CPA_Frames)
+        Assert.Equal(13, frm.navBarGrpCPA.ItemLinks(0).Item.SmallImageIndex)
+    End Sub
+
+    Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
+        Dim c As XtraUserControl_CPA = frm.XtraUserControl_CPA1
+        ' As a user would, between polls.
+        Assert.True(WaitFor(Function() Not frm.BackgroundWorker1.IsBusy, 30000))
+        c.XtraTabControl.SelectedTabPageIndex = 1
+        Run(c, "ConfigSelected")
+        c.chkEditValues.Checked = True
+        c.txtMinONTime.Text = minOn
+        c.txtDLTWaittime.Text = wait
+        Using d As New Dialogs(Sub(f, t) f.DialogResult = If(t.Contains("wish"), DialogResult.Yes, DialogResult.OK))
+            Run(c, "btnWriteConfig_Click", c, EventArgs.Empty)
+            Assert.Contains("Configuration Values are updated Successfully.", d.All)
+        End Using
+        c.chkEditValues.Checked = False
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationWrittenFromTheScreenIsReadBackOnTheNextPoll()
+        Dim frm = ScannedForm()
+        frm.navBarGrpCPA.ItemLinks(0).PerformClick()
+        Assert.True(NextPoll(frm), "no poll")
+        Try
+            WriteConfig(frm, "4.5", "25")
+            Assert.True(NextPoll(frm))
+            Assert.Equal("45", lstCoreCPADevice(0).CPA_Config.MinONTime)
+            Assert.Equal("25", lstCoreCPADevice(0).CPA_Config.DLTWaitTime)
+            Assert.Equal("25", frm.XtraUserControl_CPA1.txtDLTWaittime.Text)
+        Finally
+            WriteConfig(frm, "3", "20")
+            frm.XtraUserControl_CPA1.XtraTabControl.SelectedTabPageIndex = 0
+        End Try
+    End Sub
+
+End Class
