@@ -24,6 +24,9 @@ Public Class frmSplashScreen
     Private Sub frmSplashScreen_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             Refresh()
+            ' The window is drawn once its first messages are handled, then shown for a second.
+            Application.DoEvents()
+            WaitToShowSplash()
             ' Showing the main window before hiding this one keeps a window on screen throughout.
             _objfrmMain.Show()
             Me.Hide()
