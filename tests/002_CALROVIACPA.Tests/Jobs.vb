@@ -154,6 +154,23 @@ Public Class Jobs
         End Try
     End Sub
 
+    <Fact>
+    Public Sub EctConfigReadBackGoesToTheWrittenDevice()
+        Dim c = NewScreen(True)
+        Dim other As New clsCoreCPA_Device
+        other.CPA_Status.DeviceID = "7"
+        lstCoreCPADevice.Insert(0, other)                ' the CPA is the second device in the list
+        Dim frames As String = ""
+        Assert.True(c.ReadModbus(New clsCPA, Addr, 1, "CPA", frames))
+        Try
+            WriteConfig(c, "4.5", "25")
+            Assert.Same(other.CPA_Config, lstCoreCPADevice(0).CPA_Config)
+            Assert.Equal("45", lstCoreCPADevice(1).CPA_Config.MinONTime)
+        Finally
+            WriteConfig(c, "3", "20")
+        End Try
+    End Sub
+
     ' --- 6. Commands: clear history, remote reset, baud rate, bump start -------------------
 
     <Theory>
@@ -254,18 +271,24 @@ Public Class Jobs
             c.StatusSelected("")
             c.chkLoggingEnable.Checked = True            ' first enable picks automatic logging
             Assert.True(Dev().CPA_Status.AutoLog)
+            ' The 100 ms timer starts the worker, which adds the row on the screen's thread.
+            Dim pump = Sub(ms As Integer)
+                           Dim until = DateTime.Now.AddMilliseconds(ms)
+                           Do While DateTime.Now < until
+                               Application.DoEvents()
+                               Threading.Thread.Sleep(10)
+                           Loop
+                       End Sub
+            pump(1500)
             Dim sheet = c.FpDataLogging.Sheets("LogReport" & Addr)
-            Dim logWorker = Sub() Run(c, "BackgroundWorkerForDataLogging_DoWork", c, New DoWorkEventArgs(Nothing))
-            logWorker()
             Assert.Equal("ON", sheet.GetText(2, 2))
             Assert.Equal("180 ° F", sheet.GetText(2, 13))
-            logWorker()                                  ' nothing changed: no new row in automatic mode
-            Assert.Equal(1, Dev().CPA_DataLogParameters.LoggedDate.Count)
+            Assert.Equal(1, Dev().CPA_DataLogParameters.LoggedDate.Count)   ' nothing changed: no second row
 
             c.rbtnLoggingType.SelectedIndex = 1          ' manual, every 5 minutes
             c.cboDataLogTimeInterval.SelectedIndex = 8
             Assert.Equal(300, Dev().CPA_Status.LogIntervalSetting)
-            logWorker()                                  ' the interval has not passed
+            pump(500)                                    ' the interval has not passed
             Assert.Equal(1, Dev().CPA_DataLogParameters.LoggedDate.Count)
 
             Using d As New DialogAnswers
@@ -277,14 +300,17 @@ Public Class Jobs
             Dim x As New XlsFile(saved(0))
             x.ActiveSheet = Addr
             Assert.Equal("ON", CStr(x.GetCellValue(3, 3)))
-            Assert.Empty(Dev().CPA_DataLogParameters.LoggedDate)
+            Assert.Null(x.GetCellValue(4, 1))            ' one logged row, one row in the file
 
+            ' Two of today's logs go one below the other into the 24-hour report.
+            IO.File.Copy(saved(0), saved(0).Replace(".xlsx", "") & "b.xlsx")
             Run(c, "Generate24HoursReport")
             Dim daily = IO.Path.Combine(folder, "CPA_24Hours_DataLogging_" & Today.Day & "-" & Today.Month & "-" & Today.Year & ".xlsx")
             Assert.True(IO.File.Exists(daily))
             x = New XlsFile(daily)
             x.ActiveSheet = Addr
             Assert.Equal("ON", CStr(x.GetCellValue(3, 3)))
+            Assert.Equal("ON", CStr(x.GetCellValue(4, 3)))
         Finally
             c.chkLoggingEnable.Checked = False
             IO.Directory.Delete(folder, True)
