@@ -39,7 +39,7 @@ Partial Public Class XtraUserControl_CPA
    ''' This handler is shared by the numeric entry boxes. Setting Handled discards the key.
    ''' </summary>
    Private Sub txtDLTWaittime_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDLTWaittime.KeyPress, txtDLTTripPoint.KeyPress, txtOpenCircuitAlarmDelayTime.KeyPress, txtShortCycling.KeyPress,
-      txtYYYY.KeyPress, txtMM.KeyPress, txtDD.KeyPress, txtMinONTime.KeyPress
+      txtYYYY.KeyPress, txtMM.KeyPress, txtDD.KeyPress, txtMinONTime.KeyPress, txtMinOFFTime.KeyPress
       e.Handled = IsNonNumeric(sender, e)
    End Sub
 

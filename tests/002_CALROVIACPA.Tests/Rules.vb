@@ -174,6 +174,12 @@ Public Class Rules
         Assert.True(CBool(Run(c, "IsNonNumeric", c.txtDLTWaittime, New KeyPressEventArgs("a"c))))
         Assert.False(CBool(Run(c, "IsNonNumeric", c.txtDLTWaittime, New KeyPressEventArgs("5"c))))
         Assert.False(CBool(Run(c, "IsNonNumeric", c.txtDLTWaittime, New KeyPressEventArgs(ChrW(8)))))
+        ' The time boxes are joined to the same key check.
+        For Each box In {c.txtMinONTime, c.txtMinOFFTime}
+            Dim e As New KeyPressEventArgs("x"c)
+            Run(box, "OnKeyPress", e)
+            Assert.True(e.Handled)
+        Next
     End Sub
 
     <Fact>
