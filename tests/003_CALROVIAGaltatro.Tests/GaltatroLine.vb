@@ -55,35 +55,45 @@ Friend Module GaltatroLine
         ctl.XtraTabControl_Click(ctl.XtraTabControl, EventArgs.Empty)
     End Sub
 
+    Private ReadOnly queAnswers As New Queue(Of String)
+    Private objAnswerer As Timer
+    Private dtUnanswered As Date = Date.MaxValue
+
     ''' <summary>
     ''' Answers the dialogs the next step opens, in order: each answer is the text of the button to
-    ''' press, after typing strFileName in a file dialog's name box when one is given.
+    ''' press, as "Save|file name" after typing the name in a file dialog. A dialog left with no
+    ''' answer is closed after five seconds, so a test that does not get its dialog fails and does
+    ''' not hang.
     ''' </summary>
     Sub Answer(ByVal ParamArray strButtons As String())
-        Dim queue As New Queue(Of String)(strButtons)
-        Dim objTimer As New Timer With {.Interval = 300}
-        AddHandler objTimer.Tick,
-            Sub()
-                If queue.Count = 0 Then objTimer.Stop() : Return
-                For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList
-                    If Not objForm.Modal Then Continue For
-                    Dim strAnswer As String = queue.Peek
-                    Dim strFile As String = Nothing
-                    If strAnswer.Contains("|") Then strFile = strAnswer.Split("|"c)(1) : strAnswer = strAnswer.Split("|"c)(0)
-                    Dim lstControls As List(Of Control) = AllControls(objForm)
-                    If strFile IsNot Nothing Then
-                        Dim objName As Control = lstControls.FirstOrDefault(Function(c) TypeOf c Is ComboBox AndAlso c.Visible)
-                        If objName Is Nothing Then Continue For
-                        objName.Text = strFile
-                    End If
-                    Dim objButton As Button = lstControls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = strAnswer)
-                    If objButton Is Nothing Then Continue For
-                    queue.Dequeue()
-                    objButton.PerformClick()
-                    Exit For
-                Next
-            End Sub
-        objTimer.Start()
+        queAnswers.Clear()
+        For Each strButton As String In strButtons
+            queAnswers.Enqueue(strButton)
+        Next
+        If objAnswerer Is Nothing Then
+            objAnswerer = New Timer With {.Interval = 300}
+            AddHandler objAnswerer.Tick, AddressOf AnswerOpenDialog
+            objAnswerer.Start()
+        End If
+    End Sub
+
+    Private Sub AnswerOpenDialog(ByVal sender As Object, ByVal e As EventArgs)
+        Dim objForm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+        If objForm Is Nothing Then dtUnanswered = Date.MaxValue : Return
+        Dim lstControls As List(Of Control) = AllControls(objForm)
+        If queAnswers.Count > 0 Then
+            Dim strAnswer As String() = queAnswers.Peek.Split("|"c)
+            Dim objButton As Button = lstControls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = strAnswer(0))
+            If objButton IsNot Nothing Then
+                If strAnswer.Length > 1 Then lstControls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = strAnswer(1)
+                queAnswers.Dequeue()
+                dtUnanswered = Date.MaxValue
+                objButton.PerformClick()
+                Return
+            End If
+        End If
+        If dtUnanswered = Date.MaxValue Then dtUnanswered = Date.Now.AddSeconds(5)
+        If Date.Now > dtUnanswered Then dtUnanswered = Date.MaxValue : objForm.Close()
     End Sub
 
     ''' <summary>
