@@ -211,6 +211,17 @@ Public Class Jobs
     End Sub
 
     <Fact>
+    Public Sub Help_ForAnR1011TheManualIsReportedMissing()
+        Dim frm As New XtraFinalMainMenuForm
+        SelectedDeviceType = Device_Type.R1011
+        Using d = Dialogs.Answer(DialogResult.OK)
+            frm.navBarItmHelp.Links(0).PerformClick()
+            Assert.Contains("Help Manual not available", d.All)
+        End Using
+        SelectedDeviceType = Device_Type.CSP
+    End Sub
+
+    <Fact>
     Public Sub CrashRestore_PromptRestoresTheSavedDevicesAndAClosingSavesThem()
         Settings.IsCrashed = True
         Settings.CPACount = 1
