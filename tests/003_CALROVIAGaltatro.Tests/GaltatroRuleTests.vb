@@ -47,4 +47,25 @@ Public Class GaltatroRuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PressuresFollowTheUnitOfRegister103()
+        Using ctl As New XtraUserControl_Galtatro
+            ' Register 0x7067, low two bits: the pressure unit (0 bar, 1 PSI); the rest as in the data file.
+            WriteRegister(&H70, &H67, &HD1)
+            Try
+                Assert.True(GaltatroLine.ReadDevice(ctl))
+                Assert.Equal("PSI", GaltatroLine.Parameter("Unt").ParameterValue)
+                Assert.Equal("362.60", GaltatroLine.Parameter("P1F").ParameterValue)
+                Assert.Equal("PSI", GaltatroLine.Parameter("P1F").Unit)
+            Finally
+                WriteRegister(&H70, &H67, &HD0)
+            End Try
+        End Using
+    End Sub
+
+    Private Sub WriteRegister(ByVal bytHigh As Byte, ByVal bytLow As Byte, ByVal bytValue As Byte)
+        Dim bytReply(0) As Byte
+        Assert.True(GaltatroLine.Port().SendFrame(New Byte() {1, 16, bytHigh, bytLow, 0, 1, 2, 0, bytValue, 0, 0}, bytReply, "", -1))
+    End Sub
+
 End Class
