@@ -1,5 +1,5 @@
 Imports CALROVIA.P510
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.R1011
 Imports CALROVIA.Galtatro
 Imports CALROVIA.Galtatro.mdlGaltatroCommon
@@ -91,7 +91,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Sub
 
 
-    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
 
             ' When the form is closing, return before restarting the timer or touching the device
@@ -99,6 +99,7 @@ Partial Public Class XtraFinalMainMenuForm
             If blnCloseApp Then Return
             tmrCountDown.Start()
             Application.UseWaitCursor = False
+            ShowPollResults(e)
 
             ' All four panels are re-enabled together, so none stays locked after the refresh.
             XtraUserControl_4701.EnableDisableButton(True)
@@ -119,7 +120,7 @@ Partial Public Class XtraFinalMainMenuForm
 
     'Draw the hot or pressed address links
     'with uniform colour
-    Private Sub navBarCtrlViewDevices_CustomDrawLink(sender As Object, e As DevExpress.XtraNavBar.ViewInfo.CustomDrawNavBarElementEventArgs)
+    Private Sub navBarCtrlViewDevices_CustomDrawLink(sender As Object, e As DevExpress.XtraNavBar.ViewInfo.CustomDrawNavBarElementEventArgs) Handles navBarCtrlViewDevices.CustomDrawLink
         Try
             ' Only links whose caption contains "Address" are custom drawn. All other links keep
             ' the default look.

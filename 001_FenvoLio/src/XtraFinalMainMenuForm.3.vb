@@ -1,7 +1,7 @@
 Imports System.Management
 Imports ErrorHandler
 Imports System.Threading
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports CALROVIA.R1011
@@ -22,7 +22,7 @@ Partial Public Class XtraFinalMainMenuForm
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub navBarCtrlViewDevices_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub navBarCtrlViewDevices_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navBarCtrlViewDevices.LinkClicked
         Dim i As Integer
         Dim P470 As Integer
         Dim P510 As Integer
@@ -52,16 +52,16 @@ Partial Public Class XtraFinalMainMenuForm
                     ' "Address 07" gives 7. A caption shorter than two characters, or one ending
                     ' in a non-number, throws here. That exception is logged below, after the
                     ' screen has already been switched and the status caption set.
-                    mdlP470Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
 
                     'Clear all the P470 selected addresses
-                    For i = 0 To mdlP470Common.lstCoreP470Device.Count - 1
+                    For i = 0 To mdlP47Common.lstCoreP47Device.Count - 1
                         ' The loop does not stop at the first match. If two devices share an ID,
                         ' the last one becomes the screen's Index, and every match has its edit
                         ' flag cleared.
-                        If Integer.Parse(mdlP470Common.lstCoreP470Device.Item(i).P470_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(i).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
                             XtraUserControl_4701.Index = i
-                            mdlP470Common.lstCoreP470Device.Item(i).P470_Config.EditConfigurationInfo = False
+                            mdlP47Common.lstCoreP47Device.Item(i).P47_Config.EditConfigurationInfo = False
                         End If
                     Next
 
@@ -82,7 +82,7 @@ Partial Public Class XtraFinalMainMenuForm
                     SelectedDeviceType = Device_Type.CSP
 
                     'Get the selected device tab index 
-                    mdlP470Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("510") Then
                     MakeScreenVisible(XtraUserControl_5101)
@@ -154,12 +154,12 @@ Partial Public Class XtraFinalMainMenuForm
 
                     BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
                     'Get the select device address
-                    mdlP470Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
 
-                    For P470 = 0 To mdlP470Common.lstCoreP470Device.Count - 1
-                        If Integer.Parse(mdlP470Common.lstCoreP470Device.Item(P470).P470_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                    For P470 = 0 To mdlP47Common.lstCoreP47Device.Count - 1
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(P470).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
                             XtraUserControl_4701.Index = P470
-                            mdlP470Common.lstCoreP470Device.Item(P470).P470_Config.EditConfigurationInfo = False
+                            mdlP47Common.lstCoreP47Device.Item(P470).P47_Config.EditConfigurationInfo = False
                         End If
                     Next
 
@@ -167,9 +167,24 @@ Partial Public Class XtraFinalMainMenuForm
                     SelectedDeviceType = Device_Type.CSP
                     XtraUserControl_4701.ConfigureUI_EUR()
                     'Get the selected device tab index 
-                    mdlP470Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("P47") Then
+                    MakeScreenVisible(XtraUserControl_4701)
+                    BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
+                    mdlP47Common.SelectedDeviceNo = CByte(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+
+                    For P470 = 0 To mdlP47Common.lstCoreP47Device.Count - 1
+                        If Integer.Parse(mdlP47Common.lstCoreP47Device.Item(P470).P47_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                            XtraUserControl_4701.Index = P470
+                            mdlP47Common.lstCoreP47Device.Item(P470).P47_Config.EditConfigurationInfo = False
+                        End If
+                    Next
+
+                    XtraUserControl_4701.StatusSelected(Password)
+                    SelectedDeviceType = Device_Type.CSP
+                    'Get the selected device tab index 
+                    mdlP47Common.SelectedTabIndex = XtraUserControl_4701.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.ToLower.Contains("r1011") Then
                     MakeScreenVisible(XtraUserControl_R10111)
@@ -208,8 +223,7 @@ Partial Public Class XtraFinalMainMenuForm
                     mdlGaltatroCommon.SelectedDeviceNo = CInt(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
                     For GALTATRO = 0 To mdlGaltatroCommon.lstCoreGaltatroDevice.Count - 1
                         If Integer.Parse(CStr(mdlGaltatroCommon.lstCoreGaltatroDevice.Item(GALTATRO).DeviceID)) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
-                            ' Each match sets the Index of the R1011 screen.
-                            XtraUserControl_R10111.Index = GALTATRO
+                            XtraUserControl_Galtatro1.Index = GALTATRO
                         End If
                     Next
                     SelectedDeviceType = Device_Type.Galtatro
@@ -217,6 +231,20 @@ Partial Public Class XtraFinalMainMenuForm
                     mdlGaltatroCommon.SelectedTabIndex = XtraUserControl_Galtatro1.XtraTabControl.SelectedTabPageIndex
 
                 ElseIf CType(e.Link.Item, DevExpress.XtraNavBar.NavElement).Tag.ToString.Contains("MCU") Then
+                    MakeScreenVisible(XtraUserControl_MCU1)
+                    BarStaticItmSelected.Caption = e.Link.Caption.ToString & " is selected"
+                    'Get the select device address
+                    CALROVIA.MCU.mdlMCUCommon.SelectedDeviceNo = CInt(e.Link.Caption.Substring(Len(e.Link.Caption) - 2))
+
+                    For i = 0 To CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count - 1
+                        If Integer.Parse(CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Item(i).MCU_Status.DeviceID) = Integer.Parse(e.Link.Caption.Substring(Len(e.Link.Caption) - 2)) Then
+                            CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Item(i).MCU_Config.EditConfigurationInfo = False
+                        End If
+                    Next
+
+                    SelectedDeviceType = Device_Type.MCU
+                    'Get the selected device tab index 
+                    CALROVIA.MCU.mdlMCUCommon.SelectedTabIndex = XtraUserControl_MCU1.XtraTabControl.SelectedTabPageIndex
 
                 End If
 
@@ -327,6 +355,7 @@ Partial Public Class XtraFinalMainMenuForm
             XtraUserControl_R10111.Visible = False
             XtraUserControl_CPA1.Visible = False
             XtraUserControl_Galtatro1.Visible = False
+            XtraUserControl_MCU1.Visible = False
             XtraTroubleshooting1.Visible = False
             XtraInitialScreen1.Visible = False
 
@@ -341,7 +370,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetInterval.Click, navbarSetInterval.LinkClicked
 
 
         Try
@@ -357,7 +386,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click, navbarAbout.LinkClicked
 
         Try
             Dim frmabt As New frmNewABout()
@@ -368,15 +397,15 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub tmrCountDown_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrCountDown_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrCountDown.Tick
 
         ' The countdown is converted and shown on every tick, whether or not a poll can start.
         ConvertToHrsMinSec()
         showCntdwon()
 
-        ' No poll is started while a P510 or P470 module is being written. The countdown display
-        ' above still refreshes on these ticks because it runs before this check.
-        If (mdlP510Common.WritableModule > 0) Or (mdlP470Common.WritableModule > 0) Then
+        ' No poll is started while a module is being written from its screen. The countdown
+        ' display above still refreshes on these ticks because it runs before this check.
+        If (mdlP510Common.WritableModule > 0) Or (mdlP47Common.WritableModule > 0) Or (mdlCPACommon.WritableModule > 0) Or (mdlR1011Common.WritableModule > 0) Or (mdlGaltatroCommon.WritableModule > 0) Then
             Exit Sub
         End If
         ' A poll starts only once the countdown has gone below zero and no earlier poll is still
@@ -427,7 +456,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Sub
 
 
-    Private Sub tmrShowTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrShowTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrShowTime.Tick
         ' The time of day is turned into a Date through its string form. "h:mm:ss" is a 12-hour
         ' format with no AM/PM marker, so 14:05:09 shows as 2:05:09.
         Dim sttime As Date = CDate(Date.Now.TimeOfDay.ToString)
@@ -444,7 +473,7 @@ Partial Public Class XtraFinalMainMenuForm
         ' Exceptions here are dropped, so the caller still goes on to stop the countdown timer.
         Try
             'Added Feb-17-2013
-            If mdlP470Common.lstCoreP470Device.Count > 0 Then
+            If mdlP47Common.lstCoreP47Device.Count > 0 Then
                 XtraTroubleshooting1.TransmittedFrames_New(P470_Frames)
             End If
             If mdlP510Common.lstCoreP510Device.Count > 0 Then

@@ -1,4 +1,4 @@
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports CALROVIA.Galtatro
@@ -12,9 +12,9 @@ Partial Public Class XtraFinalMainMenuForm
     Inherits DevExpress.XtraEditors.XtraForm
 
     Public Enum Communication_Status
-        COMMUNICATING = 0
-        RESPONSE_RECEIVED = 1
-        ERROR_IN_RESPONSE_RECEIVED = 2
+        RequestSend = 0
+        ResponseReceived = 1
+        ErrorInReply = 2
     End Enum
 
     ''' <summary>
@@ -37,10 +37,11 @@ Partial Public Class XtraFinalMainMenuForm
             If (mdlCommon.strDevicesFound Is Nothing = False) Then
                 If mdlCommon.strDevicesFound.Count > 0 Then
                     Dim objP510Dev As CALROVIA.P510.clsCoreP510_Device
-                    Dim objP470Dev As CALROVIA.P470.clsCoreP470_Device
+                    Dim objP470Dev As CALROVIA.P47.clsCoreP47_Device
                     Dim objCpaDev As CALROVIA.CPA.clsCoreCPA_Device
                     Dim objDixDev As CALROVIA.Galtatro.clsCoreGaltatro_Device
                     Dim objR1011Dev As CALROVIA.R1011.clsCoreR1011_Device
+                    Dim objMCUDev As CALROVIA.MCU.clsCoreMCU_Device
 
                     Dim intModNumber As String
                     For i As Integer = 0 To mdlCommon.strDevicesFound.Count - 1
@@ -55,10 +56,10 @@ Partial Public Class XtraFinalMainMenuForm
                             intModNumber = Mid(mdlCommon.strDevicesFound(i), 7)
                             AddModuleToList("CSP", intModNumber)
 
-                            objP470Dev = New CALROVIA.P470.clsCoreP470_Device
-                            objP470Dev.P470_Status.DeviceID = intModNumber
-                            objP470Dev.P470_Config.ReadConfigStatus = True
-                            CALROVIA.P470.mdlP470Common.lstCoreP470Device.Add(objP470Dev)
+                            objP470Dev = New CALROVIA.P47.clsCoreP47_Device
+                            objP470Dev.P47_Status.DeviceID = intModNumber
+                            objP470Dev.P47_Config.ReadConfigStatus = True
+                            CALROVIA.P47.mdlP47Common.lstCoreP47Device.Add(objP470Dev)
 
                         ElseIf (mdlCommon.strDevicesFound(i).Contains("CPA") = True) Then
                             ' CPA entries only create a device when the selected location is US.
@@ -110,13 +111,23 @@ Partial Public Class XtraFinalMainMenuForm
                             objDixDev.ProductName = "Galtatro"
                             CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Add(objDixDev)
 
+                        ElseIf (mdlCommon.strDevicesFound(i).Contains("MCU") = True) Then
+                            intModNumber = Mid(mdlCommon.strDevicesFound(i), 7)
+                            AddModuleToList("MCU", intModNumber)
+
+                            objMCUDev = New CALROVIA.MCU.clsCoreMCU_Device
+                            objMCUDev.MCU_Status.DeviceID = intModNumber
+                            objMCUDev.MCU_Config.ReadConfigStatus = True
+                            objMCUDev.MCU_Status.ProductName = "MCU"
+                            CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Add(objMCUDev)
+
                         End If
                         ''For communicating with pc from unit
                         blnCommunicationStarted = True
                         ' The zero-based grid row of the device just added is the combined count
                         ' of all five lists minus one. For example, 2 P510 plus 1 CSP gives row 2.
                         ' Devices already in any list shift this row.
-                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P470.mdlP470Common.lstCoreP470Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count) - 1
+                        intTotCount = (CALROVIA.P510.mdlP510Common.lstCoreP510Device.Count + CALROVIA.P47.mdlP47Common.lstCoreP47Device.Count + CALROVIA.R1011.mdlR1011Common.lstCoreR1011Device.Count + CALROVIA.CPA.mdlCPACommon.lstCoreCPADevice.Count + CALROVIA.Galtatro.mdlGaltatroCommon.lstCoreGaltatroDevice.Count + CALROVIA.MCU.mdlMCUCommon.lstCoreMCUDevice.Count) - 1
 
 
                         ' A suffix that is not numeric throws here. The outer Catch then logs it,
@@ -199,7 +210,7 @@ Partial Public Class XtraFinalMainMenuForm
     End Function
 
 
-    Private Sub navbarUnits_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub navbarUnits_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles navbarUnits.LinkClicked
 
         Dim frm As New XtraFrmUnits
         ' Places the dialog 400 pixels below and 600 pixels right of the main form's corner.
@@ -212,7 +223,7 @@ Partial Public Class XtraFinalMainMenuForm
 
 
 
-    Private Sub NavBarItemUpdates_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
+    Private Sub NavBarItemUpdates_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItemUpdates.LinkClicked
 
     End Sub
 End Class

@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Threading
 Imports ECTSerialPortComm
 Imports System.Management
-Imports CALROVIA.P470
+Imports CALROVIA.P47
 Imports CALROVIA.P510
 Imports CALROVIA.CPA
 Imports System.Threading.Thread
@@ -100,6 +100,7 @@ Module mdlCommon
         P47
         R1011
         Galtatro
+        MCU
     End Enum
 
     Public Enum Communication
@@ -116,7 +117,7 @@ Module mdlCommon
     ''' </summary>
     Public arrDeviceId() As String = New String(32) {}
     Public bytArray(100) As Byte
-    Public objP470 As New clsP470
+    Public objP470 As New clsP47
     Public objP510 As New clsP510
     Public objCPA As New clsCPA
     Public objPort As New SerialPortCommunication()
@@ -162,11 +163,12 @@ Module mdlCommon
 #End Region
 
 #Region "Variables - Section: Public Variables used for the Modbus Interface Purpose"
-    Public objP470_StandardModbus As New CALROVIA.P470.clsP470_StandardModbus
+    Public objP470_StandardModbus As New CALROVIA.P47.clsP47_StandardModbus
     Public objCPA_StandardModbus As New CALROVIA.CPA.clsCPA_StandardModbus
     Public objP510_StandardModbus As New CALROVIA.P510.clsP510_StandardModbus
     Public objR1011_StandardModbus As New CALROVIA.R1011.clsR1011_StandardModbus
     Public objGaltatro_StandardModbus As New CALROVIA.Galtatro.clsGaltatroComm
+    Public objMCU_StandardModbus As New CALROVIA.MCU.clsMCU_StandardModbus
 
     Public P510_Frames As String = ""
     Public P470_Frames As String = ""
@@ -775,6 +777,24 @@ Module mdlCommon
     End Sub
 
     ''' <summary>
+    ''' True when the mail server named by the settings (SMTPServer, SMTPPort) accepts a connection
+    ''' within three seconds; the registration mail is only sent then.
+    ''' </summary>
+    Public Function CheckInetConnection() As Boolean
+        Try
+            Using objClient As New System.Net.Sockets.TcpClient()
+                Dim objResult As IAsyncResult = objClient.BeginConnect(My.Settings.SMTPServer, My.Settings.SMTPPort, Nothing, Nothing)
+                If objResult.AsyncWaitHandle.WaitOne(3000) AndAlso objClient.Connected Then
+                    objClient.EndConnect(objResult)
+                    Return True
+                End If
+            End Using
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Save registration information into registry
     ''' </summary>
     ''' <remarks></remarks>
@@ -876,6 +896,7 @@ Module mdlCommon
         If My.Settings.app_Location.ToString() = "" Then
         Else
             GUI_Location = My.Settings.app_Location
+            selectedLocation = If(GUI_Location = "EU", LocationInfo.EU, LocationInfo.US)
         End If
         GUI_CommunicationProtocol = My.Settings.app_CommunicationProtocol
         If My.Settings.app_COMPort.ToString Is Nothing Then
