@@ -336,15 +336,15 @@ Public Class clsCPA_DebugInfo
     End Property
 
     ''' <summary>
-    ''' A Boolean like the other switches, so it holds only on or off. It is kept apart from the
-    ''' string InjectorPosition.
+    ''' The valve position as the decimal text typed on the Diagnosis tab; the diagnostic frame
+    ''' splits it into two bytes. It is kept apart from the string InjectorPosition.
     ''' </summary>
-    Private blnStepperPosition As Boolean
-    Public Property StepperPosition() As Boolean
+    Private blnStepperPosition As String
+    Public Property StepperPosition() As String
         Get
             Return blnStepperPosition
         End Get
-        Set(ByVal value As Boolean)
+        Set(ByVal value As String)
             blnStepperPosition = value
         End Set
     End Property

@@ -218,6 +218,13 @@ Public Class Rules
         d.P510_DebugInfo.ClearEPROM = True
         Assert.Equal(0, Run(objP510Comm, "Diagnostic_ReadLED", 0))
         Assert.Equal(192, Run(objP510Comm, "Diagnostic_ReadRelay", 0))   ' energized needs the relay
+        ' The typed valve position 345 goes out as 3 and 45.
+        d.P510_DebugInfo.EnableValve = True
+        d.P510_DebugInfo.StepperPosition = "345"
+        Dim args() As Object = {0, CByte(0), CByte(0)}
+        Run(objP510Comm, "Diagnostic_ValvePosition", args)
+        Assert.Equal(CByte(3), args(1))
+        Assert.Equal(CByte(45), args(2))
     End Sub
 
     <Fact>
