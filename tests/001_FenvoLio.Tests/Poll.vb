@@ -32,8 +32,8 @@ Public Class Poll
 
     Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
         Dim c As XtraUserControl_CPA = frm.XtraUserControl_CPA1
-        ' As a user would, between polls.
-        Assert.True(WaitFor(Function() Not frm.BackgroundWorker1.IsBusy, 30000))
+        ' As a user would, between polls, with the device answering.
+        Assert.True(WaitFor(Function() Not frm.BackgroundWorker1.IsBusy AndAlso mdlCPACommon._blnReadModBus(CPAAddr), 30000))
         c.XtraTabControl.SelectedTabPageIndex = 1
         Run(c, "ConfigSelected")
         c.chkEditValues.Checked = True
