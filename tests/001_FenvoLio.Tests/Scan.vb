@@ -117,4 +117,26 @@ Public Class Scan
         Assert.True(ScanSeconds < 60, "scan took " & ScanSeconds & " s")
     End Sub
 
+    <Fact>
+    Public Sub Rescan_RemovesADeviceThatNoLongerAnswers()
+        Dim frm = ScannedForm()
+        ' A CPA listed at address 7, where nothing answers any more.
+        frm.AddModuleToList("CPA", 7)
+        Dim dev As New clsCoreCPA_Device
+        dev.CPA_Status.DeviceID = "7"
+        mdlCPACommon.lstCoreCPADevice.Add(dev)
+        frm.uctrlAppConfig.fpuContApplicationConfig.Sheets(0).Cells(6, 0).Text = "Address - 07"
+        Using d As New Dialogs(Sub(f, t) f.DialogResult = DialogResult.No)
+            frm.navbarAutoScan.Links(0).PerformClick()
+        End Using
+        Assert.Equal("2", mdlCPACommon.lstCoreCPADevice.Single().CPA_Status.DeviceID.Trim)
+        Assert.Equal("Address - 02", frm.navBarGrpCPA.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Single().Caption)
+        Assert.Equal(-1, GridRow(frm, 7))
+        ' The devices that answer stay listed once.
+        Assert.Equal(6, DeviceCount())
+        For Each a In {1, 2, 3, 4, 5, 6}
+            Assert.True(GridRow(frm, a) >= 0, "no grid row for address " & a)
+        Next
+    End Sub
+
 End Class
