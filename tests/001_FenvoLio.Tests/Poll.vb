@@ -30,6 +30,20 @@ Public Class Poll
         Assert.Equal(13, frm.navBarGrpCPA.ItemLinks(0).Item.SmallImageIndex)
     End Sub
 
+    <Fact>
+    Public Sub Poll_WithTheMakersProtocolReadsThroughTheMakersFrames()
+        Dim frm = ScannedForm("ECTModbus")
+        Assert.False(mdlCommon.StandardModbus)
+        CPA_Frames = ""
+        Assert.True(NextPoll(frm), "no poll")
+        Assert.Contains("02 65 01", CPA_Frames)
+        Assert.Contains("03 65 01", P510_Frames)
+        Assert.Contains("04 65 01", R1011_Frames)
+        For Each a In {CPAAddr, P510Addr, R1011Addr}
+            Assert.Equal("Response Received", frm.uctrlAppConfig.fpuContApplicationConfig.Sheets(0).Cells(GridRow(frm, a), 2).Text)
+        Next
+    End Sub
+
     Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
         Dim c As XtraUserControl_CPA = frm.XtraUserControl_CPA1
         ' As a user would, between polls, with the device answering.

@@ -48,9 +48,10 @@ Friend Module ScanKit
     End Sub
 
     ''' <summary>The main form after its start-up scan of every module type.</summary>
-    Public Function ScannedForm() As XtraFinalMainMenuForm
+    Public Function ScannedForm(Optional ByVal strProtocol As String = "StandardModbus") As XtraFinalMainMenuForm
         CloseScannedForm()
         BaseSettings()
+        Settings.app_CommunicationProtocol = strProtocol
         Settings.ScanP470 = True : Settings.ScanP510 = True : Settings.ScanCPA = True
         Settings.ScanR1011 = True : Settings.ScanGaltatro = True
         blnSimulationMode = False
