@@ -407,47 +407,10 @@ Public Class clsP510
     End Function
 
     ''' <summary>
-    ''' Codes 0 to 16; any other code gives "".
+    ''' The alarm and alert texts are the part's own table in clsP510_StandardModbus.
     ''' </summary>
     Public Function GetAlarmAndAlert(ByVal iCode As Integer) As String
-        Select Case iCode
-            Case 0
-                Return "NONE"
-            Case 1
-                Return "High Discharge Temp. Trip"
-            Case 2
-                Return "System Trip"
-            Case 3
-                Return "Short Cycling"
-            Case 4
-                Return "Locked Rotor Trip"
-            Case 5
-                Return "Open Circuit"
-            Case 6
-                Return "Missing Phase"
-            Case 7
-                Return "Reverse Phase Lockout"
-            Case 8
-                Return "Welded Contactor Phase"
-            Case 9
-                Return "Low Voltage"
-            Case 10
-                Return "Loss of Communication"
-            Case 11
-                Return "DLT Sensor Failure"
-            Case 12
-                Return "CT Fault"
-            Case 13
-                Return "DLT Lockout"
-            Case 14
-                Return "Locked Rotor Lockout"
-            Case 15
-                Return "Missing Phase Lockout"
-            Case 16
-                Return "System Fault"
-            Case Else
-                Return ""
-        End Select
+        Return New clsP510_StandardModbus().GetAlarmAndAlert(iCode)
     End Function
 #End Region
 
