@@ -331,11 +331,8 @@ Partial Public Class XtraFinalMainMenuForm
                 If mdlP47Common.WritableModule > 0 Then Exit For
                 bytAddress = CByte(mdlP47Common.lstCoreP47Device(i).P47_Status.DeviceID)
                 strFrame = ""
-                If StandardModbus Then
-                    blnRead = XtraUserControl_4701.ReadModbus_StandardModbus(objP470_StandardModbus, bytAddress, i, "P47", "", strFrame)
-                Else
-                    blnRead = XtraUserControl_4701.ReadModbus(objP470, bytAddress, i, "P47", "", strFrame)
-                End If
+                ' The P47 part has one read (standard Modbus), whatever the protocol.
+                blnRead = XtraUserControl_4701.ReadModbus_StandardModbus(objP470_StandardModbus, bytAddress, i, "P47", "", strFrame)
                 sbFrames.Append(strFrame)
                 lstResults.Add(New KeyValuePair(Of Integer, Boolean)(bytAddress, blnRead))
             Next

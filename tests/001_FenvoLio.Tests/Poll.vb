@@ -44,6 +44,15 @@ Public Class Poll
         Next
     End Sub
 
+    <Fact>
+    Public Sub Poll_WithTheMakersProtocolReadsTheP47AndFillsItsScreen()
+        Dim frm = ScannedForm("ECTModbus")
+        frm.navBarGrpCSP.ItemLinks(0).PerformClick()
+        Assert.True(NextPoll(frm), "no poll")
+        Assert.Equal("Response Received", frm.uctrlAppConfig.fpuContApplicationConfig.Sheets(0).Cells(GridRow(frm, P47Addr), 2).Text)
+        Assert.Equal("199", frm.XtraUserControl_4701.Controls.Find("lblScrollHighTempValue", True).First().Text)
+    End Sub
+
     Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
         Dim c As XtraUserControl_CPA = frm.XtraUserControl_CPA1
         ' As a user would, between polls, with the device answering.
