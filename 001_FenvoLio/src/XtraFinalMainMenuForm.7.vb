@@ -144,6 +144,9 @@ Partial Public Class XtraFinalMainMenuForm
 
                 End If
             End If
+            ' Saved at once (as the closing does), so the restore after a crash finds these devices.
+            SaveDeviceLists()
+            My.Settings.Save()
 
 
             Me.ResumeLayout(False)

@@ -119,6 +119,18 @@ Public Class Scan
     End Sub
 
     <Fact>
+    Public Sub Scan_SavesTheListedDevicesForTheRestoreAfterACrash()
+        ScannedForm()
+        ' The settings as the next start reads them, the form never closed.
+        Settings.Reload()
+        Assert.True(Settings.IsCrashed)
+        Assert.Equal(4, Settings.P470Count + Settings.P510Count + Settings.CPACount + Settings.R1011Count)
+        Assert.Equal(P47Addr, CInt(Settings.P470DeviceAddress.Cast(Of String).Single()))
+        Assert.Equal(CPAAddr, CInt(Settings.CPADeviceAddress.Cast(Of String).Single()))
+        Assert.Equal(GaltatroAddr, CInt(Settings.GaltatroDeviceAddress.Cast(Of String).Single()))
+    End Sub
+
+    <Fact>
     Public Sub Rescan_RemovesADeviceThatNoLongerAnswers()
         Dim frm = ScannedForm()
         ' A CPA listed at address 7, where nothing answers any more.
