@@ -28,7 +28,7 @@ Public Class XtraFrmTimeInterval
             R1011.mdlR1011Common.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
             CPA.mdlCPACommon.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
             mdlCommon.intPollingIntervalIndex = cmbLogInterval.SelectedIndex
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
         End Try

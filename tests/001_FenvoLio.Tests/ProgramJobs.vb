@@ -26,6 +26,7 @@ Public Class Jobs
 
     ''' <summary>Closes the windows a test left open (About box, registration form, dialogs).</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        CloseScannedForm()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f IsNot _objfrmMain AndAlso Not TypeOf f Is XtraFinalMainMenuForm AndAlso Not TypeOf f Is frmSplashScreen Then f.Close()
         Next
@@ -82,7 +83,7 @@ Public Class Jobs
 
     <Fact>
     Public Sub SetPollingInterval_LinkOpensTheDialogAndSetsEveryPart()
-        Dim frm As New XtraFinalMainMenuForm
+        Dim frm = ScannedForm()
         Using d As New Dialogs(Sub(f, t)
                                    Dim fi = DirectCast(f, XtraFrmTimeInterval)
                                    fi.cmbLogInterval.Text = "10 Seconds"
@@ -90,6 +91,8 @@ Public Class Jobs
                                End Sub)
             frm.navbarSetInterval.Links(0).PerformClick()
         End Using
+        ' The main window takes input again once the dialog is gone.
+        Assert.True(frm.Enabled)
         Assert.Equal(10000, mdlCommon.PollingTimeInterval)
         Assert.Equal(10000, mdlP47Common.PollingTimeInterval)
         Assert.Equal(10000, mdlCPACommon.PollingTimeInterval)
