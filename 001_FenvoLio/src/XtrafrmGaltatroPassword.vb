@@ -27,13 +27,13 @@ Public Class XtrafrmGaltatroPassword
             ' The username is trimmed and matched in any case, while the password must match
             ' exactly.
             If txtUsername.Text.ToLower().Trim() = "administrator" And txtPassword.Text = "admin" Then
-                ' The help screen only hides the form. Other screens also set GaltatroPassword and
+                ' The help screen only closes the form. Other screens also set GaltatroPassword and
                 ' unlock admin mode.
                 If (m_ScreenName.ToLower() = "help") Then
                     m_ScreenName = ""
-                    Me.Visible = False
+                    Me.Close()
                 Else
-                    Me.Visible = False
+                    Me.Close()
                     GaltatroPassword = "1"
                     mdlCommon._objfrmMain.XtraUserControl_Galtatro1.AdminLoggedin()
                 End If

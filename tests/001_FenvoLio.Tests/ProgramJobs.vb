@@ -135,7 +135,7 @@ Public Class Jobs
 
     <Fact>
     Public Sub GaltatroAdmin_KeyOpensTheLoginThatShowsTheAdminList()
-        Dim frm As New XtraFinalMainMenuForm
+        Dim frm = ScannedForm()
         Using d As New Dialogs(Sub(f, t)
                                    Dim p = DirectCast(f, XtrafrmGaltatroPassword)
                                    p.txtUsername.Text = "Administrator"
@@ -145,6 +145,7 @@ Public Class Jobs
             Run(frm, "XtraFinalMainMenuForm_KeyDown", frm, New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.A))
             Assert.Single(d.Texts)
         End Using
+        Assert.True(frm.Enabled)
         Assert.Equal("1", GaltatroPassword)
         Assert.True(_objfrmMain.XtraUserControl_Galtatro1.XtraTabControl.TabPages(4).PageVisible)
     End Sub
