@@ -25,8 +25,6 @@ Partial Class XtraUserControl_510
         Me.chkEnableRelay = New DevExpress.XtraEditors.CheckEdit()
         Me.chkLED = New DevExpress.XtraEditors.CheckEdit()
         Me.PanelControl5 = New DevExpress.XtraEditors.PanelControl()
-        Me.LabelControl15 = New DevExpress.XtraEditors.LabelControl()
-        Me.LabelControl14 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl13 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl12 = New DevExpress.XtraEditors.LabelControl()
         Me.PanelControl6 = New DevExpress.XtraEditors.PanelControl()
@@ -70,7 +68,6 @@ Partial Class XtraUserControl_510
         Me.txtCompressorONOFF = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
-        Me.lblXtraLockOut = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
         Me.PanelControl10 = New DevExpress.XtraEditors.PanelControl()
@@ -110,8 +107,6 @@ Partial Class XtraUserControl_510
         Me.chkClearHistory = New DevExpress.XtraEditors.CheckEdit()
         Me.chkRemoteReset = New DevExpress.XtraEditors.CheckEdit()
         Me.grpUpdateConfigModule = New DevExpress.XtraEditors.GroupControl()
-        Me.txtFirmwareVer1 = New DevExpress.XtraEditors.LabelControl()
-        Me.txtCommSettings1 = New DevExpress.XtraEditors.LabelControl()
         Me.txtProductCode = New DevExpress.XtraEditors.LabelControl()
         Me.txtProductName = New DevExpress.XtraEditors.LabelControl()
         Me.XtratbTechInfo = New DevExpress.XtraTab.XtraTabPage()
@@ -585,7 +580,6 @@ Partial Class XtraUserControl_510
         Me.PanelControl9.Controls.Add(Me.txtRelayStatus)
         Me.PanelControl9.Controls.Add(Me.txtCompressorONOFF)
         Me.PanelControl9.Controls.Add(Me.txtAlertStatus)
-        Me.PanelControl9.Controls.Add(Me.lblXtraLockOut)
         Me.PanelControl9.Controls.Add(Me.txtLockOut)
         '
         'txtDemandInput
@@ -639,13 +633,6 @@ Partial Class XtraUserControl_510
         Me.txtAlertStatus.Location = New System.Drawing.Point(151, 40)
         Me.txtAlertStatus.Name = "txtAlertStatus"
         Me.txtAlertStatus.Size = New System.Drawing.Size(95, 20)
-        '
-        'lblXtraLockOut
-        '
-        Me.lblXtraLockOut.Location = New System.Drawing.Point(8, 133)
-        Me.lblXtraLockOut.Name = "lblXtraLockOut"
-        Me.lblXtraLockOut.Size = New System.Drawing.Size(60, 15)
-        Me.lblXtraLockOut.Text = "Lockout:"
         '
         'txtLockOut
         '
@@ -1195,7 +1182,7 @@ Partial Class XtraUserControl_510
         '
         Me.grpCtrlDeviceInfo.Location = New System.Drawing.Point(170, 127)
         Me.grpCtrlDeviceInfo.Name = "grpCtrlDeviceInfo"
-        Me.grpCtrlDeviceInfo.Size = New System.Drawing.Size(378, 184)
+        Me.grpCtrlDeviceInfo.Size = New System.Drawing.Size(378, 116)
         Me.grpCtrlDeviceInfo.Text = "Device Information"
         Me.grpCtrlDeviceInfo.Controls.Add(Me.PanelControl5)
         '
@@ -1205,42 +1192,10 @@ Partial Class XtraUserControl_510
         Me.PanelControl5.Location = New System.Drawing.Point(2, 22)
         Me.PanelControl5.Name = "PanelControl5"
         Me.PanelControl5.Size = New System.Drawing.Size(374, 160)
-        Me.PanelControl5.Controls.Add(Me.txtFirmwareVer1)
-        Me.PanelControl5.Controls.Add(Me.LabelControl15)
-        Me.PanelControl5.Controls.Add(Me.txtCommSettings1)
-        Me.PanelControl5.Controls.Add(Me.LabelControl14)
         Me.PanelControl5.Controls.Add(Me.txtProductCode)
         Me.PanelControl5.Controls.Add(Me.LabelControl13)
         Me.PanelControl5.Controls.Add(Me.txtProductName)
         Me.PanelControl5.Controls.Add(Me.LabelControl12)
-        '
-        'txtFirmwareVer1
-        '
-        Me.txtFirmwareVer1.Location = New System.Drawing.Point(140, 120)
-        Me.txtFirmwareVer1.Name = "txtFirmwareVer1"
-        Me.txtFirmwareVer1.Size = New System.Drawing.Size(229, 20)
-        Me.txtFirmwareVer1.Text = ""
-        '
-        'LabelControl15
-        '
-        Me.LabelControl15.Location = New System.Drawing.Point(17, 124)
-        Me.LabelControl15.Name = "LabelControl15"
-        Me.LabelControl15.Size = New System.Drawing.Size(100, 15)
-        Me.LabelControl15.Text = "Firmware Version:"
-        '
-        'txtCommSettings1
-        '
-        Me.txtCommSettings1.Location = New System.Drawing.Point(140, 86)
-        Me.txtCommSettings1.Name = "txtCommSettings1"
-        Me.txtCommSettings1.Size = New System.Drawing.Size(229, 20)
-        Me.txtCommSettings1.Text = ""
-        '
-        'LabelControl14
-        '
-        Me.LabelControl14.Location = New System.Drawing.Point(17, 90)
-        Me.LabelControl14.Name = "LabelControl14"
-        Me.LabelControl14.Size = New System.Drawing.Size(139, 15)
-        Me.LabelControl14.Text = "Communication Settings:"
         '
         'txtProductCode
         '
@@ -1346,6 +1301,7 @@ Partial Class XtraUserControl_510
         'XtraTbAlaramHis
         '
         Me.XtraTbAlaramHis.Name = "XtraTbAlaramHis"
+        Me.XtraTbAlaramHis.PageVisible = False
         Me.XtraTbAlaramHis.Size = New System.Drawing.Size(795, 814)
         Me.XtraTbAlaramHis.Text = "Alarm History"
         Me.XtraTbAlaramHis.Controls.Add(Me.pnlCtrlAlarmHistory)
