@@ -478,7 +478,7 @@ Partial Public Class XtraUserControl_510
             Try
                 Index = iIndex
                 blnReadResult = objP510_StandardModbus.ReadInputRegister_StandardModbusP510(bytDeviceNo, iIndex, "", TransmittedFrame)
-                objP510_StandardModbus.SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
+                SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
                 Return blnReadResult
             Catch ex As Exception
 

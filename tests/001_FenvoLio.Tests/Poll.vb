@@ -44,6 +44,20 @@ Public Class Poll
         Next
     End Sub
 
+    <Fact>
+    Public Sub Poll_InStandardModbusRefreshesTheP510PageOpenedAfterTheLink()
+        Dim frm = ScannedForm()
+        frm.navBarGrpPrj510.ItemLinks(0).PerformClick()
+        Assert.True(NextPoll(frm), "no poll")
+        ' The Configuration page opened between polls; a box left stale shows what the poll refreshes.
+        Dim c = frm.XtraUserControl_5101
+        c.XtraTabControl.SelectedTabPageIndex = 1
+        Dim box As Control = c.Controls.Find("txtDLTTripPoint", True).First()
+        box.Text = ""
+        Assert.True(NextPoll(frm), "no poll")
+        Assert.Equal("200.0", box.Text)
+    End Sub
+
     Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
         Dim c As XtraUserControl_CPA = frm.XtraUserControl_CPA1
         ' As a user would, between polls, with the device answering.
