@@ -144,13 +144,13 @@ Partial Class XtraUserControl_Galtatro
 
             'Defrost Wait 
             Dim stdMdF As String = fpSpreadDefrostSection.ActiveSheet.Cells.Item(12, 2).Text
-            ' strMdF holds the cached value before the change and stdMdF the grid value; both go
-            ' to the writer.
-            Dim strMdF As String = (From param In objCoreGaltatroDevice.lstGaltatroParameters Where param.ParameterCode = ParameterConstants.MdF Select param.ParameterValue).Single
+            ' strdSd holds the cached dSd, sent along in the high byte of the same register, and
+            ' stdMdF the grid value; both go to the writer.
+            Dim strdSd As String = (From param In objCoreGaltatroDevice.lstGaltatroParameters Where param.ParameterCode = "dSd" Select param.ParameterValue).Single
             If (From param In objCoreGaltatroDevice.lstGaltatroParameters Where param.ParameterCode = ParameterConstants.MdF Select param.ParameterValue).Single = fpSpreadDefrostSection.ActiveSheet.Cells.Item(12, 2).Text Then
                 blnReturnValue = False
             Else
-                WriteParameter_MdF(strMdF, stdMdF)
+                WriteParameter_MdF(strdSd, stdMdF)
                 blnReturnValue = True
             End If
 

@@ -19,17 +19,22 @@ Public Class clsCoreGaltatro_Device
     ''' <summary>
     ''' Keys under which a decoder or a status grid looks a parameter up when it is not the code:
     ''' code|property=value|... The weekday Hd1 (register 108) is not the Hd1 in minutes that
-    ''' FillByte_152 looks up by ParameterNumber.
+    ''' FillByte_152 looks up by ParameterNumber. A decoder's key for a byte of a register the
+    ''' writers send names the parameter the writer packs there; FillByte_210 stores the P7 reading
+    ''' under code FTF unless its Fd (P7's probe configuration) reads "Not Used".
     ''' </summary>
     Private Shared ReadOnly ParameterKeys As String() = {
         "P1F|ParameterNumber=AI1", "P2F|ParameterNumber=AI2", "P3F|ParameterNumber=AI3", "P4F|ParameterNumber=AI4",
-        "P5F|ParameterNumber=AI5", "P6F|ParameterNumber=AI6", "P7F|ParameterNumber=AI7",
+        "P5F|ParameterNumber=AI5", "P6F|ParameterNumber=AI6", "P7F|ParameterNumber=AI7|ParameterCode=FTF", "P7C|ParameterCode=Fd",
         "i1P|ParameterNumber=DI1|Bit_Position=0", "i2P|ParameterNumber=DI2|Bit_Position=1", "i3P|ParameterNumber=DI3|Bit_Position=2",
         "oA6|ParameterNumber=YV1|ParameterNo=abS", "oA7|ParameterNumber=YV2|ParameterNo=cPF", "oA8|ParameterNumber=YV3|ParameterNo=pFS",
         "oA1|ParameterNumber=OC1|ParameterNo=d1", "oA2|ParameterNumber=OC2|ParameterNo=d2", "oA3|ParameterNumber=OD3|ParameterNo=d3",
         "oA4|ParameterNumber=OD4|ParameterNo=d5", "oA5|ParameterNumber=OD5|ParameterNo=d6",
         "CF|ParameterID=DO5", "CPb|ID=128", "rEF|ID=129", "Unt|ID=195", "tdF|ID=196", "ALC|ID=197", "EdF|ID=198",
-        "Hd1|ParameterNumber="}
+        "Hd1|ParameterNumber=", "idF|ParameterNumber=Hdt", "MPd|ParameterNumber=Drt", "dSd|ParameterNumber=DF",
+        "HPn|RegisterValue=DefrostSetpoint", "HPF|RegisterValue=TimeDefrost_1", "dLi|RegisterValue=ParamForInternalFYidurance",
+        "dLn|RegisterValue=PeriodicDefrostCall", "oCn|ParameterID=Fan_Off_Time", "diC|ParameterID=Fan_On_Time",
+        "dUA|ParameterID=Unused_97", "PEn|ParameterID=Unused_98", "Utn|ParameterID=Unused_99", "Uot|ParameterID=Alarm_Relay_Active_Time"}
 
     ''' <summary>
     ''' Code and description of each parameter, one a line, as the User and Admin sheets list them.

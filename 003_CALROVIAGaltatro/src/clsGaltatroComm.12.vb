@@ -115,20 +115,20 @@ Partial Public Class clsGaltatroComm
     End Sub
 
     ''' <summary>
-    ''' The high byte goes to Ld1 and the low byte to Ld3. Each is capped at 144 for display and
+    ''' The high byte goes to Ld2 and the low byte to Ld1. Each is capped at 144 for display and
     ''' updated only when its raw byte changes.
     ''' </summary>
     Private Sub FillByte_153(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             'For LCD2 and LCD1
-            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld1").Count = 1 Then
+            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld2").Count = 1 Then
                 ' Value and unit are recomputed only when the raw byte differs from the stored
                 ' one. A repeated read of the same byte leaves ParameterValue and Unit as they
                 ' were and writes no log line.
-                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").RawValue <> HighByte Then
+                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").RawValue <> HighByte Then
                     ' The raw byte is stored before the cap, so RawValue keeps what the device
                     ' sent even when the shown value is 144.
-                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").RawValue = HighByte
+                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").RawValue = HighByte
                     clsErrorHandler.LogInfo(" The Value of Ld2 is :" & Convert.ToString(HighByte))
                     ' A byte above 143 is shown as 144 with an empty unit, so every value past
                     ' the limit looks the same. For example, a raw 200 keeps RawValue 200 but
@@ -136,52 +136,6 @@ Partial Public Class clsGaltatroComm
                     If HighByte > 143 Then
                         ' HighByte is passed ByVal, so capping it here changes only the local
                         ' copy and not the caller's byte.
-                        HighByte = 144
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").ParameterValue = HighByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").Unit = ""
-                    Else
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").ParameterValue = HighByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").Unit = "Hrs:Mins"
-                    End If
-                End If
-            End If
-
-            'For LCD4 and LCD3
-            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld3").Count = 1 Then
-                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").RawValue <> LowByte Then
-                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").RawValue = LowByte
-                    clsErrorHandler.LogInfo(" The Value of Ld1 is :" & Convert.ToString(LowByte))
-                    ' The low byte gets the same cap: above 143 it is shown as 144 with no
-                    ' unit, otherwise as "Hrs:Mins".
-                    If LowByte > 143 Then
-                        LowByte = 144
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").ParameterValue = LowByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").Unit = ""
-                    Else
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").ParameterValue = LowByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").Unit = "Hrs:Mins"
-                    End If
-                End If
-            End If
-
-        Catch ex As Exception
-            ErrorHandler.clsErrorHandler.LogError(ex)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' The high byte goes to Ld2 and the low byte to Ld4, with the same change check and 144
-    ''' cap as FillByte_153.
-    ''' </summary>
-    Private Sub FillByte_154(ByVal HighByte As Byte, ByVal LowByte As Byte)
-        Try
-            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld2").Count = 1 Then
-                ' Same rule as Ld1: nothing is updated or logged unless the raw byte has
-                ' changed.
-                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").RawValue <> HighByte Then
-                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").RawValue = HighByte
-                    clsErrorHandler.LogInfo(" The Value of Ld4 is :" & Convert.ToString(HighByte))
-                    If HighByte > 143 Then
                         HighByte = 144
                         objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").ParameterValue = HighByte
                         objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld2").Unit = ""
@@ -193,19 +147,65 @@ Partial Public Class clsGaltatroComm
             End If
 
             'For LCD4 and LCD3
+            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld1").Count = 1 Then
+                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").RawValue <> LowByte Then
+                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").RawValue = LowByte
+                    clsErrorHandler.LogInfo(" The Value of Ld1 is :" & Convert.ToString(LowByte))
+                    ' The low byte gets the same cap: above 143 it is shown as 144 with no
+                    ' unit, otherwise as "Hrs:Mins".
+                    If LowByte > 143 Then
+                        LowByte = 144
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").ParameterValue = LowByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").Unit = ""
+                    Else
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").ParameterValue = LowByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld1").Unit = "Hrs:Mins"
+                    End If
+                End If
+            End If
+
+        Catch ex As Exception
+            ErrorHandler.clsErrorHandler.LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The high byte goes to Ld4 and the low byte to Ld3, with the same change check and 144
+    ''' cap as FillByte_153.
+    ''' </summary>
+    Private Sub FillByte_154(ByVal HighByte As Byte, ByVal LowByte As Byte)
+        Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld4").Count = 1 Then
-                ' Ld4 is updated only on a change, and its low byte is capped at 144 like the
+                ' Same rule as Ld1: nothing is updated or logged unless the raw byte has
+                ' changed.
+                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").RawValue <> HighByte Then
+                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").RawValue = HighByte
+                    clsErrorHandler.LogInfo(" The Value of Ld4 is :" & Convert.ToString(HighByte))
+                    If HighByte > 143 Then
+                        HighByte = 144
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").ParameterValue = HighByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").Unit = ""
+                    Else
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").ParameterValue = HighByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").Unit = "Hrs:Mins"
+                    End If
+                End If
+            End If
+
+            'For LCD4 and LCD3
+            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterNumber = "Ld3").Count = 1 Then
+                ' Ld3 is updated only on a change, and its low byte is capped at 144 like the
                 ' others.
-                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").RawValue <> LowByte Then
-                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").RawValue = LowByte
+                If objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").RawValue <> LowByte Then
+                    objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").RawValue = LowByte
                     clsErrorHandler.LogInfo(" The Value of Ld3 is :" & Convert.ToString(LowByte))
                     If LowByte > 143 Then
                         LowByte = 144
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").ParameterValue = LowByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").Unit = ""
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").ParameterValue = LowByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").Unit = ""
                     Else
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").ParameterValue = LowByte
-                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld4").Unit = "Hrs:Mins"
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").ParameterValue = LowByte
+                        objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterNumber = "Ld3").Unit = "Hrs:Mins"
                     End If
                 End If
             End If

@@ -136,10 +136,10 @@ Public Class clsGaltatroParameters
     End Function
     Public Property ParameterCode() As String
         Get
-            Return _code
+            Return Key("ParameterCode")
         End Get
         Set(ByVal value As String)
-            _code = value
+            _keys("ParameterCode") = value
         End Set
     End Property
     Public Property ParameterID() As String
