@@ -34,7 +34,9 @@ Public Class clsCoreGaltatro_Device
         "Hd1|ParameterNumber=", "idF|ParameterNumber=Hdt", "MPd|ParameterNumber=Drt", "dSd|ParameterNumber=DF",
         "HPn|RegisterValue=DefrostSetpoint", "HPF|RegisterValue=TimeDefrost_1", "dLi|RegisterValue=ParamForInternalFYidurance",
         "dLn|RegisterValue=PeriodicDefrostCall", "oCn|ParameterID=Fan_Off_Time", "diC|ParameterID=Fan_On_Time",
-        "dUA|ParameterID=Unused_97", "PEn|ParameterID=Unused_98", "Utn|ParameterID=Unused_99", "Uot|ParameterID=Alarm_Relay_Active_Time"}
+        "dUA|ParameterID=Unused_97", "PEn|ParameterID=Unused_98", "Utn|ParameterID=Unused_99", "Uot|ParameterID=Alarm_Relay_Active_Time",
+        "Sd2|ParameterID=Defrost3_Daily_Time_Start", "Sd1|ParameterID=Defrost3_Daily_Time_Stop", "Sd4|ParameterID=Defrost4_Daily_Start_Time",
+        "Sd3|ParameterID=Defrost4_Daily_Stop_Time", "Sd6|ParameterID=Defrost5_Daily_Start_Time", "Sd5|ParameterID=Defrost5_Daily_Stop_Time"}
 
     ''' <summary>
     ''' Code and description of each parameter, one a line, as the User and Admin sheets list them.
