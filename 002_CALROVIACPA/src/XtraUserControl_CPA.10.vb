@@ -391,7 +391,7 @@ Partial Public Class XtraUserControl_CPA
 
                 ' The tab index is recorded after the read here, but before the read in
                 ' ReadModbus.
-                objCPA_StandardModbus.SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
+                SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
 
             Catch ex As Exception
                 clsErrorHandler.LogError(ex)

@@ -433,10 +433,9 @@ Partial Public Class XtraUserControl_R1011
             ' that parameter's default.
             Index = iIndex
             blnReadStatus = objR1011_StandardModbus.ReadInputRegister_StandardModbusR1011(bytDeviceNo, iIndex, , TransmittedFrame)
-            ' Here the tab index is stored on the Modbus object rather than in SelectedTabIndex,
-            ' and only after a read that didn't throw. On an exception the function logs it and
-            ' returns False.
-            objR1011_StandardModbus.SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
+            ' Here the tab index is stored only after a read that didn't throw. On an exception
+            ' the function logs it and returns False.
+            SelectedTabIndex = XtraTabControl.SelectedTabPageIndex
             Return blnReadStatus
         Catch ex As Exception
             LogError(ex)

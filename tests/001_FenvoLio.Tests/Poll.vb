@@ -53,18 +53,28 @@ Public Class Poll
         Assert.Equal("199", frm.XtraUserControl_4701.Controls.Find("lblScrollHighTempValue", True).First().Text)
     End Sub
 
-    <Fact>
-    Public Sub Poll_InStandardModbusRefreshesTheP510PageOpenedAfterTheLink()
+    <Theory>
+    <InlineData("CPA", "txtMinONTime", "3")>
+    <InlineData("P510", "txtDLTTripPoint", "200.0")>
+    <InlineData("R1011", "txtMinONTime", "2.5")>
+    Public Sub Poll_InStandardModbusRefreshesTheDevicePageOpenedAfterTheLink(ByVal device As String, ByVal boxName As String, ByVal shown As String)
         Dim frm = ScannedForm()
-        frm.navBarGrpPrj510.ItemLinks(0).PerformClick()
+        Dim c As Object = If(device = "CPA", frm.XtraUserControl_CPA1, If(device = "P510", frm.XtraUserControl_5101, CObj(frm.XtraUserControl_R10111)))
+        CType(If(device = "CPA", frm.navBarGrpCPA, If(device = "P510", frm.navBarGrpPrj510, frm.navBarGrpR1011)), DevExpress.XtraNavBar.NavBarGroup).ItemLinks(0).PerformClick()
         Assert.True(NextPoll(frm), "no poll")
         ' The Configuration page opened between polls; a box left stale shows what the poll refreshes.
-        Dim c = frm.XtraUserControl_5101
-        c.XtraTabControl.SelectedTabPageIndex = 1
-        Dim box As Control = c.Controls.Find("txtDLTTripPoint", True).First()
-        box.Text = ""
-        Assert.True(NextPoll(frm), "no poll")
-        Assert.Equal("200.0", box.Text)
+        ' (A page switched by code leaves the focus in a box, whose range check may speak on closing.)
+        Using d = Dialogs.Answer(DialogResult.OK)
+            Try
+                c.XtraTabControl.SelectedTabPageIndex = 1
+                Dim box As Control = CType(c, Control).Controls.Find(boxName, True).First()
+                box.Text = ""
+                Assert.True(NextPoll(frm), "no poll")
+                Assert.Equal(shown, box.Text)
+            Finally
+                CloseScannedForm()
+            End Try
+        End Using
     End Sub
 
     Private Shared Sub WriteConfig(ByVal frm As XtraFinalMainMenuForm, ByVal minOn As String, ByVal wait As String)
