@@ -47,6 +47,7 @@ Public Class Jobs
             Assert.True(_objfrmMain.uctrlAppConfig.GroupControl2.Visible)
             Assert.Contains("Serial Adapter not detected", d.All)
             Assert.True(Settings.IsCrashed)
+            Assert.True(WaitFor(Function() Not _objfrmMain.BackgroundWorker1.IsBusy, 30000))
             _objfrmMain.tmrCountDown.Stop()
             _objfrmMain.tmrShowTime.Stop()
         End Using
@@ -186,6 +187,7 @@ Public Class Jobs
         frm.intCntDwnTm = 0
         Run(frm, "tmrCountDown_Tick", frm.tmrCountDown, EventArgs.Empty)
         Assert.Contains("05 03 00 00", frm.XtraTroubleshooting1.rtxtFrames.Text)
+        Assert.True(WaitFor(Function() Not frm.BackgroundWorker1.IsBusy, 30000))
         lstCoreP47Device.Clear()
         frm.tmrCountDown.Stop()
     End Sub

@@ -54,6 +54,9 @@ Public Class Rules
         frm.intCntDwnTm = 0
         Run(frm, "tmrCountDown_Tick", frm.tmrCountDown, EventArgs.Empty)
         Assert.DoesNotContain("05 03 00 00", frm.XtraTroubleshooting1.rtxtFrames.Text)
+        ' The poll the tick started restarts the countdown when it ends: stop it after that, or this
+        ' unshown form polls on through the later tests.
+        Assert.True(WaitFor(Function() Not frm.BackgroundWorker1.IsBusy, 30000))
         lstCoreP47Device.Clear()
         frm.tmrCountDown.Stop()
     End Sub
