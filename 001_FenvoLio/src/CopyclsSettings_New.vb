@@ -140,6 +140,7 @@ Public Class CopyclsSettings_New
                 End If
             End If
         Catch ex As Exception
+            LogError(ex)
         End Try
     End Sub
     ''' <summary>
@@ -180,6 +181,7 @@ Public Class CopyclsSettings_New
         Dim strFileContent As String = Nothing
         Dim csrReadFile As New OpenFileDialog()
         Dim strGetFilePath As String
+        Dim blnReadFailed As Boolean = False
         Try
             csrReadFile.Title = "Select Network Configuration File"
             csrReadFile.Filter = "(*.ini)|*.ini"
@@ -200,7 +202,7 @@ Public Class CopyclsSettings_New
                         If (strFileContent <> "") Then
                             strEntirefileTemp(intread) = strFileContent
                             ' Each ID doubles as its own index into arrDeviceId. A non-numeric or
-                            ' out-of-range ID throws, which silently ends the read. Entries stored
+                            ' out-of-range ID throws, which ends the read and is logged. Entries stored
                             ' before that point are kept.
                             arrDeviceId(CInt(strFileContent)) = strFileContent
                         End If
@@ -208,13 +210,15 @@ Public Class CopyclsSettings_New
                         intread = intread + 1
                     Loop
                 Catch ex As Exception
+                    LogError(ex)
+                    blnReadFailed = True
                 End Try
 
                 DIDRFile.Close()
                 DIDRFile = Nothing
 
                 Try
-                    blnStatusUpdate = True
+                    blnStatusUpdate = Not blnReadFailed
                 Catch ex As Exception
                 End Try
 
@@ -239,8 +243,12 @@ Public Class CopyclsSettings_New
             exArray = Process.GetProcessesByName("P55")
             For Each pr In exArray
                 ' If one Kill throws, for example because the process has already exited, the
-                ' remaining P55 processes are left running.
-                pr.Kill()
+                ' error is logged and the remaining P55 processes are still killed.
+                Try
+                    pr.Kill()
+                Catch ex As Exception
+                    LogError(ex)
+                End Try
             Next pr
         Catch ex As Exception
 
