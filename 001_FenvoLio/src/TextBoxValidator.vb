@@ -33,7 +33,7 @@ Public Class TextBoxValidator
         End Select
 
         'Avoid the Context Menu of Text Box
-        TBox.ContextMenu = Nothing
+        TBox.ContextMenu = New ContextMenu()
 
     End Sub
 
