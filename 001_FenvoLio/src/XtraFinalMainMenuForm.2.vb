@@ -167,12 +167,17 @@ Partial Public Class XtraFinalMainMenuForm
                     fillBrush = New System.Drawing.Drawing2D.LinearGradientBrush(objRect, Color.White, Color.Orange, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 End If
                 e.Appearance.ForeColor = System.Drawing.Color.Black
+                fillBrush.Dispose()
 
-                e.Graphics.FillRectangle(New SolidBrush(Color.LimeGreen), e.RealBounds)
+                Using backBrush As New SolidBrush(Color.LimeGreen)
+                    e.Graphics.FillRectangle(backBrush, e.RealBounds)
+                End Using
                 If e.Image IsNot Nothing Then
                     e.Graphics.DrawImageUnscaled(e.Image, imgRect)
                 End If
-                e.Graphics.DrawString(e.Caption, e.Appearance.Font, New SolidBrush(Color.WhiteSmoke), textRect, s)
+                Using textBrush As New SolidBrush(Color.WhiteSmoke)
+                    e.Graphics.DrawString(e.Caption, e.Appearance.Font, textBrush, textRect, s)
+                End Using
                 ' Handled stops the default painting from drawing over this output.
                 e.Handled = True
             End If
