@@ -81,8 +81,8 @@ Public Class XtraFrmSelectModulesToScan
     '*** This Function is to Handle Close Event of Select Device to Scan Form ***
     Private Sub XtraFrmSelectModulesToScan_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        ' A False result keeps the dialog open, and that includes the case where saving threw.
-        If (SelectDevicesToScan() = False) Then
+        ' A False result means saving threw; the dialog stays open only if the user chooses so.
+        If (SelectDevicesToScan() = False) AndAlso MessageBox.Show("Close without saving the selection?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
             e.Cancel = True
         End If
 
@@ -145,8 +145,10 @@ Public Class XtraFrmSelectModulesToScan
             My.Settings.Save()
             Return True
         Catch ex As Exception
-            ' After logging, the function returns the default False, so closing is cancelled.
+            ' After logging and telling the user, the function returns False.
             ErrorHandler.clsErrorHandler.LogError(ex)
+            MessageBox.Show("The selection could not be saved: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
         End Try
 
     End Function
