@@ -138,11 +138,11 @@ Public Class clsMailing
             SendMailToExternalUser = False
             ' An empty or malformed From or To address throws here, before any server contact, and
             ' lands in the general handler.
-            Dim mail As New MailMessage(m_From, m_To)
+            Using mail As New MailMessage(m_From, m_To)
             mail.Subject = m_Subject
             mail.Body = m_Body
             mail.IsBodyHtml = False
-            Dim smtpClient As New SmtpClient()
+            Using smtpClient As New SmtpClient()
             ' Must come before Credentials. Setting UseDefaultCredentials to False clears any
             ' credentials already assigned.
             smtpClient.UseDefaultCredentials = False
@@ -153,6 +153,8 @@ Public Class clsMailing
             ' throws, as does one outside 0 to 65535, and the general handler reports it.
             smtpClient.Port = SMTPPort
             smtpClient.Send(mail)
+            End Using
+            End Using
             SendMailToExternalUser = True
         Catch ex As SmtpException
             ' The return value stays False from the first line of Try.
@@ -171,18 +173,20 @@ Public Class clsMailing
     Public Function SendMailtoVelledexUser() As Boolean
         Try
             SendMailtoVelledexUser = False
-            Dim eml As New MailMessage(m_From, m_To)
+            Using eml As New MailMessage(m_From, m_To)
             eml.Subject = m_Subject
             eml.Body = m_Body
             eml.IsBodyHtml = False
 
-            Dim smtpClient As SmtpClient = New SmtpClient
+            Using smtpClient As SmtpClient = New SmtpClient
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = New System.Net.NetworkCredential("mail.user1", "<SMTP_PASSWORD>")
             smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
             smtpClient.Host = My.Settings.SMTPServer
             smtpClient.Port = My.Settings.SMTPPort
             smtpClient.Send(eml)
+            End Using
+            End Using
             SendMailtoVelledexUser = True
         Catch ex As SmtpException
             MsgBox(ex.Message.ToString())
@@ -209,22 +213,24 @@ Public Class clsMailing
             sCmdLnArr = strCmdLn.Split(";")
             If sCmdLnArr.Length >= 1 Then
                 strToID = sCmdLnArr(0)
-                m_From = sCmdLnArr(1)
+                If sCmdLnArr.Length >= 2 Then m_From = sCmdLnArr(1)
             End If
-            Dim eml As New MailMessage(m_From, strToID)
+            Using eml As New MailMessage(m_From, strToID)
             eml.BodyEncoding = System.Text.Encoding.UTF8
             eml.Subject = m_Subject
             eml.Body = m_Body
             ' Sends as high priority with a UTF-8 body.
             eml.Priority = MailPriority.High
             eml.IsBodyHtml = False
-            Dim smtpClient As SmtpClient = New SmtpClient
+            Using smtpClient As SmtpClient = New SmtpClient
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = New System.Net.NetworkCredential("mail.user2", "<SMTP_PASSWORD>")
             smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
             smtpClient.Host = My.Settings.SMTPServer
             smtpClient.Port = My.Settings.SMTPPort
             smtpClient.Send(eml)
+            End Using
+            End Using
             SendMail_CommandLine = True
 
         Catch ex As Exception
