@@ -189,7 +189,7 @@ Public Class frmUserInformation
 
         Try
 
-            Dim EmailRegEx As New System.Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)/(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}/[0-9]{1,3})(\]?)$")
+            Dim EmailRegEx As New System.Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}|[0-9]{1,3})(\]?)$")
 
             If EmailRegEx.IsMatch(strEmailAddr) = True Then
 
