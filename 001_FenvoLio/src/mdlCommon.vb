@@ -699,7 +699,11 @@ Module mdlCommon
                         .Subject = "Valrerix PerformanceAlert PC Communication Software Registration Information"
                         .Body = strBody
                         .BodyHTML = False
-                        .SendMailtoVelledexUser()
+                        If .SendMailtoVelledexUser() = False Then
+                            blnMailSend = mdlCommon.IsMailSend.NOT_SENT
+                            SaveRegistrationToRegistry()
+                            Exit Sub
+                        End If
                     End With
                 End If
             Catch ex As Exception
@@ -754,6 +758,11 @@ Module mdlCommon
             ' send, the registry therefore holds empty values plus MailSend, while the failure
             ' paths above save the entered values. Moving the clearing below the save would keep
             ' the details.
+            If blnMailSend <> mdlCommon.IsMailSend.SENT Then
+                blnMailSend = mdlCommon.IsMailSend.NOT_SENT
+                SaveRegistrationToRegistry()
+                Exit Sub
+            End If
             strName = ""
             strEMail = ""
             strTitle = ""
@@ -804,8 +813,6 @@ Module mdlCommon
         ' strCallPh is stored as "CellPh". Errors are swallowed, so a failed write leaves no
         ' trace.
         Try
-            Dim rk As Microsoft.Win32.RegistryKey
-            rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\P55\RegInfo", True)
             GetSetting("P55", "RegInfo", "MailSend", blnMailSend)
             SaveSetting("P55", "RegInfo", "Name", strName)
             SaveSetting("P55", "RegInfo", "Title", strTitle)
