@@ -107,9 +107,10 @@ Partial Public Class XtraUserControl_CPA
                 MessageBox.Show("File Saved Successfully", Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End With
         Catch ex As Exception
-            ' Errors are only logged. The success message is skipped and the user gets no other
-            ' notice.
+            ' Errors are logged. The success message is skipped and the user is told the report
+            ' was not saved.
             clsErrorHandler.LogError(ex)
+            MessageBox.Show("History could not be Saved!", Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -336,9 +337,9 @@ Partial Public Class XtraUserControl_CPA
     End Sub
     Private Sub txtMinONTime_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMinONTime.Validating
         If txtMinONTime.Text <> "" Then
-            ' The accepted range is at least 0.1 and below 15, so 15 itself cancels. Empty text is
+            ' The accepted range is at least 0.1 and at most 15. Empty text is
             ' not checked.
-            If CSng(txtMinONTime.Text) >= 15 Then
+            If CSng(txtMinONTime.Text) > 15 Then
                 e.Cancel = True
             ElseIf CSng(txtMinONTime.Text) < 0.1 Then
                 e.Cancel = True
@@ -352,8 +353,8 @@ Partial Public Class XtraUserControl_CPA
 
     Private Sub txtMinOFFTime_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMinOFFTime.Validating
         If txtMinOFFTime.Text <> "" Then
-            ' This uses the same bounds as minimum ON time: at least 0.1 and below 15.
-            If CSng(txtMinOFFTime.Text) >= 15 Then
+            ' This uses the same bounds as minimum ON time: at least 0.1 and at most 15.
+            If CSng(txtMinOFFTime.Text) > 15 Then
                 e.Cancel = True
             ElseIf CSng(txtMinOFFTime.Text) < 0.1 Then
                 e.Cancel = True

@@ -84,13 +84,13 @@ Public Class Jobs
         c.chkEditValues.Checked = True
         Assert.False(c.txtMinONTime.Properties.ReadOnly)
         Assert.True(Dev().CPA_Config.EditConfigurationInfo)
-        c.txtMinONTime.Text = "15"
+        c.txtMinONTime.Text = "16"
         Dim e As New CancelEventArgs
         Run(c, "txtMinONTime_Validating", c.txtMinONTime, e)
         Assert.True(e.Cancel)
         ' While editing, a refresh keeps what was typed.
         c.UpdateUI_ConfigID_CPA()
-        Assert.Equal("15", c.txtMinONTime.Text)
+        Assert.Equal("16", c.txtMinONTime.Text)
     End Sub
 
     ' --- 4. Write asset information ---------------------------------------------------------

@@ -153,8 +153,8 @@ Public Class Rules
                         Run(c, handler, box, e)
                         Return e.Cancel
                     End Function
-        Assert.True(check(c.txtMinONTime, "txtMinONTime_Validating", "15"))
-        Assert.False(check(c.txtMinONTime, "txtMinONTime_Validating", "14.9"))
+        Assert.True(check(c.txtMinONTime, "txtMinONTime_Validating", "15.1"))
+        Assert.False(check(c.txtMinONTime, "txtMinONTime_Validating", "15"))
         Assert.True(check(c.txtMinOFFTime, "txtMinOFFTime_Validating", "0.05"))
         Assert.True(check(c.txtDLTWaittime, "txtDLTWaittime_Validating", "41"))
         Assert.False(check(c.txtDLTWaittime, "txtDLTWaittime_Validating", "10"))
