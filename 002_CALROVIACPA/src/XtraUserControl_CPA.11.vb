@@ -169,7 +169,7 @@ Partial Public Class XtraUserControl_CPA
     End Sub
 
     ''' <summary>
-    ''' The accepted range is 1 to 10. DisplayConfigInfo still ticks the box only for a stored 1.
+    ''' The accepted range is 1 to 10. DisplayConfigInfo ticks the box for a stored 1 to 10.
     ''' </summary>
     Private Sub txtReversePhaseForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtReversePhaseForCPA.Validating
         If txtReversePhaseForCPA.Text <> "" And txtReversePhaseForCPA.Text <> "DISABLED" Then
@@ -407,10 +407,10 @@ Partial Public Class XtraUserControl_CPA
                         End If
 
                         If txtReversePhaseForCPA.Text <> "" AndAlso CDbl(txtReversePhaseForCPA.Text) <> 0 Then
-                            ' Only a stored count of exactly 1 ticks this box, although 1 to 10
-                            ' passes validation. Changing the tick fires
+                            ' A stored count of 1 to 10 ticks this box, the range validation
+                            ' accepts. Changing the tick fires
                             ' chkReversePhaseForCPA_CheckedChanged, and unticking clears the text.
-                            If CInt(txtReversePhaseForCPA.Text) = 1 Then
+                            If CInt(txtReversePhaseForCPA.Text) >= 1 And CInt(txtReversePhaseForCPA.Text) <= 10 Then
                                 chkReversePhaseForCPA.Checked = True
                             Else
                                 chkReversePhaseForCPA.Checked = False
@@ -493,10 +493,10 @@ Partial Public Class XtraUserControl_CPA
 
                 'Auto Save Logged Data
                 If lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveLoggedData = True Then
-                    ' The test is equality, not >=, so a save happens only on a tick that lands in
-                    ' exactly that elapsed second. SaveDataLoggingFile takes no device argument
+                    ' The test is >=, so a save happens on the first tick at or after that elapsed
+                    ' second. SaveDataLoggingFile takes no device argument
                     ' and is called once for each device that matches.
-                    If DateDiff(DateInterval.Second, lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveStartTime, DateTime.Now) = lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveTime Then
+                    If DateDiff(DateInterval.Second, lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveStartTime, DateTime.Now) >= lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveTime Then
                         SaveDataLoggingFile()
                         lstCoreCPADevice.Item(iCounter).CPA_Status.AutoSaveStartTime = DateTime.Now
                     End If
@@ -529,12 +529,11 @@ Partial Public Class XtraUserControl_CPA
                     BackgroundWorkerForDataLogging.RunWorkerAsync()
                 End If
             Else
-                If BackgroundWorkerForDataLogging.IsBusy = True Then
+                If BackgroundWorkerForDataLogging.IsBusy = True AndAlso Not AnyDeviceLoggingEnabled() Then
                     ' CancelAsync throws InvalidOperationException unless
                     ' WorkerSupportsCancellation is True, so the flag is set first. CancelAsync
-                    ' only requests a stop. The loop runs per device, so in one tick an enabled
-                    ' device can start the shared worker and a later disabled device can cancel
-                    ' it.
+                    ' only requests a stop. The shared worker is cancelled only when no device
+                    ' has logging enabled.
                     BackgroundWorkerForDataLogging.WorkerSupportsCancellation = True
                     BackgroundWorkerForDataLogging.CancelAsync()
                 End If
@@ -542,6 +541,13 @@ Partial Public Class XtraUserControl_CPA
         Next
 
     End Sub
+
+    Private Function AnyDeviceLoggingEnabled() As Boolean
+        For iIndex As Integer = 0 To lstCoreCPADevice.Count - 1
+            If lstCoreCPADevice.Item(iIndex).CPA_Status.DataLoggingEnabled = True Then Return True
+        Next
+        Return False
+    End Function
 
 #End Region
 
