@@ -184,10 +184,10 @@ Partial Public Class XtraUserControl_CPA
                         If blnReadConfig Then
                             blnStructureToDevice = objStandardModbus.StructureToDevice_AssetInfo_StandardModbus_CPA(objConfig)
                         End If
-                        ' VB's And does not short-circuit, so the write is attempted even when
-                        ' structuring failed. Success is reported only when both the write and the
+                        ' AndAlso short-circuits, so the write is attempted only when structuring
+                        ' succeeded. Success is reported only when both the write and the
                         ' structuring returned True.
-                        If objStandardModbus.Write_Cofig_AssetInfo_StandardModbus_CPA() And blnStructureToDevice Then
+                        If blnStructureToDevice AndAlso objStandardModbus.Write_Cofig_AssetInfo_StandardModbus_CPA() Then
                             MessageBox.Show("Configuration Values are updated Successfully.", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                         Else
                             MessageBox.Show("Error in saving the information", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
@@ -222,6 +222,7 @@ Partial Public Class XtraUserControl_CPA
         Catch Ex As Exception
             ErrorHandler.clsErrorHandler.LogError(Ex)
             Cursor = Cursors.Default
+            btnWriteLockOutEnable.Enabled = True
         Finally
             WritableModule = 0
             WriteCommandInitialized = False
