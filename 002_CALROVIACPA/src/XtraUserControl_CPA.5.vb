@@ -82,7 +82,7 @@ Partial Public Class XtraUserControl_CPA
                             ' Reads the binary string from its last character, so column 1 gets
                             ' the rightmost bit. For example, "00000101" puts X in columns 1 and
                             ' 3. The string must be at least 8 characters long, or the indexing
-                            ' throws and the empty Catch leaves the remaining rows unfilled.
+                            ' throws and the Catch logs it and clears the alarm history.
                             strSingleBit = S(7 - cnt)
                             FpAlarmHis.Sheets(0).SetText(1, cnt + 1, IIf(strSingleBit = "1", "X", ""))
                         Next
@@ -166,6 +166,8 @@ Partial Public Class XtraUserControl_CPA
 
                         FpAlarmHis.Sheets(0).ClearSelection()
                     Catch ex As Exception
+                        LogError(ex)
+                        Clear_AlarmHistoryScreen()
                     End Try
                 End With
 
