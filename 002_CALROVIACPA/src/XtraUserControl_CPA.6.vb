@@ -99,6 +99,8 @@ Partial Public Class XtraUserControl_CPA
                         strRelayClose = 0
                     End If
                     If FpDataLogging.ActiveSheetIndex = -1 Then
+                        FpDataLogging.ResumeLayout(False)
+                        FpDataLogging.PerformLayout()
                         Exit Sub
                     End If
                     If lstCoreCPADevice(intIndex).CPA_Status.AutoLog Then
@@ -110,7 +112,7 @@ Partial Public Class XtraUserControl_CPA
                             bnDLOK = True
                         ElseIf objSheet_1.GetText(2, 2).Trim <> lstCoreCPADevice(intIndex).CPA_Status.CompressorStatus.Trim Then
                             bnDLOK = True
-                        ElseIf strPrevCompressorAlertStatus(CInt(bytDeviceNo)) <> "" AndAlso objSheet_1.GetText(2, 3).Trim <> strPrevCompressorAlertStatus(CInt(bytDeviceNo)) Then
+                        ElseIf strPrevCompressorAlertStatus(CInt(bytDeviceNo)) <> "" AndAlso objSheet_1.GetText(2, 3).Trim <> IIf(lstCoreCPADevice(intIndex).CPA_Status.Trip.ToLower.ToString = "yes", "TRIP", IIf(lstCoreCPADevice(intIndex).CPA_Status.LockOut.ToLower.ToString = "yes", "LOCKOUT", IIf(lstCoreCPADevice(intIndex).CPA_Status.Warning.Contains("DLT"), "WARNING", "NONE"))) Then
                             bnDLOK = True
                         ElseIf objSheet_1.GetText(2, 4).Trim <> lstCoreCPADevice(intIndex).CPA_Status.DemandInput Then
                             bnDLOK = True
@@ -130,8 +132,8 @@ Partial Public Class XtraUserControl_CPA
                             bnDLOK = True
                         ElseIf objSheet_1.GetText(2, 13).Trim = "None" Then
                             ' A previous DLT of "None" means the reading was below -10. A new row
-                            ' is logged once it rises above -10.
-                            If CSng(lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim) > -10 Then bnDLOK = True
+                            ' is logged once it rises above -10 or is empty.
+                            If lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim = "" OrElse CSng(lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim) > -10 Then bnDLOK = True
                         ElseIf lblThermisterTemp.Text.Contains("° C") Then
                             If objSheet_1.GetText(2, 13).Trim <> IIf(lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim <> "", ConvertToCelsius(lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim).ToString & " ° C", 0) Then
                                 bnDLOK = True
@@ -229,7 +231,9 @@ Partial Public Class XtraUserControl_CPA
                 ' Readings below -10 are logged as "None". The raw TempDLT is treated as
                 ' Fahrenheit: the Celsius branch converts it and the Fahrenheit branch appends it
                 ' unchanged. The unit follows the thermistor label text.
-                If CInt(lstCoreCPADevice(intIndex).CPA_Status.TempDLT) < -10 Then
+                If lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim = "" Then
+                    strDLTStatus = "0"
+                ElseIf CInt(lstCoreCPADevice(intIndex).CPA_Status.TempDLT) < -10 Then
                     strDLTStatus = "None"
                 ElseIf lblThermisterTemp.Text.Contains("° C") Then
                     dblTemp = ConvertToCelsius(lstCoreCPADevice(intIndex).CPA_Status.TempDLT.Trim)
