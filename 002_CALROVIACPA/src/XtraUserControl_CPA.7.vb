@@ -26,9 +26,9 @@ Partial Public Class XtraUserControl_CPA
         Dim xlsDataLog As XlsFile
 
         Try
-            ' hh is the 12-hour clock with no AM/PM marker, so a 01:xx and a 13:xx save on the
-            ' same day get the same stamp.
-            _DateStamp = Format(DateTime.Now, "ddMMMyy_hh.mm.ss")
+            ' HH is the 24-hour clock, so a 01:xx and a 13:xx save on the same day get
+            ' different stamps.
+            _DateStamp = Format(DateTime.Now, "ddMMMyy_HH.mm.ss")
             Me.Cursor = Cursors.WaitCursor
             If SelectedDevice = "CPA" Then
                 ' File_Name starts with a backslash, so txtCurrentPath.Text is expected without a
@@ -391,10 +391,12 @@ Partial Public Class XtraUserControl_CPA
                     ' The bits are joined with welded contactor first and the high discharge line
                     ' temperature check last. Cooling fan, TOC and welded contactor are always 0.
                     _strHex = Bin2Dec(_strUnit(0) + _strUnit(1) + _strUnit(2) + _strUnit(3) + _strUnit(4) + _strUnit(5) + _strUnit(6) + _strUnit(7))
-                    ' When the mask is 0, byte 8 keeps the value read from the module, so
-                    ' unchecking every box does not clear those bits.
+                    ' When the mask is 0, byte 8 is cleared, so unchecking every box clears
+                    ' those bits.
                     If CInt(_strHex) <> 0 Then
                         _byteTempinData(8) = CByte(_strHex)
+                    Else
+                        _byteTempinData(8) = 0
                     End If
                     _byteTempinData = objCPA.Structure_ConfigId_Module_Lockout_CPA_ToDevice(_byteTempinData, objCPAConfig)
                     ' The UI and WritableModule are restored here before exiting. Finally
@@ -445,13 +447,15 @@ Partial Public Class XtraUserControl_CPA
             WritableModule = 0
         Catch ex As Exception
             LogError(ex)
+            WritableModule = 0
             Me.Cursor = Windows.Forms.Cursors.Default
+            MessageBox.Show("Error in saving the information.", P510Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             btnWriteLockOutEnable.Enabled = True
             For _intCntDevice = 0 To lstCoreCPADevice.Count - 1
-                ' Every DeviceID must parse as a Byte here. An empty one throws from this Finally
-                ' block.
-                If Byte.Parse(lstCoreCPADevice(_intCntDevice).CPA_Status.DeviceID) = SelectedDeviceNo Then
+                ' A DeviceID that does not parse as a Byte is skipped here.
+                Dim _bytDeviceID As Byte
+                If Byte.TryParse(lstCoreCPADevice(_intCntDevice).CPA_Status.DeviceID, _bytDeviceID) AndAlso _bytDeviceID = SelectedDeviceNo Then
                     ' This runs on every outcome, including a "No" answer and the missing-module
                     ' return.
                     lstCoreCPADevice(_intCntDevice).CPA_Config.ReadConfigStatus = True

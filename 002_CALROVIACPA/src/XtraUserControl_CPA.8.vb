@@ -121,6 +121,7 @@ Partial Public Class XtraUserControl_CPA
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex) 'Log Error
             Cursor = Cursors.Default
+            MessageBox.Show("Error in saving the information", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             ' Runs on every exit, including the early Exit Sub paths, so WritableModule always
             ' returns to 0 after the attempt.
