@@ -108,7 +108,7 @@ Partial Public Class XtraUserControl_CPA
                     blnUpdated = clsCPAprotocol_SModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_CPA(clsCPAConfig)
                 End If
                 'Writing the Values to Device
-                If (clsCPAprotocol_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA() And blnUpdated) Then
+                If (blnUpdated AndAlso clsCPAprotocol_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA()) Then
                     MessageBox.Show("Configuration Values are updated Successfully.", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Error in saving the information", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -201,7 +201,7 @@ Partial Public Class XtraUserControl_CPA
     ''' <summary>
     ''' Builds an eight-character bit string, most significant bit first. Bit 7 is clear history,
     ''' bit 6 is remote reset, bits 5 to 3 are copied from characters 3 to 5 of strBumpStart, bit 2
-    ''' is 0, bit 1 is bump start, and the last two characters of strBumpStart follow.
+    ''' is 0, bit 1 is bump start, and the last character of strBumpStart follows.
     ''' </summary>
     Private Function ORing(ByVal strBumpStart As String, Optional ByVal Flag As Integer = 0) As String
         Dim strSendCommand As String
@@ -231,7 +231,6 @@ Partial Public Class XtraUserControl_CPA
             strTemp = strTemp & "0"
         End If
 
-        strTemp = strTemp & Mid(strBumpStart, 7, 1)
         strTemp = strTemp & Mid(strBumpStart, 8, 1)
         strSendCommand = strTemp
 
@@ -348,6 +347,7 @@ Partial Public Class XtraUserControl_CPA
             Else
                 lstCoreCPADevice(logId).CPA_Status.DataLoggingEnabled = False
                 'Disabling the logging info
+                chkAutoSave.Visible = False
                 lblAutoSave.Visible = False
                 cmbAutoSaveInterval.Visible = False
                 blnDataLoggingEnabled = False
@@ -444,39 +444,40 @@ Partial Public Class XtraUserControl_CPA
                 .SetColumnWidth(2, 8)
                 .Cells(0, 2).ColumnSpan = 2
                 .Cells(0, 3).Text = "WARNING"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(3, 8)
                 .Cells(0, 3).ColumnSpan = 2
                 .Cells(0, 4).Text = "STATUS"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(4, 8)
                 .SetColumnWidth(5, 8)
                 .Cells(0, 5).Text = "DEMAND"
                 .SetColumnWidth(6, 13)
                 .Cells(0, 6).Text = "FORCED DEMAND"
                 .Cells(0, 7).Text = ""
                 .SetColumnWidth(7, 13)
-                ' The device list is indexed here by device number directly, not by log ID. A
+                ' The device list is indexed here by log ID, not by device number. A
                 ' Phase starting with "S" selects start/run labels; anything else selects T1/T3.
-                If Mid(lstCoreCPADevice(SelectedDeviceNo).CPA_Status.Phase, 1, 1) = "S" Then
+                Dim logId As Integer = ReturnDeviceLogID(SelectedDeviceNo)
+                If Mid(lstCoreCPADevice(logId).CPA_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 7).Text = "CURRENT START"
                 Else
                     .Cells(0, 7).Text = "CURRENT T1"
                 End If
                 .SetColumnWidth(8, 13)
-                If Mid(lstCoreCPADevice(SelectedDeviceNo).CPA_Status.Phase.ToString, 1, 1) = "S" Then
+                If Mid(lstCoreCPADevice(logId).CPA_Status.Phase.ToString, 1, 1) = "S" Then
                     .Cells(0, 8).Text = "CURRENT RUN"
                 Else
                     .Cells(0, 8).Text = "CURRENT T3"
                 End If
                 .SetColumnWidth(9, 13)
                 .Cells(0, 9).Text = "CURRENT VALUES"
-                If Mid(lstCoreCPADevice(SelectedDeviceNo).CPA_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreCPADevice(logId).CPA_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 9).Text = "START CURRENT"
                 Else
                     .Cells(0, 9).Text = "T1 CURRENT"
                 End If
                 .SetColumnWidth(10, 13)
                 .Cells(0, 10).Text = "CURRENT VALUES"
-                If Mid(lstCoreCPADevice(SelectedDeviceNo).CPA_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreCPADevice(logId).CPA_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 10).Text = "RUN CURRENT"
                 Else
                     .Cells(0, 10).Text = "T3 CURRENT"
