@@ -339,7 +339,7 @@ Partial Public Class XtraUserControl_CPA
         If txtMinONTime.Text <> "" Then
             ' The accepted range is at least 0.1 and at most 15. Empty text is
             ' not checked.
-            If CSng(txtMinONTime.Text) > 15 Then
+            If Not IsNumeric(txtMinONTime.Text) OrElse CSng(txtMinONTime.Text) > 15 Then
                 e.Cancel = True
             ElseIf CSng(txtMinONTime.Text) < 0.1 Then
                 e.Cancel = True
@@ -354,7 +354,7 @@ Partial Public Class XtraUserControl_CPA
     Private Sub txtMinOFFTime_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMinOFFTime.Validating
         If txtMinOFFTime.Text <> "" Then
             ' This uses the same bounds as minimum ON time: at least 0.1 and at most 15.
-            If CSng(txtMinOFFTime.Text) > 15 Then
+            If Not IsNumeric(txtMinOFFTime.Text) OrElse CSng(txtMinOFFTime.Text) > 15 Then
                 e.Cancel = True
             ElseIf CSng(txtMinOFFTime.Text) < 0.1 Then
                 e.Cancel = True

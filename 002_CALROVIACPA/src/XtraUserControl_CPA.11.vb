@@ -83,12 +83,12 @@ Partial Public Class XtraUserControl_CPA
     End Sub
 
     ''' <summary>
-    ''' Empty and "DISABLED" skip the check. Other text must parse as an Integer or Integer.Parse
-    ''' throws. Cancelling when the value is outside 2 to 6 raises InvalidValue.
+    ''' Empty and "DISABLED" skip the check. Text that is not an Integer, or a value outside 2 to
+    ''' 6, cancels, which raises InvalidValue.
     ''' </summary>
     Private Sub txtHighDischargeLineTemperatureForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtHighDischargeLineTemperatureForCPA.Validating
         If txtHighDischargeLineTemperatureForCPA.Text <> "" And txtHighDischargeLineTemperatureForCPA.Text <> "DISABLED" Then
-            If Integer.Parse(txtHighDischargeLineTemperatureForCPA.Text) > 6 Then
+            If Not Integer.TryParse(txtHighDischargeLineTemperatureForCPA.Text, Nothing) OrElse Integer.Parse(txtHighDischargeLineTemperatureForCPA.Text) > 6 Then
                 e.Cancel = True
             ElseIf Integer.Parse(txtHighDischargeLineTemperatureForCPA.Text) < 2 Then
                 e.Cancel = True
@@ -116,7 +116,7 @@ Partial Public Class XtraUserControl_CPA
     ''' </summary>
     Private Sub txtSystemTripForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSystemTripForCPA.Validating
         If txtSystemTripForCPA.Text <> "" And txtSystemTripForCPA.Text <> "DISABLED" Then
-            If Integer.Parse(txtSystemTripForCPA.Text) > 10 Then
+            If Not Integer.TryParse(txtSystemTripForCPA.Text, Nothing) OrElse Integer.Parse(txtSystemTripForCPA.Text) > 10 Then
                 e.Cancel = True
             ElseIf Integer.Parse(txtSystemTripForCPA.Text) < 2 Then
                 e.Cancel = True
@@ -145,7 +145,7 @@ Partial Public Class XtraUserControl_CPA
     ''' </summary>
     Private Sub txtLockOutonLockRotorForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtLockOutonLockRotorForCPA.Validating
         If txtLockOutonLockRotorForCPA.Text <> "" And txtLockOutonLockRotorForCPA.Text <> "DISABLED" Then
-            If Integer.Parse(txtLockOutonLockRotorForCPA.Text) > 10 Then
+            If Not Integer.TryParse(txtLockOutonLockRotorForCPA.Text, Nothing) OrElse Integer.Parse(txtLockOutonLockRotorForCPA.Text) > 10 Then
                 e.Cancel = True
             ElseIf Integer.Parse(txtLockOutonLockRotorForCPA.Text) < 2 Then
                 e.Cancel = True
@@ -173,7 +173,7 @@ Partial Public Class XtraUserControl_CPA
     ''' </summary>
     Private Sub txtReversePhaseForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtReversePhaseForCPA.Validating
         If txtReversePhaseForCPA.Text <> "" And txtReversePhaseForCPA.Text <> "DISABLED" Then
-            If Integer.Parse(txtReversePhaseForCPA.Text) > 10 Then
+            If Not Integer.TryParse(txtReversePhaseForCPA.Text, Nothing) OrElse Integer.Parse(txtReversePhaseForCPA.Text) > 10 Then
                 e.Cancel = True
             ElseIf Integer.Parse(txtReversePhaseForCPA.Text) < 1 Then
                 e.Cancel = True
@@ -203,7 +203,7 @@ Partial Public Class XtraUserControl_CPA
     ''' </summary>
     Private Sub txtMissingPhaseForCPA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMissingPhaseForCPA.Validating
         If txtMissingPhaseForCPA.Text <> "" And txtMissingPhaseForCPA.Text <> "DISABLED" Then
-            If Integer.Parse(txtMissingPhaseForCPA.Text) > 10 Then
+            If Not Integer.TryParse(txtMissingPhaseForCPA.Text, Nothing) OrElse Integer.Parse(txtMissingPhaseForCPA.Text) > 10 Then
                 e.Cancel = True
             ElseIf Integer.Parse(txtMissingPhaseForCPA.Text) < 1 Then
                 e.Cancel = True
@@ -219,9 +219,9 @@ Partial Public Class XtraUserControl_CPA
 
     Private Sub txtMM_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMM.Validating
         If txtMM.Text <> "" Then
-            ' CSng accepts fractions, so 12.5 is rejected but 2.5 passes. Non-numeric text throws
-            ' InvalidCastException.
-            If CSng(txtMM.Text) > 12 Then
+            ' CSng accepts fractions, so 12.5 is rejected but 2.5 passes. Non-numeric text
+            ' cancels.
+            If Not IsNumeric(txtMM.Text) OrElse CSng(txtMM.Text) > 12 Then
                 e.Cancel = True
             ElseIf CSng(txtMM.Text) < 1 Then
                 e.Cancel = True
@@ -244,7 +244,7 @@ Partial Public Class XtraUserControl_CPA
     Private Sub txtDD_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDD.Validating
         If txtDD.Text <> "" Then
             ' Only the 1 to 31 bounds are enforced here.
-            If CSng(txtDD.Text) > 31 Then
+            If Not IsNumeric(txtDD.Text) OrElse CSng(txtDD.Text) > 31 Then
                 e.Cancel = True
             ElseIf CSng(txtDD.Text) < 1 Then
                 e.Cancel = True
@@ -266,7 +266,7 @@ Partial Public Class XtraUserControl_CPA
     Private Sub txtIdentificationNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtIdentificationNo.Validating
         If txtIdentificationNo.Text <> "" Then
             ' The range 0 to 255 is what a single byte holds.
-            If CSng(txtIdentificationNo.Text) > 255 Then
+            If Not IsNumeric(txtIdentificationNo.Text) OrElse CSng(txtIdentificationNo.Text) > 255 Then
                 e.Cancel = True
             ElseIf CSng(txtIdentificationNo.Text) < 0 Then
                 e.Cancel = True

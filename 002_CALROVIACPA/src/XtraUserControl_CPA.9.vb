@@ -59,7 +59,7 @@ Partial Public Class XtraUserControl_CPA
       ' An empty box is not checked, so e.Cancel keeps its incoming value. The limits are 10 to 40
       ' inclusive and must match the message in the InvalidValue handler.
       If txtDLTWaittime.Text <> "" Then
-         If Integer.Parse(txtDLTWaittime.Text) > 40 Then
+         If Not Integer.TryParse(txtDLTWaittime.Text, Nothing) OrElse Integer.Parse(txtDLTWaittime.Text) > 40 Then
             e.Cancel = True
          ElseIf Integer.Parse(txtDLTWaittime.Text) < 10 Then
             e.Cancel = True
@@ -92,7 +92,7 @@ Partial Public Class XtraUserControl_CPA
    Private Sub txtOpenCircuitAlarmDelayTime_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtOpenCircuitAlarmDelayTime.Validating
       If txtOpenCircuitAlarmDelayTime.Text <> "" Then
          If SelectedDevice = "P510" Then
-            If Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 360 Then
+            If Not Integer.TryParse(txtOpenCircuitAlarmDelayTime.Text, Nothing) OrElse Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 360 Then
                e.Cancel = True
             ElseIf Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) < 180 Then
                e.Cancel = True
@@ -100,7 +100,7 @@ Partial Public Class XtraUserControl_CPA
                e.Cancel = False
             End If
          ElseIf SelectedDevice = "CPA" Then
-            If Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 180 Then
+            If Not Integer.TryParse(txtOpenCircuitAlarmDelayTime.Text, Nothing) OrElse Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 180 Then
                e.Cancel = True
             ElseIf Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) < 90 Then
                e.Cancel = True
@@ -130,7 +130,7 @@ Partial Public Class XtraUserControl_CPA
    ''' </summary>
    Private Sub txtShortCycling_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtShortCycling.Validating
       If txtShortCycling.Text <> "" Then
-         If Integer.Parse(txtShortCycling.Text) > 480 Then
+         If Not Integer.TryParse(txtShortCycling.Text, Nothing) OrElse Integer.Parse(txtShortCycling.Text) > 480 Then
             e.Cancel = True
          ElseIf Integer.Parse(txtShortCycling.Text) < 2 Then
             e.Cancel = True
@@ -160,7 +160,7 @@ Partial Public Class XtraUserControl_CPA
             If lblThermisterTemp.Text.Contains("° C") Then
                ' The Celsius limits are the Fahrenheit limits converted: (170 − 32) × 5/9 = 76.67
                ' and (286 − 32) × 5/9 = 141.11. Keep both pairs and the message text in step.
-               If CType(txtDLTTripPoint.Text, Double) > 141.11 Then
+               If Not IsNumeric(txtDLTTripPoint.Text) OrElse CType(txtDLTTripPoint.Text, Double) > 141.11 Then
                   e.Cancel = True
                ElseIf CType(txtDLTTripPoint.Text, Double) < 76.67 Then
                   e.Cancel = True
@@ -168,7 +168,7 @@ Partial Public Class XtraUserControl_CPA
                   e.Cancel = False
                End If
             ElseIf lblThermisterTemp.Text.Contains("° F") Then
-               If CType(txtDLTTripPoint.Text, Single) > 286 Then
+               If Not IsNumeric(txtDLTTripPoint.Text) OrElse CType(txtDLTTripPoint.Text, Single) > 286 Then
                   e.Cancel = True
                ElseIf CType(txtDLTTripPoint.Text, Single) < 170 Then
                   e.Cancel = True
@@ -179,7 +179,7 @@ Partial Public Class XtraUserControl_CPA
          ElseIf SelectedDevice = "CPA" Then
             If lblThermisterTemp.Text.Contains("° C") Then
                ' This uses the same conversion for this device: (280 − 32) × 5/9 = 137.78.
-               If CType(txtDLTTripPoint.Text, Double) > 137.78 Then
+               If Not IsNumeric(txtDLTTripPoint.Text) OrElse CType(txtDLTTripPoint.Text, Double) > 137.78 Then
                   e.Cancel = True
                ElseIf CType(txtDLTTripPoint.Text, Double) < 76.67 Then
                   e.Cancel = True
@@ -187,7 +187,7 @@ Partial Public Class XtraUserControl_CPA
                   e.Cancel = False
                End If
             ElseIf lblThermisterTemp.Text.Contains("° F") Then
-               If CType(txtDLTTripPoint.Text, Single) > 280 Then
+               If Not IsNumeric(txtDLTTripPoint.Text) OrElse CType(txtDLTTripPoint.Text, Single) > 280 Then
                   e.Cancel = True
                ElseIf CType(txtDLTTripPoint.Text, Single) < 170 Then
                   e.Cancel = True
