@@ -236,11 +236,12 @@ Public Class clsCPA
                         Rx_Status = Nothing
                     End If
 
-                    'creating the frame which is transmitted and recieved
-                    Make_Tx_frame(Tx_Status)
-                    Make_Rx_Frame(Rx_Status, Err_Status_Msg)
                 Catch ex As Exception
+                    LogError(ex)
                 End Try
+                'creating the frame which is transmitted and recieved
+                Make_Tx_frame(Tx_Status)
+                Make_Rx_Frame(Rx_Status, Err_Status_Msg)
                 ' Reading config id and storing it to the form.
                 If .P510_Config_Read(Tx_Config, Err_AssetConfig_Msg) = 0 Then
                     Rx_Config = .OutData
@@ -273,10 +274,10 @@ Public Class clsCPA
                 ' Reading device info and storing it to the form.               
 
                 If .P510_DeviceID_Regular(Tx_DeviceInfo, Err_DeviceID_Regular_Msg) = 0 Then
-                    ' The decode call sends a further request through objCPAComm before OutData is
-                    ' read on the next line. Keep that in mind before reordering these two lines.
-                    DeviceToStructureDeviceInfo_CPA(.OutData, Index)
+                    ' The decode call sends a further request through objCPAComm, so OutData is
+                    ' stored first. Keep that in mind before reordering these two lines.
                     Rx_DeviceInfo = .OutData
+                    DeviceToStructureDeviceInfo_CPA(.OutData, Index)
                 Else
                     Rx_DeviceInfo = Nothing
                 End If
@@ -582,7 +583,7 @@ Public Class clsCPA
     Public Sub DeviceToStructureDeviceInfo_CPA(ByVal bytdata As Array, ByVal Index As Integer)
         Dim Deviceinfo_P510Info As clsCPA_DeviceInfo
 
-        If bytdata.Length < 13 Then
+        If bytdata.Length < 14 Then
             Exit Sub
         End If
         Deviceinfo_P510Info = lstCoreCPADevice.Item(Index).CPA_Device
@@ -597,8 +598,11 @@ Public Class clsCPA
         ' objCPAComm.OutData. ProductName comes from the regular ID reply passed in; division,
         ' product code and firmware come from this one.
         iRetVal = objCPAComm.P510_DeviceID_Basic("")
+        If iRetVal <> 0 Then
+            Exit Sub
+        End If
         bytdata = objCPAComm.OutData
-        If bytdata.Length < 33 Then
+        If bytdata.Length < 34 Then
             Exit Sub
         End If
         If bytdata.Length <> 0 Then
@@ -918,11 +922,11 @@ Public Class clsCPA
         Try
             If objP510Config.DLTTripPoint <> Nothing Then
                 noni = objP510Config.DLTTripPoint
-                ' Values below 255 go in the low byte with a zero high byte. Larger values are
+                ' Values up to 255 go in the low byte with a zero high byte. Larger values are
                 ' split from their hex text, padded to an even length. Example: 300 becomes "12C",
                 ' then "012C", giving byte 12 = &H01 and byte 13 = &H2C. lenRes is taken before
                 ' padding, so 3- and 4-digit values use the else branch.
-                If Val(noni) < 255 Then
+                If Val(noni) <= 255 Then
                     Indata1(13) = CByte(noni)
                     Indata1(12) = CByte("0")
                 Else
@@ -967,7 +971,7 @@ Public Class clsCPA
                 Indata1(21) = CByte(objP510Config.ReversePhase)
             End If
             If objP510Config.LowVoltageTripSetPoint <> Nothing Then
-                If CDbl(objP510Config.LowVoltageTripSetPoint) < 255 Then
+                If CDbl(objP510Config.LowVoltageTripSetPoint) <= 255 Then
                     Indata1(25) = CByte(objP510Config.LowVoltageTripSetPoint)
                     Indata1(24) = CByte("0")
                 Else
@@ -1280,7 +1284,7 @@ Public Class clsCPA
     ''' </summary>
     Public Sub DeviceToStructureDiagnostic_CPA(ByVal DataReceived As Array, ByVal Index As Integer)
 
-        If DataReceived.Length < 74 Then
+        If DataReceived.Length < 75 Then
             Exit Sub
         End If
         Dim Deviceinfo_P510Diag = lstCoreCPADevice.Item(Index).CPA_DebugInfo
