@@ -65,6 +65,7 @@ Public Class clsCPAComm
     Private m_Indata(7) As Byte
     Private m_Outdata(7) As Byte
     Private m_WriteData As Byte = 0
+    Private m_DiagIndex As Integer = 0
 
     Dim m_intFileNumber As Integer
     Dim m_intRecordNumber As Integer
@@ -413,7 +414,7 @@ Public Class clsCPAComm
 
             ' A reply of 5 bytes or fewer gets one resend before the length check.
             If OutData.Length <= 5 Then
-                If obj_Communication1.SendFrame(InData, OutData, ErrorStatus, NoofRegisters) Then
+                If Not obj_Communication1.SendFrame(InData, OutData, ErrorStatus, NoofRegisters) Then
                     GoTo TimeOut
                 End If
 
@@ -812,6 +813,7 @@ TimeOut:
                         ' InData(8) and InData(9) are passed ByRef, so the valve bytes land
                         ' directly in the frame. A StepperPosition that will not convert to Byte
                         ' throws before anything is sent.
+                        m_DiagIndex = Index
                         Call Diagnostic_ValvePosition(InData(8), InData(9))
                     Else
                         InData(8) = &H0
@@ -1008,7 +1010,7 @@ TimeOut:
     ''' false, and conversion errors go up to the caller.
     ''' </summary>
     Private Function Diagnostic_ValvePosition(ByRef Data1 As Byte, ByRef data2 As Byte) As Decimal
-        With lstCoreCPADevice(DeviceAddress).CPA_DebugInfo
+        With lstCoreCPADevice(m_DiagIndex).CPA_DebugInfo
             If .EnableValve = True Then
                 Dim strValue As String = .StepperPosition
                 Dim strHex As String = Hex(strValue)
