@@ -721,7 +721,7 @@ Public Module mdlCPACommon
         Dim outstring As String
         outstring = ""
         Try
-            Dim i As Byte
+            Dim i As Integer
             If ReceivedFrame IsNot Nothing Then
                 Temp = "Response received"
                 For i = 0 To ReceivedFrame.Length - 1
