@@ -95,7 +95,7 @@ Partial Public Class XtraUserControl_Galtatro
             End If
 
             If (mdlGaltatroCommon.lstActiveAlarms.Count > 0) Then
-                ' Rows 2 to 6 are blanked before alarms are written. Without this, a refresh with
+                ' Rows 2 and below are blanked before alarms are written. Without this, a refresh with
                 ' fewer alarms than the last one would leave stale alarm text below the new
                 ' entries.
                 fpSpreadActiveAlarm.Sheets(0).Cells(2, 0).Text = ""
@@ -103,6 +103,9 @@ Partial Public Class XtraUserControl_Galtatro
                 fpSpreadActiveAlarm.Sheets(0).Cells(4, 0).Text = ""
                 fpSpreadActiveAlarm.Sheets(0).Cells(5, 0).Text = ""
                 fpSpreadActiveAlarm.Sheets(0).Cells(6, 0).Text = ""
+                For pClearIndex As Integer = 7 To fpSpreadActiveAlarm.Sheets(0).RowCount - 1
+                    fpSpreadActiveAlarm.Sheets(0).Cells(pClearIndex, 0).Text = ""
+                Next
 
                 ' Alarm i is written to row 2 + i. For example, the third alarm (index 2) lands in
                 ' row 4.
@@ -113,13 +116,16 @@ Partial Public Class XtraUserControl_Galtatro
                 Next
             Else
                 If (fpSpreadActiveAlarm.Sheets.Count > 0) Then
-                    ' With an empty alarm list, row 2 shows the message and rows 2 to 6 hold no
+                    ' With an empty alarm list, row 2 shows the message and rows 3 and below hold no
                     ' old alarm text.
                     fpSpreadActiveAlarm.Sheets(0).Cells(2, 0).Text = "No Active Alarms "
                     fpSpreadActiveAlarm.Sheets(0).Cells(3, 0).Text = ""
                     fpSpreadActiveAlarm.Sheets(0).Cells(4, 0).Text = ""
                     fpSpreadActiveAlarm.Sheets(0).Cells(5, 0).Text = ""
                     fpSpreadActiveAlarm.Sheets(0).Cells(6, 0).Text = ""
+                    For pClearIndex As Integer = 7 To fpSpreadActiveAlarm.Sheets(0).RowCount - 1
+                        fpSpreadActiveAlarm.Sheets(0).Cells(pClearIndex, 0).Text = ""
+                    Next
                 End If
             End If
         End With
