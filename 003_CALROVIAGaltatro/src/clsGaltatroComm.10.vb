@@ -84,9 +84,9 @@ Partial Public Class clsGaltatroComm
                 Dim LowByteSingle As Integer = LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).RawValue = LowByteSingle
                 ' The low byte is split with integer division and Mod 6, so 45 gives 45 \ 6 = 7
-                ' and 45 Mod 6 = 3, shown as "7:3". The second part is always 0 to 5 and is not
-                ' zero-padded.
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).ParameterValue = CStr(Convert.ToInt32((LowByteSingle) \ 6)) & ":" & CStr(Convert.ToInt32((LowByteSingle) Mod 6))
+                ' and 45 Mod 6 = 3 ten-minute steps, shown as "7:30". The second part is always 00 to
+                ' 50 and is zero-padded.
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).ParameterValue = CStr(Convert.ToInt32((LowByteSingle) \ 6)) & ":" & (((LowByteSingle) Mod 6) * 10).ToString("00")
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).Unit = "Hrs:Mins"
 
             End If
@@ -139,8 +139,8 @@ Partial Public Class clsGaltatroComm
             If (objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.RegisterValue = dxParCabinetLightTime).Count = 1) Then
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).RawValue = LowByte
                 ' This uses the same split as the time-starts value, applied to the byte directly.
-                ' For example, 20 gives "3:2" and 255 gives "42:3".
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).ParameterValue = CStr(Convert.ToInt32((LowByte) \ 6)) & ":" & CStr(Convert.ToInt32((LowByte) Mod 6))
+                ' For example, 20 gives "3:20" and 255 gives "42:30".
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).ParameterValue = CStr(Convert.ToInt32((LowByte) \ 6)) & ":" & (CInt((LowByte) Mod 6) * 10).ToString("00")
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).Unit = "Hrs:Mins"
             End If
 
