@@ -27,7 +27,7 @@ Partial Public Class clsGaltatroComm
             If (From cpm As clsGaltatroParameters In objCoreGaltatroDevice.lstGaltatroParameters Where cpm.ParameterCode = "S1").Count = 1 Then
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "S1").RawValue = LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "S1").ParameterValue = LowByte
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "S1").Unit = "sec"
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "S1").Unit = "hr"
             End If
         Catch ex As Exception
             ' Any exception ends the method after logging, so assignments after the failing one
@@ -51,7 +51,7 @@ Partial Public Class clsGaltatroComm
             If (From cpm As clsGaltatroParameters In objCoreGaltatroDevice.lstGaltatroParameters Where cpm.ParameterCode = "P0").Count = 1 Then
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "P0").RawValue = HighByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "P0").ParameterValue = HighByte
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "P0").Unit = "min"
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(cpm) cpm.ParameterCode = "P0").Unit = ""
             End If
             'Probe calibration (decimals 99.9 / 9.9)
             If (From cpm As clsGaltatroParameters In objCoreGaltatroDevice.lstGaltatroParameters Where cpm.ParameterCode = "P1").Count = 1 Then
