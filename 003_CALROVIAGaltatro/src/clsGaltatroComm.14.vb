@@ -118,19 +118,19 @@ Partial Public Class clsGaltatroComm
     End Sub
 
     ''' <summary>
-    ''' Decodes register 171. Both bytes are copied as plain numbers and labelled "sec".
+    ''' Decodes register 171. Both bytes are copied as plain numbers and given no unit.
     ''' </summary>
     Private Sub FillByte_171(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(p) p.Code = PARA_SMD_Select_the_display_at_start_up).Count = 1 Then
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_display_at_start_up).RawValue = HighByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_display_at_start_up).ParameterValue = HighByte
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_display_at_start_up).Unit = "sec"
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_display_at_start_up).Unit = ""
             End If
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(p) p.Code = PARA_SMD_Select_the_value_displayed_at_start).Count = 1 Then
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_value_displayed_at_start).RawValue = LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_value_displayed_at_start).ParameterValue = LowByte
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_value_displayed_at_start).Unit = "sec"
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Code = PARA_SMD_Select_the_value_displayed_at_start).Unit = ""
             End If
         Catch ex As Exception
             LogError(ex)
