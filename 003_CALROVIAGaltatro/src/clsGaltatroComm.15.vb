@@ -16,10 +16,9 @@ Partial Public Class clsGaltatroComm
         Try
             ' 'FTF'; name="Input Filter After Defrost"; values="Not Used, 0,1111°C/°F"; level="Pr2"; default="0"; var_min="0"; var_max="1111"; step="0"; UOM="navigator=bigstring;noLabel;noUnit";
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterCode = "FTF").Count() = 1 Then
-                ' And evaluates both sides, so the Single on Fd runs even when the Count test is
-                ' false. If Fd is absent, the resulting exception goes to the Catch and FTF keeps
-                ' its previous RawValue.
-                If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterCode = "Fd").Count() = 1 And objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "Fd").ParameterValue.Contains("Not Used") Then
+                ' AndAlso skips the Single on Fd when the Count test is false, so a missing or
+                ' duplicated Fd leads to the conversion branch below.
+                If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.ParameterCode = "Fd").Count() = 1 AndAlso objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "Fd").ParameterValue.Contains("Not Used") Then
                     objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "FTF").RawValue = 0
                 Else
                     ' The high byte comes first. Example: 0x01 and 0x2C give 1 * 256 + 44 = 300.
