@@ -43,8 +43,8 @@ Partial Public Class clsGaltatroComm
     Private Sub ConvertTemperature(ByVal Parameter As String, ByVal Value As Double)
         If Unit_Temperature = UnitOfTemperature.C Then
             ' FormatNumber stores a string with two decimals, using the current regional settings.
-            ' For example, Value 212 gives "100.00".
-            mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).ParameterValue = FormatNumber(((Value - 32) * 5 / 9), 2)
+            ' For example, Value 2120 gives "100.00".
+            mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).ParameterValue = FormatNumber(((Value / 10 - 32) * 5 / 9), 2)
             mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).Unit = "°C"
 
         ElseIf Unit_Temperature = UnitOfTemperature.F Then
@@ -74,7 +74,7 @@ Partial Public Class clsGaltatroComm
             mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).Unit = "PSI"
         ElseIf Unit_Pressure = UnitOfPressure.KPA Then
 
-            mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).ParameterValue = Value * 100
+            mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).ParameterValue = Value * 10
             mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.ParameterName = Parameter).Unit = "KPA"
         End If
 
