@@ -285,7 +285,7 @@ Partial Public Class clsGaltatroComm
             If mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(p) p.DisplayCode = "drt").Count() = 1 Then
                 Dim v As Integer = HighByte * 256 + LowByte
                 mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.DisplayCode = "drt").RawValue = v
-                mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.DisplayCode = "drt").ParameterValue = CStr(v) & " sec"
+                mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.DisplayCode = "drt").ParameterValue = CStr(v)
                 mdlGaltatroCommon.objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.DisplayCode = "drt").Unit = "sec"
             End If
         Catch ex As Exception
