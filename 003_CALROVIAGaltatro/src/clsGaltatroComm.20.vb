@@ -183,7 +183,7 @@ Partial Public Class clsGaltatroComm
                 Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP68").RawValue = i2
                 Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
-                ConvertTemperature("dU9", Temp)
+                ConvertTemperature("dP68", Temp)
             End If
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
