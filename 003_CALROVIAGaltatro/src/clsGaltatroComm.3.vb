@@ -2,9 +2,9 @@ Partial Public Class clsGaltatroComm
 
     Private Function GetAlarmDescription(ByVal Index As Byte) As String
         Try
-            Dim AlarmIndex As Byte = 1
-            ' A code missing from dicTbALmId leaves AlarmIndex at its starting value of 1, so it
-            ' gets the description for case 1.
+            Dim AlarmIndex As Byte = 255
+            ' A code missing from dicTbALmId leaves AlarmIndex at its starting value of 255, so it
+            ' falls to Case Else.
             If dicTbALmId.ContainsKey(Index) Then
                 AlarmIndex = dicTbALmId.Item(Index)
             End If
@@ -183,9 +183,9 @@ Partial Public Class clsGaltatroComm
             ' OutData(6) becomes the most significant eight bits of the packed timestamp and
             ' OutData(4) the least, matching BinaryString below.
             If Not GetAlarmTimeStamp(OutData(4), OutData(5), OutData(6)).Contains("0/0/") Then
-                ' The text is in month/day/year order and is parsed with the current culture's
+                ' The text is in month/day/year order and is parsed with the invariant culture's
                 ' date settings.
-                AlarmObj.DateTime = Convert.ToDateTime(GetAlarmTimeStamp(OutData(4), OutData(5), OutData(6)))
+                AlarmObj.DateTime = Convert.ToDateTime(GetAlarmTimeStamp(OutData(4), OutData(5), OutData(6)), System.Globalization.CultureInfo.InvariantCulture)
             Else
                 AlarmObj.DateTime = Date.Now()
             End If

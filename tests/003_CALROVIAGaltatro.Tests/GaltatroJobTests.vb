@@ -85,6 +85,8 @@ Public Class GaltatroJobTests
 
     <Fact>
     Public Sub Job5_AlarmHistoryListsTheLatestAlarmFirst()
+        ' The program maps the alarm codes at its start (XtraFinalMainMenuForm_Load): code 1 is Error Probe 2.
+        mdlGaltatroCommon.dicTbALmId(1) = 1
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             GaltatroLine.ClickTab(ctl, "Alarm History")
