@@ -283,20 +283,20 @@ Partial Public Class clsGaltatroComm
             strArray = String.Empty
             strBin = String.Empty
             LogInfo("Inside FillByte_FirmwareDate : HighByte: " & Convert.ToString(HighByte) & " LowByte : " & Convert.ToString(LowByte))
-            ' Each byte's binary form is appended without leading zeros. PadLeft then extends the
+            ' Each byte's binary form is padded to 8 digits and appended. PadLeft then extends the
             ' string to at least 15 characters and never truncates, so 16 digits stay 16.
-            strBin = Convert.ToString(Convert.ToInt32(Hex(HighByte), 16), 2)
-            strBin = strBin + Convert.ToString(Convert.ToInt32(Hex(LowByte), 16), 2)
+            strBin = Convert.ToString(Convert.ToInt32(Hex(HighByte), 16), 2).PadLeft(8, "0"c)
+            strBin = strBin + Convert.ToString(Convert.ToInt32(Hex(LowByte), 16), 2).PadLeft(8, "0"c)
 
             LogInfo("Inside FillByte_FirmwareDate : strBinary: " & strBin)
             strArray = strBin.PadLeft(15, CChar("0"))
             LogInfo("Inside FillByte_FirmwareDate : strArray: " & strArray)
 
-            ' Fields are cut by position: year is the last 7 characters, day the 4 characters just
-            ' before them, and month the first 5.
+            ' Fields are cut by position: year is the last 7 characters, day the 5 characters just
+            ' before them, and month the first 4.
             strYear = Bin_To_Dec(Right(strArray, 7))
-            strDay = Bin_To_Dec(Left(Right(strArray, 11), 4))
-            strMonth = Bin_To_Dec(Left(strArray, 5))
+            strDay = Bin_To_Dec(Left(Right(strArray, 12), 5))
+            strMonth = Bin_To_Dec(Left(strArray, 4))
 
             If strDay.Length = 1 Then strDay = "0" & strDay
             If strMonth.Length = 1 Then strMonth = "0" & strMonth
