@@ -70,12 +70,12 @@ Partial Public Class clsGaltatroComm
                 End If
             End If
 
-            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI4").Count = 1 Then
-                objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI4").Single.RawValue = bits1(5)
+            If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI2").Count = 1 Then
+                objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI2").Single.RawValue = bits1(5)
                 If bits1(5) Then
-                    objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI4").Single.ParameterValue = "YES"
+                    objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI2").Single.ParameterValue = "YES"
                 Else
-                    objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI4").Single.ParameterValue = "NO"
+                    objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(l) l.ParameterID = "DI2").Single.ParameterValue = "NO"
                 End If
             End If
 
