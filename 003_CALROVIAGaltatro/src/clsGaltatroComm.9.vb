@@ -331,7 +331,6 @@ Partial Public Class clsGaltatroComm
 
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg").RawValue = HighByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg").ParameterValue = CStr(HighByte)
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg").Unit = "sec"
 
             End If
 
@@ -339,7 +338,6 @@ Partial Public Class clsGaltatroComm
 
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg,").RawValue = LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg,").ParameterValue = CStr(LowByte)
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(p) p.Command = "hxg,").Unit = "sec"
 
             End If
 
