@@ -87,7 +87,7 @@ Partial Public Class clsGaltatroComm
 
     ''' <summary>
     ''' Fills objCoreGaltatroDevice from every register block in a fixed order. The return value
-    ''' reflects only the reads joined by And, not Read_Identification.
+    ''' reflects every read joined by And, Read_Identification included.
     ''' </summary>
     Public Function ReadModbusInputRegister() As Boolean
 
@@ -104,7 +104,7 @@ Partial Public Class clsGaltatroComm
             If WriteCommandInitialized = False Then
                 '===============================ALL INPUT REGISTER READ START=====================================================================================
                 boolStatus = Read_Identification()
-                boolStatus = Read_Alarms()
+                boolStatus = boolStatus And Read_Alarms()
                 ' VB And does not short-circuit, so every later read still runs after one fails;
                 ' the chain ends True only if each of the reads joined by And reports True.
                 boolStatus = boolStatus And ReadFrom_100to104()
@@ -158,11 +158,11 @@ Partial Public Class clsGaltatroComm
             Return boolStatus
 
         Catch ex As Exception
-
+            LogError(ex)
         End Try
     End Function
     ''' <summary>
-    ''' The second pass starts again from Read_Alarms, so only the reads from there on decide the
+    ''' The second pass follows on from the first, so the reads of both passes decide the
     ''' return value.
     ''' </summary>
     Public Function ReadModbusInputRegister1(ByVal iIndex As Integer) As Boolean
@@ -217,7 +217,7 @@ Partial Public Class clsGaltatroComm
                 boolStatus = boolStatus And ReadFrom_150to154()
                 boolStatus = boolStatus And ReadFrom_155to159()
                 '===============================ALL INPUT REGISTER READ END=====================================================================================
-                boolStatus = Read_Alarms()
+                boolStatus = boolStatus And Read_Alarms()
                 boolStatus = boolStatus And ReadFrom_100to104()
                 boolStatus = boolStatus And ReadFrom_405to409()
                 boolStatus = boolStatus And ReadFrom_410to414()
@@ -237,7 +237,7 @@ Partial Public Class clsGaltatroComm
             Return boolStatus
 
         Catch ex As Exception
-
+            LogError(ex)
         End Try
     End Function
 
@@ -264,7 +264,7 @@ Partial Public Class clsGaltatroComm
             Return boolStatus
 
         Catch ex As Exception
-
+            LogError(ex)
         End Try
     End Function
 
