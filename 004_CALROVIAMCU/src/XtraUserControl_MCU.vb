@@ -225,7 +225,7 @@ Partial Public Class XtraUserControl_MCU
                                      ByVal intDeviceNo As Integer,
                                      ByVal intMCUIndex As Integer,
                                      ByVal Device As String,
-                                     Optional ByVal ErrorMessege As String = "",
+                                     Optional ByRef ErrorMessege As String = "",
                                      Optional ByRef TransmittedFrame As String = "") As Boolean
         ' The current tab index is recorded before the read so the read can depend on the selected
         ' tab.
