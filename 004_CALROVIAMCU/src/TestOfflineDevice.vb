@@ -442,7 +442,7 @@ Public Class TestOfflineDevice
         Dim bytes() As Byte = New [Byte](maxBuffLen - 1) {}
         bytes(0) = &H5
         bytes(1) = &H65
-        bytes(2) = &H9A
+        bytes(2) = &H9B
         bytes(3) = &H6
         bytes(4) = &H1
         bytes(5) = &H2D

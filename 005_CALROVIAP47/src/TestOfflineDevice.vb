@@ -474,7 +474,7 @@ Public Class TestOfflineDevice
         Dim abHistoryRecentAlarmOutData(159) As Byte
         abHistoryRecentAlarmOutData(0) = 5
         abHistoryRecentAlarmOutData(1) = 101
-        abHistoryRecentAlarmOutData(2) = 154
+        abHistoryRecentAlarmOutData(2) = 155
         abHistoryRecentAlarmOutData(3) = 6
         abHistoryRecentAlarmOutData(4) = 1
         ' Byte 5 carries 45 in this frame.
