@@ -652,7 +652,7 @@ Partial Public Class XtraUserControl_P47
 
             'Read Modbus Configuration Parameter
             If _blnReadModBus_P47(SelectedDeviceNo) = False Then
-                Clear_StatusScreen()
+                Clear_DeviceInfoScreen()
                 Exit Sub
             End If
             If lstCoreP47Device.Count = 0 Then
