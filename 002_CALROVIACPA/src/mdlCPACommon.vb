@@ -600,7 +600,7 @@ Public Module mdlCPACommon
 
     ''' <summary>
     ''' Searches lstCoreCPADevice for a matching CPA_Status.DeviceID and returns its list position.
-    ''' When nothing matches, the loop ends with no Return and the function yields 0.
+    ''' When nothing matches, it returns -1.
     ''' </summary>
     Public Function ReturnDeviceIndex(ByVal bytDeviceNo As Integer) As Integer
         For i As Integer = 0 To lstCoreCPADevice.Count - 1
@@ -608,6 +608,7 @@ Public Module mdlCPACommon
                 Return i
             End If
         Next
+        Return -1
     End Function
 
     ''' <summary>
@@ -619,6 +620,7 @@ Public Module mdlCPACommon
                 Return i
             End If
         Next
+        Return -1
     End Function
 
     ''' <summary>

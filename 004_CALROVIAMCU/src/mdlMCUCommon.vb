@@ -169,8 +169,7 @@ Public Module mdlMCUCommon
         Return strBin
     End Function
     ''' <summary>
-    ''' Returns the list index whose DeviceID equals bytDeviceNo. With no match it returns 0, the
-    ''' same as a match at index 0.
+    ''' Returns the list index whose DeviceID equals bytDeviceNo. With no match it returns -1.
     ''' </summary>
     Public Function ReturnDeviceLogID(ByVal bytDeviceNo As Integer) As Integer
         Dim cnt As Integer = 0
@@ -179,6 +178,7 @@ Public Module mdlMCUCommon
                 Return cnt
             End If
         Next
+        Return -1
     End Function
     ''' <summary>
     ''' This Function will check whether user entered numeric value or not
@@ -275,9 +275,8 @@ Public Module mdlMCUCommon
             If Not ReceivedFrame Is Nothing Then
                 FullFrame = "Response received"
                 ' Each byte is prefixed by a space, so the hex text follows "<- " with one extra
-                ' space. An empty array fails the conversion of the loop bound to Byte, and the
-                ' exception is logged with no line written.
-                For i As Byte = 0 To ReceivedFrame.Length - 1
+                ' space.
+                For i As Integer = 0 To ReceivedFrame.Length - 1
                     If Len(Hex(ReceivedFrame(i))) <= 1 Then
                         If (Hex(ReceivedFrame(i)) & "") = "" Then
                             ReceivedFrame(i) = "00"

@@ -166,6 +166,7 @@ Public Module mdlP47Common
                 Return intRow
             End If
         Next
+        Return -1
     End Function
 
     ''' <summary>
@@ -253,7 +254,7 @@ Public Module mdlP47Common
     Public Sub Make_Rx_Frame(ByVal ReceivedFrame() As Byte, Optional ByVal ErrorMessage As String = "")
         Dim tempStr As String = ""
         Dim Retval As String = ""
-        Dim i As Byte
+        Dim i As Integer
         Try
             If ReceivedFrame IsNot Nothing Then
                 tempStr = "Response received"

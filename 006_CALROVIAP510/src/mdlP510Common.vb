@@ -220,7 +220,7 @@ Public Module mdlP510Common
     End Sub
 
     ''' <summary>
-    ''' List position of the device whose P510_Status.DeviceID is bytDeviceNo; 0 when none matches.
+    ''' List position of the device whose P510_Status.DeviceID is bytDeviceNo; -1 when none matches.
     ''' </summary>
     Public Function ReturnDeviceLogID(ByVal bytDeviceNo As Integer) As Integer
         For i As Integer = 0 To lstCoreP510Device.Count - 1
@@ -228,6 +228,7 @@ Public Module mdlP510Common
                 Return i
             End If
         Next
+        Return -1
     End Function
 
 End Module

@@ -255,7 +255,7 @@ Public Module mdlR1011Common
     End Function
 
     ''' <summary>
-    ''' Returns the list position of the device whose R1011_Status.DeviceID equals bytDeviceNo, or 0
+    ''' Returns the list position of the device whose R1011_Status.DeviceID equals bytDeviceNo, or -1
     ''' when none matches.
     ''' </summary>
     Public Function ReturnDeviceLogID(ByVal bytDeviceNo As Integer) As Integer
@@ -264,6 +264,7 @@ Public Module mdlR1011Common
                 Return i
             End If
         Next
+        Return -1
     End Function
 
     ''' <summary>
