@@ -251,11 +251,9 @@ Partial Public Class XtraUserControl_CPA
 
     Private Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
-            ' The Fahrenheit value is rounded to one decimal and then CInt rounds to a whole
-            ' degree, so the result is always whole even though the type is Double. For example,
-            ' 225 °F gives 107.2, which is shown as 107. If the conversion throws, the function
-            ' returns its default of 0.
-            ConvertToCelsius = CInt(Math.Round((0.5555555555555556 * (dblFarenTemp - 32)), 1))
+            ' The Celsius value is rounded to one decimal. For example, 225 °F gives 107.2. If the
+            ' conversion throws, the function returns its default of 0.
+            ConvertToCelsius = Math.Round((0.5555555555555556 * (dblFarenTemp - 32)), 1)
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
         End Try

@@ -209,9 +209,8 @@ Public Module mdlMCUCommon
     ''' <remarks></remarks>
     Public Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
-            ' Rounds to one decimal, then CInt rounds to a whole number with ties going to even.
-            ' 100°F gives 37.8 then 38, and 97.7°F gives 36.5 then 36. Returns 0 on error.
-            ConvertToCelsius = CInt(Math.Round((5 / 9) * (dblFarenTemp - 32), 1))
+            ' Rounds to one decimal: 100°F gives 37.8. Returns 0 on error.
+            ConvertToCelsius = Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
         Catch exp As Exception
             ErrorHandler.clsErrorHandler.LogError(exp)
         End Try

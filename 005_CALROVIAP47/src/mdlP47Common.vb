@@ -187,9 +187,8 @@ Public Module mdlP47Common
 
     Public Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
-            ' Rounds twice, first to one decimal and then to a whole number, e.g. 100°F becomes
-            ' 37.8 and then 38. Returns 0 after logging an exception.
-            Dim dblTempInCelsi As Double = CInt(Math.Round((5 / 9) * (dblFarenTemp - 32), 1))
+            ' Rounds to one decimal, e.g. 100°F becomes 37.8. Returns 0 after logging an exception.
+            Dim dblTempInCelsi As Double = Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
             Return dblTempInCelsi
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)

@@ -161,6 +161,7 @@ Partial Public Class XtraUserControl_510
         Catch ex As Exception
             LogError(ex)
             Me.Cursor = Cursors.Default
+            btnWriteLockOutEnable.Enabled = True
         Finally
             ''''Resets to initialized state
             WritableModule = 0
@@ -604,7 +605,7 @@ Partial Public Class XtraUserControl_510
     Private Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
             ' Conversion degree F to degree C. 
-            Dim dblCelsiVal As Double = CInt(Math.Round((5 / 9) * (dblFarenTemp - 32), 1))
+            Dim dblCelsiVal As Double = Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
             Return dblCelsiVal
         Catch ex As Exception
             LogError(ex)

@@ -129,6 +129,7 @@ Partial Public Class XtraUserControl_510
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
             Me.Cursor = Cursors.Default
+            btnWriteConfig.Enabled = True
         Finally
             Me.Cursor = Cursors.Default
             WritableModule = Nothing

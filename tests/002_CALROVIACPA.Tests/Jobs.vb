@@ -63,7 +63,7 @@ Public Class Jobs
         Assert.Equal("180", c.lblSensorTemp.Text)
         c.ConfigureUI_MetricUnits_CPA()
         c.StatusSelected("")
-        Assert.Equal("82", c.lblSensorTemp.Text)
+        Assert.Equal("82.2", c.lblSensorTemp.Text)
     End Sub
 
     ' --- 3. Configuration screen and edit mode ---------------------------------------------
@@ -76,7 +76,7 @@ Public Class Jobs
         Assert.Equal("3", c.txtMinONTime.Text)
         Assert.Equal("2", c.txtMinOFFTime.Text)
         Assert.Equal("12", c.txtShortCycling.Text)
-        Assert.Equal("121", c.txtDLTTripPoint.Text)      ' 250 F
+        Assert.Equal("121.1", c.txtDLTTripPoint.Text)      ' 250 F
         Assert.Equal("20", c.txtDLTWaittime.Text)
         Assert.True(c.chkHighDischargeLineTemperatureForCPA.Checked)
         Assert.True(c.txtMinONTime.Properties.ReadOnly)

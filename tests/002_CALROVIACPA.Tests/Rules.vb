@@ -135,10 +135,10 @@ Public Class Rules
     End Sub
 
     <Fact>
-    Public Sub TemperatureConvertsToWholeDegrees()
+    Public Sub TemperatureConvertsToTenthsOfADegree()
         Dim c As New XtraUserControl_CPA
-        Assert.Equal(107.0, CDbl(Run(c, "ConvertToCelsius", 225.0)))
-        Assert.Equal(-18.0, CDbl(Run(c, "ConvertToCelsius", 0.0)))
+        Assert.Equal(107.2, CDbl(Run(c, "ConvertToCelsius", 225.0)))
+        Assert.Equal(-17.8, CDbl(Run(c, "ConvertToCelsius", 0.0)))
         Assert.Equal(225.0, CDbl(Run(c, "ConvertToFarenheit", 107.0)))
     End Sub
 

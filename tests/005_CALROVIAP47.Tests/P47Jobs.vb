@@ -42,7 +42,7 @@ Public Class P47Jobs
             Assert.Equal(" Normal Operation", Text(c, "lblAlertCodeValue"))
             c.ConfigureUI_MetricUnits()
             c.UpdateUI_Status()
-            Assert.Equal("93", Text(c, "lblScrollHighTempValue"))
+            Assert.Equal("92.8", Text(c, "lblScrollHighTempValue"))
         Finally
             Disconnect()
         End Try

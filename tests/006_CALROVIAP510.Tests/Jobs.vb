@@ -52,7 +52,7 @@ Public Class Jobs
         Assert.True(c.chk60Hz.Checked)
         c.ConfigureUI_MetricUnits_P510()
         c.StatusSelected("")
-        Assert.Equal("82", c.lblSensorTemp.Text)
+        Assert.Equal("82.2", c.lblSensorTemp.Text)
     End Sub
 
     '--- 3. Configuration screen, edit mode and its input checks

@@ -198,10 +198,10 @@ Public Class Rules
     <Fact>
     Public Sub TemperatureUnitConversion()
         Dim c As New XtraUserControl_510
-        Assert.Equal(82.0, Run(c, "ConvertToCelsius", 180.0))
-        Assert.Equal(93.0, Run(c, "ConvertToCelsius", 200.0))
+        Assert.Equal(82.2, Run(c, "ConvertToCelsius", 180.0))
+        Assert.Equal(93.3, Run(c, "ConvertToCelsius", 200.0))
         Assert.Equal(180.0, Run(c, "ConvertToFarenheit", 82.0))
-        Assert.Equal(-18.0, Run(c, "ConvertToCelsius", 0.0))
+        Assert.Equal(-17.8, Run(c, "ConvertToCelsius", 0.0))
     End Sub
 
     <Fact>
