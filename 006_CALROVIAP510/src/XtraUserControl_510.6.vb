@@ -217,7 +217,7 @@ Partial Public Class XtraUserControl_510
                 ' This flag is consumed once and reset here. If the device has no rows yet, the
                 ' sheet is cut back to 4 rows.
                 If mdlP510Common.blnDataLoggingEnabled Then
-                    If mdlP510Common.lstCoreP510Device(intIndex).P510_Status.DataLogRowNo = 1 Then
+                    If intBlankrow = 2 Then
                         mdlP510Common.lstCoreP510Device(intIndex).P510_Status.DataLogRowNo = 2
                         intBlankrow = 2
                         FpDataLogging.Sheets("LogReport" & bytDeviceNo).RowCount = 4
