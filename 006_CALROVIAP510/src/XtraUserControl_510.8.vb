@@ -113,9 +113,9 @@ Partial Public Class XtraUserControl_510
                     blnConfigrationSaved = StandardModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_P510(ConfigData)   'Getting the Configuration Values from the User Interface.
                 End If
 
-                ' VB "And" does not short-circuit, so the write runs even when the structure was
-                ' not filled. Success is reported only when both the fill and the write succeed.
-                blnModuleAndLockoutInfoSaved = StandardModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510() And blnConfigrationSaved 'Writing the Configuration data to the EEROM of the Module.
+                ' The write runs only when the structure was filled. Success is reported only
+                ' when both the fill and the write succeed.
+                blnModuleAndLockoutInfoSaved = blnConfigrationSaved AndAlso StandardModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510() 'Writing the Configuration data to the EEROM of the Module.
                 If blnModuleAndLockoutInfoSaved Then
                     MessageBox.Show("Configuration Values are updated Successfully.", P510Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
@@ -402,7 +402,9 @@ Partial Public Class XtraUserControl_510
     Public Sub populateFpsGrid()
         Dim row As Integer
         Dim col As Integer
+        Dim iDeviceLogID As Integer
         Try
+            iDeviceLogID = ReturnDeviceLogID(SelectedDeviceNo)
             With FpDataLogging.ActiveSheet
                 .RowCount = 12
                 .ColumnCount = 2500
@@ -419,10 +421,10 @@ Partial Public Class XtraUserControl_510
                 .SetColumnWidth(2, 8)
                 .Cells(0, 2).ColumnSpan = 2
                 .Cells(0, 3).Text = "WARNING"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(3, 8)
                 .Cells(0, 3).ColumnSpan = 2
                 .Cells(0, 4).Text = "STATUS"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(4, 8)
 
                 .SetColumnWidth(5, 8)
                 .Cells(0, 5).Text = "DEMAND"
@@ -433,14 +435,14 @@ Partial Public Class XtraUserControl_510
                 .SetColumnWidth(7, 13)
                 ' A phase string starting with "S" labels the current columns as start/run. Any
                 ' other phase labels them T1/T3.
-                If Mid(lstCoreP510Device(SelectedDeviceNo).P510_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreP510Device(iDeviceLogID).P510_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 7).Text = "CURRENT START"
                 Else
                     .Cells(0, 7).Text = "CURRENT T1"
                 End If
 
                 .SetColumnWidth(8, 13)
-                If Mid(lstCoreP510Device(SelectedDeviceNo).P510_Status.Phase.ToString, 1, 1) = "S" Then
+                If Mid(lstCoreP510Device(iDeviceLogID).P510_Status.Phase.ToString, 1, 1) = "S" Then
                     .Cells(0, 8).Text = "CURRENT RUN"
                 Else
                     .Cells(0, 8).Text = "CURRENT T3"
@@ -448,7 +450,7 @@ Partial Public Class XtraUserControl_510
 
                 .SetColumnWidth(9, 13)
                 .Cells(0, 9).Text = "CURRENT VALUES"
-                If Mid(lstCoreP510Device(SelectedDeviceNo).P510_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreP510Device(iDeviceLogID).P510_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 9).Text = "START CURRENT"
                 Else
                     .Cells(0, 9).Text = "T1 CURRENT"
@@ -456,7 +458,7 @@ Partial Public Class XtraUserControl_510
 
                 .SetColumnWidth(10, 13)
                 .Cells(0, 10).Text = "CURRENT VALUES"
-                If Mid(lstCoreP510Device(SelectedDeviceNo).P510_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreP510Device(iDeviceLogID).P510_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 10).Text = "RUN CURRENT"
                 Else
                     .Cells(0, 10).Text = "T3 CURRENT"
@@ -653,18 +655,17 @@ Partial Public Class XtraUserControl_510
 
             strCommand = strCommand & "0"
 
-            ' If no baud branch matches (another rate, or no radio selection), no character is
-            ' added. The string is then seven long and every later bit moves one place lower.
+            ' Any baud but 19200 (9600, another rate, or no radio selection) adds a 0.
             If chkSetBaudRate.Checked Then
                 If rdoBaudRate.SelectedIndex = 0 Then
                     strCommand = strCommand & "1"
-                ElseIf rdoBaudRate.SelectedIndex = 1 Then
+                Else
                     strCommand = strCommand & "0"
                 End If
             Else
                 If PortCommunication1.BaudRate = 19200 Then
                     strCommand = strCommand & "1"
-                ElseIf PortCommunication1.BaudRate = 9600 Then
+                Else
                     strCommand = strCommand & "0"
                 End If
             End If
