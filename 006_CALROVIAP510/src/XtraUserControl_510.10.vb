@@ -18,7 +18,9 @@ Partial Public Class XtraUserControl_510
     ''' </summary>
     Private Sub txtDLTTripPoint_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDLTTripPoint.Validating
         If txtDLTTripPoint.Text <> "" Then
-            If SelectedDevice = "P510" Then
+            If Not IsNumeric(txtDLTTripPoint.Text) Then
+                e.Cancel = True
+            ElseIf SelectedDevice = "P510" Then
                 If lblThermisterTemp.Text.Contains("° C") Then
                     If CDbl(txtDLTTripPoint.Text) > 141.11 Then
                         e.Cancel = True
@@ -82,7 +84,9 @@ Partial Public Class XtraUserControl_510
     ''' </summary>
     Private Sub txtDLTSetPoint_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDLTSetPoint.Validating
         If txtDLTSetPoint.Text <> "" Then
-            If lblThermisterTemp.Text.Contains("° C") Then
+            If Not IsNumeric(txtDLTSetPoint.Text) Then
+                e.Cancel = True
+            ElseIf lblThermisterTemp.Text.Contains("° C") Then
                 If CSng(txtDLTSetPoint.Text) > 135 Then
                     e.Cancel = True
                 ElseIf CSng(txtDLTSetPoint.Text) < 85 Then

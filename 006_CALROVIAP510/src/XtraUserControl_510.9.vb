@@ -248,9 +248,12 @@ Partial Public Class XtraUserControl_510
         If txtHighDischargeLineTemperature.Text <> "" And txtHighDischargeLineTemperature.Text <> "DISABLED" Then
             ' The range is inclusive: 2 through 6 pass, and 1 or 7 cancel. Cancelling raises
             ' InvalidValue, whose message must quote the same bounds.
-            If Integer.Parse(txtHighDischargeLineTemperature.Text) > 6 Then
+            Dim events As Integer
+            If Not Integer.TryParse(txtHighDischargeLineTemperature.Text, events) Then
                 e.Cancel = True
-            ElseIf Integer.Parse(txtHighDischargeLineTemperature.Text) < 2 Then
+            ElseIf events > 6 Then
+                e.Cancel = True
+            ElseIf events < 2 Then
                 e.Cancel = True
             Else
                 e.Cancel = False
@@ -282,9 +285,12 @@ Partial Public Class XtraUserControl_510
     Private Sub txtMissingPhase_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtMissingPhase.Validating
         If txtMissingPhase.Text <> "" And txtMissingPhase.Text <> "DISABLED" Then
             ' Inclusive range of 1 to 10. Empty and "DISABLED" are not checked.
-            If Integer.Parse(txtMissingPhase.Text) > 10 Then
+            Dim events As Integer
+            If Not Integer.TryParse(txtMissingPhase.Text, events) Then
                 e.Cancel = True
-            ElseIf Integer.Parse(txtMissingPhase.Text) < 1 Then
+            ElseIf events > 10 Then
+                e.Cancel = True
+            ElseIf events < 1 Then
                 e.Cancel = True
             Else
                 e.Cancel = False
@@ -309,9 +315,12 @@ Partial Public Class XtraUserControl_510
         If txtLockOutonLockRotor.Text <> "" And txtLockOutonLockRotor.Text <> "DISABLED" Then
             ' Inclusive range of 2 to 10, so 0 and 1 are rejected here even though 0 is what the
             ' checkbox writes for disabled.
-            If Integer.Parse(txtLockOutonLockRotor.Text) > 10 Then
+            Dim events As Integer
+            If Not Integer.TryParse(txtLockOutonLockRotor.Text, events) Then
                 e.Cancel = True
-            ElseIf Integer.Parse(txtLockOutonLockRotor.Text) < 2 Then
+            ElseIf events > 10 Then
+                e.Cancel = True
+            ElseIf events < 2 Then
                 e.Cancel = True
             Else
                 e.Cancel = False
@@ -333,9 +342,12 @@ Partial Public Class XtraUserControl_510
         ' Inclusive range of 10 to 40 minutes. Empty text is accepted, and "DISABLED" gets no
         ' special case here.
         If txtDLTWaittime.Text <> "" Then
-            If Integer.Parse(txtDLTWaittime.Text) > 40 Then
+            Dim waitTime As Integer
+            If Not Integer.TryParse(txtDLTWaittime.Text, waitTime) Then
                 e.Cancel = True
-            ElseIf Integer.Parse(txtDLTWaittime.Text) < 10 Then
+            ElseIf waitTime > 40 Then
+                e.Cancel = True
+            ElseIf waitTime < 10 Then
                 e.Cancel = True
             Else
                 e.Cancel = False
@@ -355,20 +367,25 @@ Partial Public Class XtraUserControl_510
 
     Private Sub txtOpenCircuitAlarmDelayTime_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtOpenCircuitAlarmDelayTime.Validating
         If txtOpenCircuitAlarmDelayTime.Text <> "" Then
+            Dim delayTime As Integer
             ' The allowed delay depends on the device: 180 to 360 minutes for P510, 90 to 180 for
             ' CPA. For any other device, the value is not checked.
             If SelectedDevice = "P510" Then
-                If Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 360 Then
+                If Not Integer.TryParse(txtOpenCircuitAlarmDelayTime.Text, delayTime) Then
                     e.Cancel = True
-                ElseIf Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) < 180 Then
+                ElseIf delayTime > 360 Then
+                    e.Cancel = True
+                ElseIf delayTime < 180 Then
                     e.Cancel = True
                 Else
                     e.Cancel = False
                 End If
             ElseIf SelectedDevice = "CPA" Then
-                If Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) > 180 Then
+                If Not Integer.TryParse(txtOpenCircuitAlarmDelayTime.Text, delayTime) Then
                     e.Cancel = True
-                ElseIf Integer.Parse(txtOpenCircuitAlarmDelayTime.Text) < 90 Then
+                ElseIf delayTime > 180 Then
+                    e.Cancel = True
+                ElseIf delayTime < 90 Then
                     e.Cancel = True
                 Else
                     e.Cancel = False
@@ -394,9 +411,12 @@ Partial Public Class XtraUserControl_510
     Private Sub txtShortCycling_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtShortCycling.Validating
         If txtShortCycling.Text <> "" Then
             ' Inclusive range of 2 to 480 starts per 24 hours. Empty text is accepted.
-            If Integer.Parse(txtShortCycling.Text) > 480 Then
+            Dim cycles As Integer
+            If Not Integer.TryParse(txtShortCycling.Text, cycles) Then
                 e.Cancel = True
-            ElseIf Integer.Parse(txtShortCycling.Text) < 2 Then
+            ElseIf cycles > 480 Then
+                e.Cancel = True
+            ElseIf cycles < 2 Then
                 e.Cancel = True
             Else
                 e.Cancel = False
