@@ -1585,7 +1585,7 @@ Public Class clsP510_StandardModbus
                 Exit Function
             End If
 
-            ReadConfig_ModuleAndLockOutInfo_StandardModbus_P510 = True
+            ReadConfig_ModuleAndLockOutInfo_StandardModbus_P510 = False
 
         Catch ex As Exception
             Call LogError(ex)
