@@ -361,7 +361,9 @@ Partial Public Class XtraUserControl_R1011
         'code for grid populating
 
         Dim Index As Integer
+        Dim intDeviceIndex As Integer
         Try
+            intDeviceIndex = ReturnDeviceLogID(SelectedDeviceNo)
 
             With FpDataLogging.ActiveSheet
                 ' Row 0 holds the headers; 12 rows and 2500 columns are allocated.
@@ -378,40 +380,40 @@ Partial Public Class XtraUserControl_R1011
                 .SetColumnWidth(2, 8)
                 .Cells(0, 2).ColumnSpan = 2
                 .Cells(0, 3).Text = "WARNING"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(3, 8)
                 .Cells(0, 3).ColumnSpan = 2
                 .Cells(0, 4).Text = "STATUS"
-                .SetColumnWidth(2, 8)
+                .SetColumnWidth(4, 8)
                 .SetColumnWidth(5, 8)
                 .Cells(0, 5).Text = "DEMAND"
                 .SetColumnWidth(6, 13)
                 .Cells(0, 6).Text = "FORCED DEMAND"
                 .Cells(0, 7).Text = ""
                 .SetColumnWidth(7, 13)
-                ' lstCoreR1011Device is indexed by SelectedDeviceNo directly here, so the device
-                ' number must also be a valid list position. A Phase starting with "S" gives
+                ' lstCoreR1011Device is indexed by the list position found for SelectedDeviceNo.
+                ' A Phase starting with "S" gives
                 ' start/run labels in columns 7 to 10; any other value gives T1/T3 labels.
-                If Mid(lstCoreR1011Device(SelectedDeviceNo).R1011_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreR1011Device(intDeviceIndex).R1011_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 7).Text = "CURRENT START"
                 Else
                     .Cells(0, 7).Text = "CURRENT T1"
                 End If
                 .SetColumnWidth(8, 13)
-                If Mid(lstCoreR1011Device(SelectedDeviceNo).R1011_Status.Phase.ToString, 1, 1) = "S" Then
+                If Mid(lstCoreR1011Device(intDeviceIndex).R1011_Status.Phase.ToString, 1, 1) = "S" Then
                     .Cells(0, 8).Text = "CURRENT RUN"
                 Else
                     .Cells(0, 8).Text = "CURRENT T3"
                 End If
                 .SetColumnWidth(9, 13)
                 .Cells(0, 9).Text = "CURRENT VALUES"
-                If Mid(lstCoreR1011Device(SelectedDeviceNo).R1011_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreR1011Device(intDeviceIndex).R1011_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 9).Text = "START CURRENT"
                 Else
                     .Cells(0, 9).Text = "T1 CURRENT"
                 End If
                 .SetColumnWidth(10, 13)
                 .Cells(0, 10).Text = "CURRENT VALUES"
-                If Mid(lstCoreR1011Device(SelectedDeviceNo).R1011_Status.Phase, 1, 1) = "S" Then
+                If Mid(lstCoreR1011Device(intDeviceIndex).R1011_Status.Phase, 1, 1) = "S" Then
                     .Cells(0, 10).Text = "RUN CURRENT"
                 Else
                     .Cells(0, 10).Text = "T3 CURRENT"
