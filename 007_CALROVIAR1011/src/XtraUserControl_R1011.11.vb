@@ -244,8 +244,8 @@ Partial Public Class XtraUserControl_R1011
             ' Empty text and the literal "DISABLED" skip the range check entirely.
             If txtHighDischargeLineTemperature.Text <> "" And txtHighDischargeLineTemperature.Text <> "DISABLED" Then
                 ' Text that Int32.Parse rejects, such as "3.5", "-" or a number too large for
-                ' Int32, throws; the Catch only logs it and e.Cancel keeps the value it came in
-                ' with. Accepted range is 2 to 6 inclusive; the message in
+                ' Int32, throws; the Catch logs it and sets e.Cancel. Accepted range is 2 to 6
+                ' inclusive; the message in
                 ' txtHighDischargeLineTemperature_InvalidValue quotes the same limits, so change
                 ' both together.
                 If Int32.Parse(txtHighDischargeLineTemperature.Text) > 6 Then
@@ -260,6 +260,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub txtHighDischargeLineTemperature_InvalidValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles txtHighDischargeLineTemperature.InvalidValue
@@ -284,8 +285,8 @@ Partial Public Class XtraUserControl_R1011
         Try
             If txtMissingPhase.Text <> "" And txtMissingPhase.Text <> "DISABLED" Then
                 ' Accepted range is 1 to 10 inclusive, matching the message in
-                ' txtMissingPhase_InvalidValue. Unparseable text is only logged, as for the
-                ' discharge-temperature count.
+                ' txtMissingPhase_InvalidValue. Unparseable text is logged and rejected, as for
+                ' the discharge-temperature count.
                 If Int32.Parse(txtMissingPhase.Text) > 10 Then
                     e.Cancel = True
                 Else
@@ -298,6 +299,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub txtMissingPhase_InvalidValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles txtMissingPhase.InvalidValue
@@ -334,6 +336,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub txtLockOutonLockRotor_InvalidValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles txtLockOutonLockRotor.InvalidValue
@@ -364,6 +367,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub txtDLTWaittime_InvalidValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles txtDLTWaittime.InvalidValue
@@ -392,6 +396,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
     Private Sub txtOpenCircuitAlarmDelayTime_InvalidValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles txtOpenCircuitAlarmDelayTime.InvalidValue
