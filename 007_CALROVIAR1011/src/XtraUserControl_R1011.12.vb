@@ -6,7 +6,7 @@ Partial Public Class XtraUserControl_R1011
     ''' <summary>
     ''' Accepts whole numbers from 2 to 480 inclusive, the same bounds the InvalidValue message
     ''' states. An empty box is not checked. Text that is not an integer throws into the Catch,
-    ''' which only logs and leaves e.Cancel unset.
+    ''' which logs it and sets e.Cancel.
     ''' </summary>
     Private Sub txtShortCycling_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtShortCycling.Validating
         Try
@@ -21,6 +21,7 @@ Partial Public Class XtraUserControl_R1011
             End If
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
+            e.Cancel = True
         End Try
     End Sub
 
