@@ -124,10 +124,10 @@ Partial Public Class XtraUserControl_R1011
             For i As Integer = 0 To lstCoreR1011Device.Count - 1
                 If lstCoreR1011Device.Item(i).R1011_Status.DataLoggingEnabled = True Then
                     If lstCoreR1011Device.Item(i).R1011_Status.AutoSaveLoggedData = True Then
-                        ' A save happens only on the tick where the whole seconds since
-                        ' AutoSaveStartTime equal AutoSaveTime exactly. Resetting the start time
+                        ' A save happens on the first tick where the whole seconds since
+                        ' AutoSaveStartTime reach AutoSaveTime. Resetting the start time
                         ' right after the save makes the next interval count from this save.
-                        If DateAndTime.DateDiff(DateInterval.Second, lstCoreR1011Device.Item(i).R1011_Status.AutoSaveStartTime, DateTime.Now) = lstCoreR1011Device.Item(i).R1011_Status.AutoSaveTime Then
+                        If DateAndTime.DateDiff(DateInterval.Second, lstCoreR1011Device.Item(i).R1011_Status.AutoSaveStartTime, DateTime.Now) >= lstCoreR1011Device.Item(i).R1011_Status.AutoSaveTime Then
                             SaveDataLoggingFile()
                             lstCoreR1011Device.Item(i).R1011_Status.AutoSaveStartTime = DateTime.Now
                         End If
@@ -206,6 +206,9 @@ Partial Public Class XtraUserControl_R1011
                     ' first row whose column 1 is empty, and each row copies columns 1 to 19.
                     Dim r As Integer = 3
                     index = 3
+                    Do While Fl.GetCellValue(index, 1) IsNot Nothing
+                        index = index + 1
+                    Loop
                     Do While blnRowWithData
                         If Not FToOpen.GetCellValue(r, 1) Is Nothing Then
                             For c As Integer = 1 To 19
@@ -256,11 +259,15 @@ Partial Public Class XtraUserControl_R1011
     ''' <remarks></remarks>
     Private Sub BackgroundWorkerForDataLogging_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerForDataLogging.DoWork
         Try
-            ' Cancellation is checked once, before the loop runs.
+            ' Cancellation is checked before the loop runs and before each device.
             If BackgroundWorkerForDataLogging.CancellationPending Then
                 e.Cancel = True
             End If
             For i As Integer = 0 To lstCoreR1011Device.Count - 1
+                If BackgroundWorkerForDataLogging.CancellationPending Then
+                    e.Cancel = True
+                    Exit For
+                End If
                 If lstCoreR1011Device.Item(i).R1011_Status.DataLoggingEnabled = True Then
                     ' A blank ID is skipped because CInt would throw on it.
                     If lstCoreR1011Device.Item(i).R1011_Device.DeviceID = "" Then Continue For
