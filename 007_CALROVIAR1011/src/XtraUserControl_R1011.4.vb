@@ -312,6 +312,7 @@ Partial Public Class XtraUserControl_R1011
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
             Me.Cursor = Cursors.Default
+            btnWriteLockOutEnable.Enabled = True
         Finally
             WritableModule = 0
             WriteCommandInitialized = False
