@@ -177,7 +177,7 @@ Partial Public Class XtraUserControl_R1011
                         End If
 
                         '--------------  temperature (Thermistor) ------------------//
-                        If .TempDLT > -10 Then
+                        If Not .TempDLT.Trim = "" AndAlso .TempDLT > -10 Then
                             If lblThermisterTemp.Text.Contains("° C") Then
                                 If Not .TempDLT.Trim = "" Then
                                     txtSensorTemp.Text = ConvertToCelsius(.TempDLT)
