@@ -74,7 +74,7 @@ Partial Public Class XtraUserControl_R1011
             With FpDataLogging
                 ' The sheet index is Device - 1, as above.
                 .ActiveSheetIndex = Device - 1
-                .Sheets(Device - 1).Visible = True
+                .Sheets(Device - 1).Visible = False
             End With
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
