@@ -18,7 +18,7 @@ Partial Public Class XtraUserControl_R1011
     ''' added when LogIntervalSetting seconds have passed. The first reading is always logged.
     ''' </summary>
     Public Sub UpdateUI_DataLogR1011(bytDeviceNo As Byte, intIndex As Integer)
-        Dim IsDataLogReq As Boolean
+        Dim IsDataLogReq, blnLayoutSuspended As Boolean
         Dim strRelayStatus, strDemandInput As String
 
         Try
@@ -42,6 +42,7 @@ Partial Public Class XtraUserControl_R1011
                 ' Paired with the ResumeLayout and PerformLayout calls on both logging and
                 ' no-logging paths below.
                 FpDataLogging.SuspendLayout()
+                blnLayoutSuspended = True
 
                 ' DataLogRowNo 1 is raised to 2, so an empty log starts with intBlankrow = 2 and
                 ' skips the comparisons.
@@ -53,7 +54,7 @@ Partial Public Class XtraUserControl_R1011
                 End If
 
                 If blnDataLoggingEnabled Then
-                    If lstCoreR1011Device(intIndex).R1011_Status.DataLogRowNo = 1 Then
+                    If Me.intBlankrow = 2 Then
                         lstCoreR1011Device(intIndex).R1011_Status.DataLogRowNo = 2
                         Me.intBlankrow = 2
                         FpDataLogging.Sheets("LogReport" & bytDeviceNo).RowCount = 3
@@ -98,7 +99,7 @@ Partial Public Class XtraUserControl_R1011
                         ElseIf sheet1.GetText(2, 2).Trim <> lstCoreR1011Device(intIndex).R1011_Status.CompressorStatus.Trim Then
                             IsDataLogReq = True
 
-                        ElseIf strPrevCompressorAlertStatus(bytDeviceNo) <> "" AndAlso sheet1.GetText(2, 3).Trim <> strPrevCompressorAlertStatus(bytDeviceNo) Then
+                        ElseIf sheet1.GetText(2, 3).Trim <> If(lstCoreR1011Device(intIndex).R1011_Status.Trip.ToLower.ToString = "yes", "TRIP", If(lstCoreR1011Device(intIndex).R1011_Status.LockOut.ToLower.ToString = "yes", "LOCKOUT", If(lstCoreR1011Device(intIndex).R1011_Status.Warning.Contains("DLT"), "WARNING", "NONE"))) Then
                             IsDataLogReq = True
 
                         ElseIf sheet1.GetText(2, 4).Trim <> lstCoreR1011Device(intIndex).R1011_Status.RelayStatus.Trim Then
@@ -107,10 +108,10 @@ Partial Public Class XtraUserControl_R1011
                         ElseIf sheet1.GetText(2, 5).Trim <> lstCoreR1011Device(intIndex).R1011_Status.DemandInput Then
                             IsDataLogReq = True
 
-                        ElseIf sheet1.GetText(2, 6).Trim <> lstCoreR1011Device(intIndex).R1011_Status.Solenoid Then
+                        ElseIf sheet1.GetText(2, 6).Trim <> IIf(lstCoreR1011Device(intIndex).R1011_Status.Solenoid.ToString <> "", lstCoreR1011Device(intIndex).R1011_Status.Solenoid, "0") Then
                             IsDataLogReq = True
 
-                        ElseIf sheet1.GetText(2, 7).Trim <> lstCoreR1011Device(intIndex).R1011_Status.SolenoidWorkStatus Then
+                        ElseIf sheet1.GetText(2, 7).Trim <> IIf(lstCoreR1011Device(intIndex).R1011_Status.SolenoidWorkStatus <> "", lstCoreR1011Device(intIndex).R1011_Status.SolenoidWorkStatus, "0") Then
                             IsDataLogReq = True
 
                         ElseIf (sheet1.GetText(2, 8).Trim) <> IIf((lstCoreR1011Device(intIndex).R1011_Status.CurrentCT1.Trim <> ""), lstCoreR1011Device(intIndex).R1011_Status.CurrentCT1.Trim, "0") Then
@@ -175,6 +176,7 @@ Partial Public Class XtraUserControl_R1011
                 End If
 
                 If Not IsDataLogReq Then
+                    blnLayoutSuspended = False
                     Me.FpDataLogging.ResumeLayout(False)
                     Me.FpDataLogging.PerformLayout()
                     Exit Sub
@@ -185,6 +187,8 @@ Partial Public Class XtraUserControl_R1011
 1111:
                 sheet = Me.FpDataLogging.Sheets("LogReport" & bytDeviceNo)
                 sheet.OperationMode = FarPoint.Win.Spread.OperationMode.ReadOnly
+                ' TempDLT is read before any row is added or DataLogRowNo raised.
+                Dim intTempDLT As Integer = CInt(lstCoreR1011Device(intIndex).R1011_Status.TempDLT)
 
                 ' After the first logged row this becomes 3, so later calls take the comparison
                 ' path.
@@ -240,9 +244,8 @@ Partial Public Class XtraUserControl_R1011
                 EXVOpen = IIf(lstCoreR1011Device(intIndex).R1011_Status.EXVOpenPosition.ToString <> "", lstCoreR1011Device(intIndex).R1011_Status.EXVOpenPosition, 0)
 
                 ' CInt throws on a blank or non-numeric TempDLT. The exception reaches the Catch
-                ' below after the row at index 2 has already been inserted and DataLogRowNo
-                ' raised.
-                If CInt(lstCoreR1011Device(intIndex).R1011_Status.TempDLT) < -10 Then
+                ' below before any row has been inserted or DataLogRowNo raised.
+                If intTempDLT < -10 Then
                     TempThermistor = "None"
                 ElseIf (Me.lblThermisterTemp.Text.Contains("° C")) Then
                     TempThermistor = ConvertToCelsius(lstCoreR1011Device(intIndex).R1011_Status.TempDLT.Trim) & " ° C" 'CONVERTED C
@@ -309,6 +312,7 @@ Partial Public Class XtraUserControl_R1011
                 sheet.Cells(2, 0, 2, sheet.ColumnCount - 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
                 sheet = Nothing
 
+                blnLayoutSuspended = False
                 Me.FpDataLogging.ResumeLayout(False)
                 Me.FpDataLogging.PerformLayout()
             End If
@@ -317,6 +321,11 @@ Partial Public Class XtraUserControl_R1011
             clsErrorHandler.LogError(ae)
         Catch ex As Exception
             clsErrorHandler.LogError(ex)
+        Finally
+            If blnLayoutSuspended Then
+                Me.FpDataLogging.ResumeLayout(False)
+                Me.FpDataLogging.PerformLayout()
+            End If
         End Try
     End Sub
 #End Region
