@@ -23,8 +23,8 @@ Partial Public Class XtraUserControl_R1011
         Dim strCurrentDateTime As String
         Try
             'Get current date and time
-            'ddMMMyy_hh.mm.ss
-            strCurrentDateTime = Format(DateTime.Now, "ddMMMyy_hh.mm.ss")
+            'ddMMMyy_HH.mm.ss
+            strCurrentDateTime = Format(DateTime.Now, "ddMMMyy_HH.mm.ss")
             Me.Cursor = Cursors.WaitCursor 'Set the cursor symbol to a "wait cursor"
             'strFileName contains the filename (currentdate&time) into which data is saved
             strFileName = "\R1011_DataLogging_" & strCurrentDateTime & ".xlsx"
@@ -63,27 +63,6 @@ Partial Public Class XtraUserControl_R1011
                         objWorkBook.SetCellValue(DataRowNo + 3, 19, lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.WarningBeingDisplayed(DataRowNo).ToString)
                     Next
 
-                    'Clear each R1011 device Data Logged Parameters collection
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.LoggedDate.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.Alarm.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorRunStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorAlertStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.RelayStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.DemandStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.SolenoidStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.SolenoidWorkStatus.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.StartCurrent.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.RunCurrent.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.PeakCurrentAtStartUp.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.ModuleVoltage.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.EXVOpenPosition.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.ThermistorTemperature.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.AnalogInputVoltage.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.MinimumCapacity.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorRunningCapacity.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CapacityRequestedByAnalogInput.Clear()
-                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.WarningBeingDisplayed.Clear()
-
                 Else
                     'No device associated with this slave ID
                 End If
@@ -104,6 +83,27 @@ Partial Public Class XtraUserControl_R1011
                     ' than the workbook sheet index used above.
                     FpDataLogging.ActiveSheetIndex = lstCoreR1011Device(R1011Dev).R1011_Device.DeviceID - 1
                     lstCoreR1011Device(R1011Dev).R1011_Status.DataLogRowNo = 2
+
+                    'Clear each R1011 device Data Logged Parameters collection
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.LoggedDate.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.Alarm.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorRunStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorAlertStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.RelayStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.DemandStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.SolenoidStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.SolenoidWorkStatus.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.StartCurrent.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.RunCurrent.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.PeakCurrentAtStartUp.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.ModuleVoltage.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.EXVOpenPosition.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.ThermistorTemperature.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.AnalogInputVoltage.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.MinimumCapacity.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CompressorRunningCapacity.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.CapacityRequestedByAnalogInput.Clear()
+                    lstCoreR1011Device(R1011Dev).R1011_DataLogParameters.WarningBeingDisplayed.Clear()
                 End If
             Next
             InitDataLog()
