@@ -314,7 +314,7 @@ Public Class clsR1011Comm
             Txdata(9) = bytModulationPercent
 
             'Unloader Period
-            Txdata(10) = 0
+            Txdata(10) = bytUnloaderPeriod
 
             'Set O impulse width
             Txdata(11) = 0
@@ -408,7 +408,7 @@ Public Class clsR1011Comm
 
             'Response Less
             If OutData.Length <= 5 Then
-                If (obj_Communication1.SendFrame(InData, OutData, ErrorStatus, NoofRegisters) = True) Then
+                If (obj_Communication1.SendFrame(InData, OutData, ErrorStatus, NoofRegisters) = False) Then
                     GoTo FlagTake
                 End If
                
