@@ -354,7 +354,7 @@ Public Class clsR1011_DebugInfo
     End Property
 
 
-    Private blnStepperPosition As String
+    Private blnStepperPosition As String = Boolean.FalseString
 
     Public Property StepperPosition() As Boolean
         Get
