@@ -44,8 +44,8 @@ Partial Public Class clsR1011_StandardModbus
 #Region "Read Configuration  Information in MODBUS Communication from Module 1 "
 
     ''' <summary>
-    ''' Reads 124 holding registers starting at register 120 (function 3). Returns False only when
-    ''' the port is closed or an exception is logged; once SendFrame returns, the result is True.
+    ''' Reads 124 holding registers starting at register 120 (function 3). Returns True only when
+    ''' the reply is longer than 148 bytes; otherwise, or when the port is closed or an exception is logged, it returns False.
     ''' This replaces InData and OutData, so a frame that was built but not yet written is lost.
     ''' </summary>
     Public Function ReadConfig_ModuleAndLockOutInfo_StandardModbus_R1011(Optional ByVal ErrorStatus As String = "") As Boolean
@@ -76,7 +76,7 @@ Partial Public Class clsR1011_StandardModbus
                 blnRes = True
                 Return blnRes
             End If
-            blnRes = True
+            blnRes = False
 
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
