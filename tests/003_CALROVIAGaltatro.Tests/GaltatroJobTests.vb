@@ -99,6 +99,23 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
+    Public Sub Job5_AlarmHistoryKeepsItsDatesUnderADayFirstCulture()
+        Dim objCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Using ctl As New XtraUserControl_Galtatro
+                Assert.True(GaltatroLine.ReadDevice(ctl))
+                GaltatroLine.ClickTab(ctl, "Alarm History")
+                Dim alarms = GaltatroLine.Grid(ctl, "fpSpreadLatest50Alarms")
+                Assert.Equal(CStr(New Date(2024, 4, 25, 9, 15, 0)), alarms.Cells(2, 2).Text)
+                Assert.Equal(CStr(New Date(2024, 3, 7, 9, 15, 0)), alarms.Cells(51, 2).Text)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = objCulture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Job6_SaveHistoryWritesTheParametersToExcel()
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "GaltatroHistory.xlsx")
         If IO.File.Exists(strFile) Then IO.File.Delete(strFile)
