@@ -126,7 +126,7 @@ Partial Public Class clsGaltatroComm
     Private Function GetAlarmTimeStamp(ByVal HBWord1 As Byte, ByVal HBWord2 As Byte, ByVal LBWord2 As Byte) As String
         Dim Min As Byte
         Dim Hour As Byte
-        Dim Date_example As UInt16
+        Dim Year As UInt16
         Dim Month As Byte
         Dim Day As Byte
         Dim BWordTemp As String
@@ -142,13 +142,13 @@ Partial Public Class clsGaltatroComm
         BWordTemp = BWord11 & BWord12 & BWord13
         Min = Convert.ToByte(BWordTemp.Substring(0, 6), 2)
         Hour = Convert.ToByte(BWordTemp.Substring(6, 5), 2)
-        Date_example = 2013 + Convert.ToByte(BWordTemp.Substring(11, 4), 2)
+        Year = 2013 + Convert.ToByte(BWordTemp.Substring(11, 4), 2)
         Month = Convert.ToByte(BWordTemp.Substring(15, 4), 2)
         Day = Convert.ToByte(BWordTemp.Substring(19, 5), 2)
 
         ' Fields are not zero-padded. The example above returns "6/15/2018 14:30", and minute 5
         ' would print as "14:5".
-        Return Month & "/" & Day & "/" & Date_example & " " & Hour & ":" & Min
+        Return Month & "/" & Day & "/" & Year & " " & Hour & ":" & Min
 
     End Function
 
@@ -197,13 +197,13 @@ Partial Public Class clsGaltatroComm
 
             Dim Min As Byte
             Dim Hour As Byte
-            Dim Date_example As UInt16
+            Dim Year As UInt16
             Dim Month As Byte
             Dim Day As Byte
 
             Min = Convert.ToByte(BinaryString.Substring(0, 6), 2)
             Hour = Convert.ToByte(BinaryString.Substring(6, 5), 2)
-            Date_example = 2013 + Convert.ToByte(BinaryString.Substring(11, 4), 2)
+            Year = 2013 + Convert.ToByte(BinaryString.Substring(11, 4), 2)
             Month = Convert.ToByte(BinaryString.Substring(15, 4), 2)
             Day = Convert.ToByte(BinaryString.Substring(19, 5), 2)
 
@@ -231,7 +231,7 @@ Partial Public Class clsGaltatroComm
             writer.WriteLine("Hour - " & CStr(Hour))
             writer.WriteLine("Month - " & CStr(Month))
             writer.WriteLine("Day - " & CStr(Day))
-            writer.WriteLine("Year - " & CStr(Date_example))
+            writer.WriteLine("Year - " & CStr(Year))
             writer.WriteLine("")
             writer.WriteLine("***********************************************************************")
             writer.WriteLine("***********************************************************************")
