@@ -79,14 +79,11 @@ Partial Public Class clsGaltatroComm
             End If
 
             If (objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(x) x.RegisterValue = dxParTimeStarts).Count = 1) Then
-                ' The byte is widened to Integer, so the stored RawValue and the \ and Mod
-                ' arithmetic below work on an Integer.
-                Dim LowByteSingle As Integer = LowByte
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).RawValue = LowByteSingle
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).RawValue = LowByte
                 ' The low byte is split with integer division and Mod 6, so 45 gives 45 \ 6 = 7
                 ' and 45 Mod 6 = 3 ten-minute steps, shown as "7:30". The second part is always 00 to
                 ' 50 and is zero-padded.
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).ParameterValue = CStr(Convert.ToInt32((LowByteSingle) \ 6)) & ":" & (((LowByteSingle) Mod 6) * 10).ToString("00")
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).ParameterValue = CStr(Convert.ToInt32((LowByte) \ 6)) & ":" & (((LowByte) Mod 6) * 10).ToString("00")
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParTimeStarts).Unit = "Hrs:Mins"
 
             End If
