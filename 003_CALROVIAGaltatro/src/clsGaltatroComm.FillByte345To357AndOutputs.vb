@@ -14,11 +14,11 @@ Partial Public Class clsGaltatroComm
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU2").Count = 1 Then
                 ' High byte first: HighByte 1 and LowByte 44 give 300. The product is Integer,
                 ' so the result stays within 0 to 65535.
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 ' RawValue keeps the unsigned word; only the value passed on below goes
                 ' through the two-byte two's-complement helper.
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU2").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU2", Temp)
             End If
         Catch ex As Exception
@@ -33,9 +33,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU3").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU3").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU3", Temp)
             End If
         Catch ex As Exception
@@ -50,9 +50,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU4").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU4").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU4", Temp)
             End If
         Catch ex As Exception
@@ -67,9 +67,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU5").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU5").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU5", Temp)
             End If
         Catch ex As Exception
@@ -84,9 +84,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU6").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU6").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU6", Temp)
             End If
         Catch ex As Exception
@@ -101,9 +101,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU7").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU7").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU7", Temp)
             End If
         Catch ex As Exception
@@ -118,9 +118,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dU8").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dU8").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dU8", Temp)
             End If
         Catch ex As Exception
@@ -135,7 +135,7 @@ Partial Public Class clsGaltatroComm
     Private Sub FillByte_352(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP23").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP23").RawValue = i2
                 ' Mod binds tighter than &, so the string is quotient, dot, remainder. For
                 ' example, 75 gives "12.3".
@@ -152,7 +152,7 @@ Partial Public Class clsGaltatroComm
     Private Sub FillByte_353(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP24").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP24").RawValue = i2
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP24").ParameterValue = Convert.ToInt32(i2 \ 6) & "." & i2 Mod 6
             End If
@@ -167,7 +167,7 @@ Partial Public Class clsGaltatroComm
     Private Sub FillByte_354(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP28").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP28").RawValue = i2
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP28").ParameterValue = Convert.ToInt32(i2 \ 6) & "." & i2 Mod 6
             End If
@@ -180,9 +180,9 @@ Partial Public Class clsGaltatroComm
         Try
             Dim Temp As Double
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP68").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP68").RawValue = i2
-                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(CInt(i2))
+                Temp = TwosComplimentOfTheNumber_SizeTwoBytes(i2)
                 ConvertTemperature("dP68", Temp)
             End If
         Catch ex As Exception
@@ -196,11 +196,11 @@ Partial Public Class clsGaltatroComm
     Private Sub FillByte_356(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP96").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP96").RawValue = i2
                 ' The / operator divides as floating point, so 123 becomes 12.3 and the
                 ' fraction is kept.
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP96").ParameterValue = Convert.ToDouble(i2 / 10)
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP96").ParameterValue = i2 / 10
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP96").Unit = "A"
             End If
         Catch ex As Exception
@@ -214,9 +214,9 @@ Partial Public Class clsGaltatroComm
     Private Sub FillByte_357(ByVal HighByte As Byte, ByVal LowByte As Byte)
         Try
             If objCoreGaltatroDevice.lstGaltatroParameters.Where(Function(r) r.ParameterNo = "dP97").Count = 1 Then
-                Dim i2 As Integer = CInt(HighByte * 256 + LowByte)
+                Dim i2 As Integer = HighByte * 256 + LowByte
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP97").RawValue = i2
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP97").ParameterValue = Convert.ToDouble(i2 / 10)
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP97").ParameterValue = i2 / 10
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(r) r.ParameterNo = "dP97").Unit = "A"
             End If
         Catch ex As Exception
