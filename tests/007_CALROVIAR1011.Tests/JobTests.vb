@@ -371,6 +371,35 @@ Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>Polls and turns data logging on for the one device, saving into strDir.</summary>
+    Private Shared Function LoggingScreen(ByVal strDir As String) As XtraUserControl_R1011
+        Connect(False)
+        blnDataLoggingFileOpened = False
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Assert.True(Poll(uc))
+        SetText(uc, "txtCurrentPath", strDir)
+        Check(uc, "chkLoggingEnable").Checked = True
+        Return uc
+    End Function
+
+    <Fact>
+    Public Sub Job12_DataLogging_AutoLogAddsARowWhenTheDeviceTrips()
+        Dim uc As XtraUserControl_R1011 = LoggingScreen(IO.Path.GetTempPath())
+        Try
+            Assert.True(lstCoreR1011Device(0).R1011_Status.AutoLog)
+            uc.UpdateUI_DataLogR1011(Address, 0)
+            uc.UpdateUI_DataLogR1011(Address, 0)
+            Assert.Equal(1, lstCoreR1011Device(0).R1011_DataLogParameters.LoggedDate.Count)
+            lstCoreR1011Device(0).R1011_Status.Trip = "Yes"
+            uc.UpdateUI_DataLogR1011(Address, 0)
+            Assert.Equal(2, lstCoreR1011Device(0).R1011_DataLogParameters.LoggedDate.Count)
+            Assert.Equal("TRIP", Ctl(Of FarPoint.Win.Spread.FpSpread)(uc, "FpDataLogging").Sheets("LogReport4").GetText(2, 3))
+        Finally
+            Check(uc, "chkLoggingEnable").Checked = False
+            Close(uc)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Job13_TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
