@@ -401,6 +401,20 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job12_DataLogging_AFailedSaveKeepsTheLoggedRows()
+        Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "R1011Log_" & Guid.NewGuid().ToString("N"))
+        Dim uc As XtraUserControl_R1011 = LoggingScreen(strDir)
+        Try
+            uc.UpdateUI_DataLogR1011(Address, 0)
+            Assert.ThrowsAny(Of Exception)(Sub() CallPrivate(uc, "SaveDataLoggingFile"))
+            Assert.Equal(1, lstCoreR1011Device(0).R1011_DataLogParameters.LoggedDate.Count)
+        Finally
+            Check(uc, "chkLoggingEnable").Checked = False
+            Close(uc)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Job13_TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
