@@ -415,6 +415,30 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job12_DataLogging_The24HourReportHoldsTheRowsOfEveryFileOfTheDay()
+        Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "R1011Log_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(strDir)
+        Dim uc As XtraUserControl_R1011 = LoggingScreen(strDir)
+        Try
+            For i As Integer = 1 To 2
+                uc.UpdateUI_DataLogR1011(Address, 0)
+                CallPrivate(uc, "SaveDataLoggingFile")
+                If i = 1 Then Threading.Thread.Sleep(1100)
+            Next
+            Assert.Equal(2, IO.Directory.GetFiles(strDir, "R1011_DataLogging_*.xlsx").Length)
+            CallPrivate(uc, "Generate24HoursReport")
+            Dim xls As New FlexCel.XlsAdapter.XlsFile(IO.Path.Combine(strDir, "R1011_24Hours_DataLogging_" & Today.Day & "-" & Today.Month & "-" & Today.Year & ".xlsx"))
+            xls.ActiveSheet = Address
+            Assert.Equal("12.5", CStr(xls.GetCellValue(3, 9)))
+            Assert.Equal("12.5", CStr(xls.GetCellValue(4, 9)))
+        Finally
+            Check(uc, "chkLoggingEnable").Checked = False
+            Close(uc)
+            IO.Directory.Delete(strDir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Job13_TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
