@@ -439,6 +439,20 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job03_ConfigurationScreen_RefusesAFractionalWaitTime()
+        Connect(False)
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Try
+            Dim e As New System.ComponentModel.CancelEventArgs
+            SetText(uc, "txtDLTWaittime", "45.5")
+            CallPrivate(uc, "txtDLTWaittime_Validating", uc, e)
+            Assert.True(e.Cancel)
+        Finally
+            Close(uc)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Job13_TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
