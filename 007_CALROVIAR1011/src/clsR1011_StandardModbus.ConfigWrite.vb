@@ -93,11 +93,10 @@ Partial Public Class clsR1011_StandardModbus
         ' Write_Cofig_Info_StandardModbus_R1011 sends it. Returns False only when an exception is
         ' logged.
         Dim blnRes As Boolean
-        Dim strStartDelayAfterMainsResetBinary, strOpenCircuitWarningDelayTimeBinary, strHighDischargeTempBinary As String
+        Dim strOpenCircuitWarningDelayTimeBinary As String
         Dim strDLTTripPointBinary, strDLTResetTimeBinary As String
         Dim strMinOFFTimeBinary As String
         Dim strMinONTimeBinary As String
-        Dim blnVal As Boolean
         Dim strHexVal As String
         Dim strLowVoltageTripSetPointBinary As String '28/6
         Dim strProportionalityCoefficientSetBinary As String
@@ -327,13 +326,7 @@ Partial Public Class clsR1011_StandardModbus
         ' when an exception is logged.
         Dim blnRes As Boolean
         Dim bytResetVal As Byte
-        Dim strStartDelayAfterMainsResetBinary, strOpenCircuitWarningDelayTimeBinary, strHighDischargeTempBinary As String
-        Dim strDLTTripPointBinary, strDLTResetTimeBinary As String
-        Dim strMinOFFTimeBinary As String
-        Dim strMinONTimeBinary As String
-        Dim blnVal As Boolean
-        Dim strHexVal As String
-        Dim strLowVoltageTripSetPointBinary As String '28/6
+        Dim strHighDischargeTempBinary As String
         Dim strss As String
         Dim strLockOutonLockotorBinary As String
         Dim strMissingPhaseBinary As String
