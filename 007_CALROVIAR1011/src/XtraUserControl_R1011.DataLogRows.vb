@@ -64,7 +64,6 @@ Partial Public Class XtraUserControl_R1011
                     blnDataLoggingEnabled = False
                 End If
 
-2222:
                 ' Comparisons need a previous row, which sits at index 2 because new rows are
                 ' inserted there.
                 If Me.intBlankrow > 2 Then
@@ -184,7 +183,6 @@ Partial Public Class XtraUserControl_R1011
 
                 Dim sheet As FarPoint.Win.Spread.SheetView
 
-1111:
                 sheet = Me.FpDataLogging.Sheets("LogReport" & bytDeviceNo)
                 sheet.OperationMode = FarPoint.Win.Spread.OperationMode.ReadOnly
                 ' TempDLT is read before any row is added or DataLogRowNo raised.

@@ -424,7 +424,6 @@ Public Class clsR1011Comm
             End If
 
 FlagTake:
-            Dim FailureReasone As Integer = 11111
             R1011_Status = -1
 
         Catch ex As Exception
