@@ -460,7 +460,7 @@ Partial Public Class clsR1011_StandardModbus
     Public Function StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_R1011_3(ByVal objR1011Config As clsR1011_Config) As Boolean
         ' Builds, but does not send, the single-register frame for register 214 in InData.
         Dim blnRes As Boolean
-        Dim strStartDelayAfterMainsResetBinary As String
+        Dim strUnloaderPeriodBinary As String
         Try
 
             ' Eleven bytes: a 7-byte header for one register at 214, 2 data bytes and 2 trailing
@@ -477,16 +477,16 @@ Partial Public Class clsR1011_StandardModbus
             With objR1011Config
 
 
-                ' Despite the variable name, this is UnloaderPeriod, sent as register 214.
-                strStartDelayAfterMainsResetBinary = Hex(.UnloaderPeriod)
-                If strStartDelayAfterMainsResetBinary.ToString.Trim.Length = 4 Then
-                    InData(7) = Val("&H" & strStartDelayAfterMainsResetBinary.ToString.Trim.Substring(0, 2))
-                    InData(8) = Val("&H" & strStartDelayAfterMainsResetBinary.ToString.Trim.Substring(2))
-                ElseIf strStartDelayAfterMainsResetBinary.ToString.Trim.Length = 3 Then
-                    InData(7) = Val("&H" & strStartDelayAfterMainsResetBinary.ToString.Trim.Substring(0, 1))
-                    InData(8) = Val("&H" & strStartDelayAfterMainsResetBinary.ToString.Trim.Substring(1))
-                ElseIf strStartDelayAfterMainsResetBinary.ToString.Trim.Length <= 2 Then
-                    InData(8) = Val("&H" & strStartDelayAfterMainsResetBinary)
+                ' UnloaderPeriod, sent as register 214.
+                strUnloaderPeriodBinary = Hex(.UnloaderPeriod)
+                If strUnloaderPeriodBinary.ToString.Trim.Length = 4 Then
+                    InData(7) = Val("&H" & strUnloaderPeriodBinary.ToString.Trim.Substring(0, 2))
+                    InData(8) = Val("&H" & strUnloaderPeriodBinary.ToString.Trim.Substring(2))
+                ElseIf strUnloaderPeriodBinary.ToString.Trim.Length = 3 Then
+                    InData(7) = Val("&H" & strUnloaderPeriodBinary.ToString.Trim.Substring(0, 1))
+                    InData(8) = Val("&H" & strUnloaderPeriodBinary.ToString.Trim.Substring(1))
+                ElseIf strUnloaderPeriodBinary.ToString.Trim.Length <= 2 Then
+                    InData(8) = Val("&H" & strUnloaderPeriodBinary)
                 End If
 
 
