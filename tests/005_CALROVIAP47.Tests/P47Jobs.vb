@@ -128,6 +128,19 @@ Public Class P47Jobs
     End Sub
 
     <Fact>
+    Public Sub DeviceInformation_AFailedReadBlanksTheDeviceFields()
+        Dim c = NewScreen()
+        Assert.True(Poll(c))
+        c.UpdateUI_DeviceInfo()
+        Assert.Equal("PC-47001", Text(c, "txtProductCode"))
+        Disconnect()                                                            ' the line drops
+        Assert.False(c.ReadModbus_StandardModbus(New clsP47_StandardModbus, Addr, 0, "P47", "", ""))
+        c.UpdateUI_DeviceInfo()
+        Assert.Equal("", Text(c, "txtProductCode"))
+        Assert.Equal("", Text(c, "txtCompressorModelNo"))
+    End Sub
+
+    <Fact>
     Public Sub Commands_ResetClearAlarmAndClearHistory()
         Try
             Dim c = NewScreen()
