@@ -206,6 +206,15 @@ Public Class P47Jobs
     End Sub
 
     <Fact>
+    Public Sub DataLogging_StaysOffForADeviceNoLongerListed()
+        Dim c = NewScreen()
+        SelectedDeviceNo = Addr + 1                                             ' taken off the list
+        Ctl(Of CheckEdit)(c, "chkLoggingEnable").Checked = True
+        Assert.False(lstCoreP47Device(0).P47_Status.DataLoggingEnabled)
+        Assert.False(Ctl(Of System.Windows.Forms.Timer)(c, "TimerForDataLogging").Enabled)
+    End Sub
+
+    <Fact>
     Public Sub TechnicalInformation_TheBulletinShipsBesideThePart()
         Dim pdf As String = Path.Combine(Path.GetDirectoryName(GetType(XtraUserControl_P47).Assembly.Location), "P47_AEB.pdf")
         Assert.True(File.Exists(pdf))
