@@ -44,7 +44,7 @@ Partial Public Class XtraUserControl_MCU
     Public Sub UpdateUI_Status()
         Try
             Dim i As Integer
-            Dim objDuctStat As clsMCU_Status
+            Dim objStatus As clsMCU_Status
 
             ' The address is shown before the read check, so it stays visible even when no data
             ' could be read. Format pads to two digits, e.g. 5 becomes "05".
@@ -68,20 +68,20 @@ Partial Public Class XtraUserControl_MCU
                 ' Device IDs are compared as integers, so "03" matches "3". A non-numeric ID
                 ' throws, is logged, and leaves labels set by earlier matches in place.
                 If (Integer.Parse(lstCoreMCUDevice.Item(i).MCU_Status.DeviceID) = Integer.Parse(SelectedDeviceNo)) Then
-                    objDuctStat = lstCoreMCUDevice.Item(i).MCU_Status
+                    objStatus = lstCoreMCUDevice.Item(i).MCU_Status
 
-                    lblCompRunStatusValue.Text = objDuctStat.CompressorRunStatus
-                    lblCrankCaseHeaderValue.Text = objDuctStat.CrankcaseHeaterStatus
-                    lblOATSensorStatusValue.Text = objDuctStat.OATSensorStatus
-                    lblDimandYValue.Text = objDuctStat.DemandY
-                    lblDemandY2Value.Text = objDuctStat.DemandY2
-                    lblAlertCodeValue.Text = objDuctStat.AlertCode
-                    lblDCSOLStatusValue.Text = objDuctStat.DCSOLStatus
-                    lblAmbTempValue.Text = objDuctStat.AmbTemp
-                    lblCompCurrValue.Text = objDuctStat.CompressorCurrent
-                    lblAlertBeingDispValue.Text = objDuctStat.AlertBeingDisp
+                    lblCompRunStatusValue.Text = objStatus.CompressorRunStatus
+                    lblCrankCaseHeaderValue.Text = objStatus.CrankcaseHeaterStatus
+                    lblOATSensorStatusValue.Text = objStatus.OATSensorStatus
+                    lblDimandYValue.Text = objStatus.DemandY
+                    lblDemandY2Value.Text = objStatus.DemandY2
+                    lblAlertCodeValue.Text = objStatus.AlertCode
+                    lblDCSOLStatusValue.Text = objStatus.DCSOLStatus
+                    lblAmbTempValue.Text = objStatus.AmbTemp
+                    lblCompCurrValue.Text = objStatus.CompressorCurrent
+                    lblAlertBeingDispValue.Text = objStatus.AlertBeingDisp
 
-                    objDuctStat = Nothing
+                    objStatus = Nothing
                 End If
             Next
         Catch ex As Exception
@@ -94,7 +94,7 @@ Partial Public Class XtraUserControl_MCU
     ''' <remarks></remarks>
     Public Sub UpdateUI_Config()
         Dim i As Integer
-        Dim objDuctStat As clsMCU_Config
+        Dim objConfig As clsMCU_Config
 
         Try
             ' A failed read clears the firmware and time table fields but leaves chkEditValues as
@@ -117,19 +117,19 @@ Partial Public Class XtraUserControl_MCU
             For i = 0 To lstCoreMCUDevice.Count - 1
                 ' Matching uses the status DeviceID even though the values come from MCU_Config.
                 If (Integer.Parse(lstCoreMCUDevice.Item(i).MCU_Status.DeviceID) = Integer.Parse(SelectedDeviceNo)) Then
-                    objDuctStat = lstCoreMCUDevice.Item(i).MCU_Config
+                    objConfig = lstCoreMCUDevice.Item(i).MCU_Config
 
                     ' The device's edit flag drives the checkbox. When the device reports true,
                     ' the box becomes checked and later calls return early above, freezing these
                     ' fields until it is cleared.
-                    chkEditValues.Checked = objDuctStat.EditConfigurationInfo
+                    chkEditValues.Checked = objConfig.EditConfigurationInfo
 
-                    If objDuctStat.EditConfigurationInfo = False Then
-                        txtFirmwareVer.Text = objDuctStat.FirmWareVer
-                        txtAlgrthmTimeTable.Text = objDuctStat.AlgorithmTimeTable
+                    If objConfig.EditConfigurationInfo = False Then
+                        txtFirmwareVer.Text = objConfig.FirmWareVer
+                        txtAlgrthmTimeTable.Text = objConfig.AlgorithmTimeTable
                     End If
 
-                    objDuctStat = Nothing
+                    objConfig = Nothing
                 End If
             Next
         Catch ex As Exception
@@ -142,14 +142,14 @@ Partial Public Class XtraUserControl_MCU
     ''' <remarks></remarks>
     Public Sub UpdateUI_History()
         Dim i As Integer
-        Dim objDuctStat As clsMCU_History
+        Dim objHistory As clsMCU_History
 
         Try
             If _blnReadModBus_MCU(SelectedDeviceNo) = False Then
                 For i = 0 To lstCoreMCUDevice.Count - 1
-                    objDuctStat = lstCoreMCUDevice.Item(i).MCU_History
+                    objHistory = lstCoreMCUDevice.Item(i).MCU_History
 
-                    objDuctStat = Nothing
+                    objHistory = Nothing
                 Next
                 Exit Sub
             End If
