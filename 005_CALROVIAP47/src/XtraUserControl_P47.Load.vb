@@ -34,7 +34,7 @@ Partial Public Class XtraUserControl_P47
     ''' Bound through Handles MyBase.Load, so the method name plays no part in the wiring and it
     ''' runs once, when the control first loads.
     ''' </summary>
-    Private Sub XtraUserControl_47_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub XtraUserControl_P47_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The status, config and history screens start blank before any default below is set.
         Clear_StatusScreen()
         Clear_ConfigScreen()
