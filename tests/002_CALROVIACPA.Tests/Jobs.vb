@@ -317,6 +317,23 @@ Public Class Jobs
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AutomaticLoggingAddsARowWhenTheCompressorTrips()
+        Dim c = NewScreen(False)
+        Assert.True(Poll(c))
+        Try
+            c.StatusSelected("")
+            c.chkLoggingEnable.Checked = True            ' automatic logging
+            c.UpdateUI_DataLogP510(Addr, 0)
+            Dev().CPA_Status.Trip = "YES"
+            c.UpdateUI_DataLogP510(Addr, 0)
+            Assert.Equal(2, Dev().CPA_DataLogParameters.LoggedDate.Count)
+            Assert.Equal("TRIP", c.FpDataLogging.Sheets("LogReport" & Addr).GetText(2, 3))
+        Finally
+            c.chkLoggingEnable.Checked = False
+        End Try
+    End Sub
+
     ' --- 11. Technical information ------------------------------------------------------------
 
     <Fact>
