@@ -334,6 +334,28 @@ Public Class Jobs
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AutoSaveRunsOnALateTick()
+        Dim c = NewScreen(False)
+        Assert.True(Poll(c))
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "cpa-log-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            c.txtCurrentPath.Text = folder
+            c.StatusSelected("")
+            c.chkLoggingEnable.Checked = True
+            c.chkAutoSave.Checked = True
+            c.cmbAutoSaveInterval.SelectedIndex = 0      ' every hour
+            ' The tick that fell on the hour itself was missed.
+            Dev().CPA_Status.AutoSaveStartTime = DateTime.Now.AddSeconds(-3605)
+            Run(c, "TimerForDataLogging_Tick", c, EventArgs.Empty)
+            Assert.Single(IO.Directory.GetFiles(folder, "CPA_DataLogging_*.xlsx"))
+        Finally
+            c.chkLoggingEnable.Checked = False
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
     ' --- 11. Technical information ------------------------------------------------------------
 
     <Fact>
