@@ -16,8 +16,7 @@ Partial Public Class XtraUserControl_CPA
     Public Sub UpdateUI_Comp_HistoryCPA()
         Dim _dblTotalCompStartANDRunTime As Double
         Dim _dblRunTimeSum As Double
-        Dim C1 As String
-        Dim S As String
+        Dim strBits As String
         Dim strShiftdBit As String
 
         If SelectedDevice = "CPA" Then
@@ -75,15 +74,14 @@ Partial Public Class XtraUserControl_CPA
                         Next
                         FpRecentAlarms.Sheets(0).ClearSelection()
 
-                        C1 = Bin(.Trip)
-                        S = New String(C1.ToCharArray)
+                        strBits = Bin(.Trip)
                         Dim strSingleBit As String
                         For cnt = 0 To 7
                             ' Reads the binary string from its last character, so column 1 gets
                             ' the rightmost bit. For example, "00000101" puts X in columns 1 and
                             ' 3. The string must be at least 8 characters long, or the indexing
                             ' throws and the Catch logs it and clears the alarm history.
-                            strSingleBit = S(7 - cnt)
+                            strSingleBit = strBits(7 - cnt)
                             FpAlarmHis.Sheets(0).SetText(1, cnt + 1, IIf(strSingleBit = "1", "X", ""))
                         Next
                         FpAlarmHis.Sheets(0).SetText(1, 9, .TotTrip)
@@ -114,19 +112,17 @@ Partial Public Class XtraUserControl_CPA
                             ' CPA rows 1 to 10 take codes 1 to 10; row 0 is reserved for the trip
                             ' bits written below.
                             For cntr = 1 To 10
-                                C1 = Bin(.ArrCode1To16(cntr))
-                                S = New String(C1.ToCharArray)
+                                strBits = Bin(.ArrCode1To16(cntr))
                                 For cnt = 0 To 7
-                                    strSingleBit = S(7 - cnt)
+                                    strSingleBit = strBits(7 - cnt)
                                     FpAlarmHis.Sheets(0).SetText(cntr, cnt + 1, IIf(strSingleBit = "1", "X", ""))
                                 Next
                                 FpAlarmHis.Sheets(0).SetText(cntr, 9, .ArrTotCode1To16(cntr))
                             Next
 
-                            C1 = Bin(.Trip)
-                            S = New String(C1.ToCharArray)
+                            strBits = Bin(.Trip)
                             For cnt = 0 To 7
-                                strSingleBit = S(7 - cnt)
+                                strSingleBit = strBits(7 - cnt)
                                 FpAlarmHis.Sheets(0).SetText(0, cnt + 1, IIf(strSingleBit = "1", "X", ""))
                             Next
                             FpAlarmHis.Sheets(0).SetText(0, 9, .TotTrip)
@@ -154,10 +150,9 @@ Partial Public Class XtraUserControl_CPA
 
                             ' P510 uses 16 rows, mapping codes 1 to 16 onto rows 0 to 15.
                             For cntr As Integer = 0 To 15
-                                C1 = Bin(.ArrCode1To16(cntr + 1))
-                                S = New String(C1.ToCharArray)
+                                strBits = Bin(.ArrCode1To16(cntr + 1))
                                 For cnt As Integer = 0 To 7
-                                    strSingleBit = S(7 - cnt)
+                                    strSingleBit = strBits(7 - cnt)
                                     FpAlarmHis.Sheets(0).SetText(cntr, cnt + 1, IIf(strSingleBit = "1", "X", ""))
                                 Next
                                 FpAlarmHis.Sheets(0).SetText(cntr, 9, .ArrTotCode1To16(cntr + 1))

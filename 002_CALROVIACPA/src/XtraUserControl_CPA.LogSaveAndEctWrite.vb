@@ -297,7 +297,6 @@ Partial Public Class XtraUserControl_CPA
         Dim strWeldedContactorAlarm As String
         Dim _strHex As String
         Dim _strUnit() As String
-        Dim _btWriteData() As Byte
 
         Try
             blnEditMode = False
@@ -417,8 +416,6 @@ Partial Public Class XtraUserControl_CPA
                     ' nothing is written.
                     _byteTempinData(30) = CByte(_intFlag)  '* 30/32  Reset ID for Module Reset
                 End If
-                _btWriteData = New Byte(_byteTempinData.Length) {}
-                objCPAComm.InData = _btWriteData
                 objCPAComm.InData = _byteTempinData
 
                 objCPAComm.DeviceAddress = CByte(SelectedDeviceNo)
