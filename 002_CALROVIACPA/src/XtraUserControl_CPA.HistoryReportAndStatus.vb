@@ -11,7 +11,7 @@ Partial Public Class XtraUserControl_CPA
     Sub GenerateReport_CPA(ByVal strFilePath As String, ByVal Title As String)
         Dim i As Integer
         Dim xlsfile As New FlexCel.XlsAdapter.XlsFile
-        Dim m, p, q, a, b, intcol1, introw1 As Integer
+        Dim intDeviceIndex, p, q, a, b, intcol1, introw1 As Integer
         Try
 
             ' The status screen is refreshed first because the cells below are filled from its
@@ -20,10 +20,10 @@ Partial Public Class XtraUserControl_CPA
             UpdateUI_ConfigID_CPA()
             For i = 0 To lstCoreCPADevice.Count - 1
                 ' This scans the whole list, so the last entry with a matching ID wins; if none
-                ' matches, m keeps its default of 0. Byte.Parse throws for IDs that are not
+                ' matches, intDeviceIndex keeps its default of 0. Byte.Parse throws for IDs that are not
                 ' numbers from 0 to 255, which ends the report in the Catch.
                 If Byte.Parse(lstCoreCPADevice(i).CPA_Status.DeviceID) = SelectedDeviceNo Then
-                    m = i
+                    intDeviceIndex = i
                 End If
             Next
             With xlsfile
@@ -69,9 +69,9 @@ Partial Public Class XtraUserControl_CPA
                 ' Substring(0, Length) returns the whole trimmed text.
                 .SetCellValue(33, 5, txtCompressorModelNo.Text.Trim.Substring(0, txtCompressorModelNo.Text.Trim.Length).Trim)
                 .SetCellValue(34, 5, txtCompressorSerialNumber.Text.Trim.Substring(0, txtCompressorSerialNumber.Text.Trim.Length).Trim)
-                .SetCellValue(35, 5, lstCoreCPADevice(m).CPA_Config.RackNumber.ToString().Trim)
+                .SetCellValue(35, 5, lstCoreCPADevice(intDeviceIndex).CPA_Config.RackNumber.ToString().Trim)
                 ' The configuration date is written as month, day and year separated by spaces.
-                .SetCellValue(36, 5, lstCoreCPADevice(m).CPA_Config.ConfigMonth.ToString().Trim & " " & lstCoreCPADevice(m).CPA_Config.ConfigDate.ToString().Trim & " " & lstCoreCPADevice(m).CPA_Config.ConfigYear.ToString().Trim)
+                .SetCellValue(36, 5, lstCoreCPADevice(intDeviceIndex).CPA_Config.ConfigMonth.ToString().Trim & " " & lstCoreCPADevice(intDeviceIndex).CPA_Config.ConfigDate.ToString().Trim & " " & lstCoreCPADevice(intDeviceIndex).CPA_Config.ConfigYear.ToString().Trim)
                 .SetCellValue(37, 5, txtFirmwareVer.Text)
                 .SetCellValue(38, 5, txtCommSettings.Text.Trim) : .SetCellValue(33, 10, txtDLTWaittime.Text)
                 .SetCellValue(34, 10, txtOpenCircuitAlarmDelayTime.Text) : .SetCellValue(35, 10, txtLowVoltageTripSetPoint.Text)
@@ -163,17 +163,17 @@ Partial Public Class XtraUserControl_CPA
     End Sub
 
     Private Sub rbtnLoggingType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtnLoggingType.SelectedIndexChanged
-        Dim int As Integer
-        For int = 0 To lstCoreCPADevice.Count - 1
+        Dim iCounter As Integer
+        For iCounter = 0 To lstCoreCPADevice.Count - 1
             ' Auto and manual logging are kept exclusive on the matching device. Index 0 is auto
             ' and index 1 is manual.
-            If Integer.Parse(lstCoreCPADevice(int).CPA_Status.DeviceID) = Integer.Parse(SelectedDeviceNo) Then
+            If Integer.Parse(lstCoreCPADevice(iCounter).CPA_Status.DeviceID) = Integer.Parse(SelectedDeviceNo) Then
                 If rbtnLoggingType.SelectedIndex = 0 Then
-                    lstCoreCPADevice(int).CPA_Status.AutoLog = True
-                    lstCoreCPADevice(int).CPA_Status.ManualLog = False
+                    lstCoreCPADevice(iCounter).CPA_Status.AutoLog = True
+                    lstCoreCPADevice(iCounter).CPA_Status.ManualLog = False
                 ElseIf rbtnLoggingType.SelectedIndex = 1 Then
-                    lstCoreCPADevice(int).CPA_Status.AutoLog = False
-                    lstCoreCPADevice(int).CPA_Status.ManualLog = True
+                    lstCoreCPADevice(iCounter).CPA_Status.AutoLog = False
+                    lstCoreCPADevice(iCounter).CPA_Status.ManualLog = True
                 End If
             End If
         Next
@@ -226,7 +226,7 @@ Partial Public Class XtraUserControl_CPA
             End If
 
             Dim intCounter As Integer
-            Dim boolval As Boolean = False ' CPA
+            Dim blnStartRunWindings As Boolean = False ' CPA
 
 
             If lstCoreCPADevice.Count = 0 Then Exit Sub
@@ -235,10 +235,10 @@ Partial Public Class XtraUserControl_CPA
                     With lstCoreCPADevice(intCounter).CPA_Status
                         'UPDATE FIELDS WITH DATA
                         'REAL TIME INFO
-                        If .PhaseNo = 1 Or Val(.PhaseNo) = 3 Then boolval = True
-                        ' boolval is set when PhaseNo reads 1 or 3. The CTs are then labelled
+                        If .PhaseNo = 1 Or Val(.PhaseNo) = 3 Then blnStartRunWindings = True
+                        ' blnStartRunWindings is set when PhaseNo reads 1 or 3. The CTs are then labelled
                         ' start/run windings, otherwise T1/T3.
-                        If boolval Then
+                        If blnStartRunWindings Then
                             lblCT1.Text = "Start Winding Current (RMS):"
                             lblCT2.Text = "Run Winding Current (RMS):"
                             lblMaximumCurrent.Text = "Maximum Running Current (Start/Run)(RMS):"

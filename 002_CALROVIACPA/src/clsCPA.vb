@@ -349,7 +349,7 @@ Public Class clsCPA
         Try
 
 
-            Dim Deviceinfo_P510Status = lstCoreCPADevice.Item(Idx).CPA_Status
+            Dim Deviceinfo_CPAStatus = lstCoreCPADevice.Item(Idx).CPA_Status
             Dim strdemand As String
             Dim BinDemand As String
 
@@ -360,7 +360,7 @@ Public Class clsCPA
             BinDemand = Bin(Data)
             strdemand = New String(BinDemand.ToCharArray())
 
-            With Deviceinfo_P510Status
+            With Deviceinfo_CPAStatus
                 If strdemand(7) = "0" Then
                     .DemandInput = "NOT PRESENT"
                 ElseIf strdemand(7) = "1" Then
@@ -400,13 +400,13 @@ Public Class clsCPA
     Private Sub Flag_Status_OutputStatus(ByVal Data As String, ByRef Idx As Integer)
         Try
             Dim dataOutput As String
-            Dim Deviceinfo_P510Status = lstCoreCPADevice.Item(Idx).CPA_Status
+            Dim Deviceinfo_CPAStatus = lstCoreCPADevice.Item(Idx).CPA_Status
             Dim bindata0 As String
 
             bindata0 = Bin(Data)
             dataOutput = New String(bindata0.ToCharArray())
 
-            With Deviceinfo_P510Status
+            With Deviceinfo_CPAStatus
                 If dataOutput(7) = "0" Then
                     .RelayStatus = "OPEN"
                 ElseIf dataOutput(7) = "1" Then
@@ -422,13 +422,13 @@ Public Class clsCPA
     Private Sub Flag_Status_SystemStatus(ByVal Data As String, ByVal Idx As Integer)
         Try
             Dim datasysstatus As String
-            Dim Deviceinfo_P510Status = lstCoreCPADevice.Item(Idx).CPA_Status
+            Dim Deviceinfo_CPAStatus = lstCoreCPADevice.Item(Idx).CPA_Status
             Dim bindata0 As String
 
             bindata0 = Bin(Data)
             datasysstatus = New String(bindata0.ToCharArray())
 
-            With Deviceinfo_P510Status
+            With Deviceinfo_CPAStatus
                 If datasysstatus(7) = "1" Then
                     .Trip = "YES"
                 ElseIf datasysstatus(7) = "0" Then
@@ -450,7 +450,7 @@ Public Class clsCPA
     Private Sub Flag_Status_WarningFlags(ByVal Data As String, ByRef Idx As Integer)
         Try
             Dim dataWarningFlags As String
-            Dim Deviceinfo_P510Status = lstCoreCPADevice.Item(Idx).CPA_Status
+            Dim Deviceinfo_CPAStatus = lstCoreCPADevice.Item(Idx).CPA_Status
             ' Starts empty, so a byte with no warning bits set clears the Warning text. Each set
             ' bit adds one line. Position 0 is not checked.
             Dim sWarning As String = ""
@@ -458,7 +458,7 @@ Public Class clsCPA
 
             bindata0 = Bin(Data)
             dataWarningFlags = New String(bindata0.ToCharArray())
-            With Deviceinfo_P510Status
+            With Deviceinfo_CPAStatus
                 If dataWarningFlags(7) = "1" Then
                     sWarning = sWarning + " High DLT Warning" & vbCrLf
                 End If
@@ -505,7 +505,7 @@ Public Class clsCPA
             If DataReceived.Length < 26 Then
                 Exit Sub
             End If
-            Dim Deviceinfo_P510Status = lstCoreCPADevice.Item(Index).CPA_Status
+            Dim Deviceinfo_CPAStatus = lstCoreCPADevice.Item(Index).CPA_Status
 
 
             Diag_Data = ""
@@ -519,7 +519,7 @@ Public Class clsCPA
             Flag_Status_SystemStatus(DataReceived(10), Index)
             Flag_Status_WarningFlags(DataReceived(11), Index)
 
-            With Deviceinfo_P510Status
+            With Deviceinfo_CPAStatus
 
                 ' Codes outside 0-17 show as an empty string.
                 .ActiveAlarm = GetAlarmAndAlert(Val(DataReceived(12)))
@@ -581,14 +581,14 @@ Public Class clsCPA
     End Sub
 
     Public Sub DeviceToStructureDeviceInfo_CPA(ByVal bytdata As Array, ByVal Index As Integer)
-        Dim Deviceinfo_P510Info As clsCPA_DeviceInfo
+        Dim Deviceinfo_CPAInfo As clsCPA_DeviceInfo
 
         If bytdata.Length < 14 Then
             Exit Sub
         End If
-        Deviceinfo_P510Info = lstCoreCPADevice.Item(Index).CPA_Device
+        Deviceinfo_CPAInfo = lstCoreCPADevice.Item(Index).CPA_Device
         If bytdata.Length <> 0 Then
-            With Deviceinfo_P510Info
+            With Deviceinfo_CPAInfo
 
                 .ProductName = Chr(bytdata(10)) & Chr(bytdata(11)) & Chr(bytdata(12)) & Chr(bytdata(13))
             End With
@@ -606,7 +606,7 @@ Public Class clsCPA
             Exit Sub
         End If
         If bytdata.Length <> 0 Then
-            With Deviceinfo_P510Info
+            With Deviceinfo_CPAInfo
                 .DivisionName = Chr(bytdata(10)) & Chr(bytdata(11)) & Chr(bytdata(12))
                 .ProductCode = Chr(bytdata(16)) & Chr(bytdata(17)) & Chr(bytdata(18)) & Chr(bytdata(19)) & Chr(bytdata(20)) & Chr(bytdata(21)) & Chr(bytdata(22)) & Chr(bytdata(23))
                 .FirmwareVersion = Chr(bytdata(27)) & Chr(bytdata(28)) & Chr(bytdata(29)) & Chr(bytdata(30)) & Chr(bytdata(31)) & Chr(bytdata(32)) & Chr(bytdata(33))
@@ -915,22 +915,22 @@ Public Class clsCPA
     ''' </summary>
     Public Function Structure_ConfigId_Module_Lockout_CPA_ToDevice(ByVal Indata1 As Byte(), ByRef objP510Config As clsCPA_Config) As Byte()
 
-        Dim noni As String
+        Dim strDLTTripPoint As String
         Dim lenRes As Integer
         Dim hexvalue As String = ""
 
         Try
             If objP510Config.DLTTripPoint <> Nothing Then
-                noni = objP510Config.DLTTripPoint
+                strDLTTripPoint = objP510Config.DLTTripPoint
                 ' Values up to 255 go in the low byte with a zero high byte. Larger values are
                 ' split from their hex text, padded to an even length. Example: 300 becomes "12C",
                 ' then "012C", giving byte 12 = &H01 and byte 13 = &H2C. lenRes is taken before
                 ' padding, so 3- and 4-digit values use the else branch.
-                If Val(noni) <= 255 Then
-                    Indata1(13) = CByte(noni)
+                If Val(strDLTTripPoint) <= 255 Then
+                    Indata1(13) = CByte(strDLTTripPoint)
                     Indata1(12) = CByte("0")
                 Else
-                    hexvalue = Hex(noni)
+                    hexvalue = Hex(strDLTTripPoint)
                     lenRes = Len(hexvalue)
                     If lenRes Mod 2 <> 0 Then
                         hexvalue = "0" & hexvalue
@@ -1287,9 +1287,9 @@ Public Class clsCPA
         If DataReceived.Length < 75 Then
             Exit Sub
         End If
-        Dim Deviceinfo_P510Diag = lstCoreCPADevice.Item(Index).CPA_DebugInfo
+        Dim Deviceinfo_CPADiag = lstCoreCPADevice.Item(Index).CPA_DebugInfo
 
-        With Deviceinfo_P510Diag
+        With Deviceinfo_CPADiag
             .DLTRawReading = ConvertHisHex2Dec(8, 9, DataReceived)
             .LineFrequency = DataReceived(10)
             .PilotVoltage = ConvertHisHex2Dec(11, 12, DataReceived) / 100
