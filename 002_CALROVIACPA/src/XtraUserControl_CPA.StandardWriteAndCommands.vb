@@ -80,27 +80,27 @@ Partial Public Class XtraUserControl_CPA
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ''' integer 255 = 0x0FF by default it has to go as disabled
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                clsCPAConfig.HighDischargeLineTemp = IIf(CStr(txtHighDischargeLineTemperatureForCPA.Text) = "DISABLED" Or txtHighDischargeLineTemperatureForCPA.Text = "", 255, CStr(txtHighDischargeLineTemperatureForCPA.Text))
+                clsCPAConfig.HighDischargeLineTemp = IIf(txtHighDischargeLineTemperatureForCPA.Text = "DISABLED" Or txtHighDischargeLineTemperatureForCPA.Text = "", 255, txtHighDischargeLineTemperatureForCPA.Text)
 
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ''' integer 255 = 0x0FF by default it has to go as disabled
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                clsCPAConfig.MissingPhase = IIf(CStr(txtMissingPhaseForCPA.Text) = "DISABLED" Or txtMissingPhaseForCPA.Text = "", 255, CStr(txtMissingPhaseForCPA.Text))
+                clsCPAConfig.MissingPhase = IIf(txtMissingPhaseForCPA.Text = "DISABLED" Or txtMissingPhaseForCPA.Text = "", 255, txtMissingPhaseForCPA.Text)
 
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ''' integer 255 = 0x0FF by default it has to go as disabled
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                clsCPAConfig.LockOutonLockRotor = IIf(CStr(txtLockOutonLockRotorForCPA.Text) = "DISABLED" Or txtLockOutonLockRotorForCPA.Text = "", 255, CStr(txtLockOutonLockRotorForCPA.Text))
+                clsCPAConfig.LockOutonLockRotor = IIf(txtLockOutonLockRotorForCPA.Text = "DISABLED" Or txtLockOutonLockRotorForCPA.Text = "", 255, txtLockOutonLockRotorForCPA.Text)
 
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ''' integer 255 = 0x0FF by default it has to go as disabled
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                clsCPAConfig.ReversePhase = IIf(CStr(txtReversePhaseForCPA.Text) = "DISABLED" Or txtReversePhaseForCPA.Text = "", 255, CStr(txtReversePhaseForCPA.Text))
+                clsCPAConfig.ReversePhase = IIf(txtReversePhaseForCPA.Text = "DISABLED" Or txtReversePhaseForCPA.Text = "", 255, txtReversePhaseForCPA.Text)
 
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ''' integer 255 = 0x0FF by default it has to go as disabled
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                clsCPAConfig.SystemPressureTrip = IIf(CStr(txtSystemTripForCPA.Text) = "DISABLED" Or txtSystemTripForCPA.Text = "", 255, CStr(txtSystemTripForCPA.Text))
+                clsCPAConfig.SystemPressureTrip = IIf(txtSystemTripForCPA.Text = "DISABLED" Or txtSystemTripForCPA.Text = "", 255, txtSystemTripForCPA.Text)
 
                 ' blnUpdated stays False when the read failed, so the success message below cannot
                 ' appear without a good read.

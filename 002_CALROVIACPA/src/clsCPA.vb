@@ -928,7 +928,7 @@ Public Class clsCPA
                 ' padding, so 3- and 4-digit values use the else branch.
                 If Val(strDLTTripPoint) <= 255 Then
                     Indata1(13) = CByte(strDLTTripPoint)
-                    Indata1(12) = CByte("0")
+                    Indata1(12) = 0
                 Else
                     hexvalue = Hex(strDLTTripPoint)
                     lenRes = Len(hexvalue)
@@ -973,7 +973,7 @@ Public Class clsCPA
             If objP510Config.LowVoltageTripSetPoint <> Nothing Then
                 If CDbl(objP510Config.LowVoltageTripSetPoint) <= 255 Then
                     Indata1(25) = CByte(objP510Config.LowVoltageTripSetPoint)
-                    Indata1(24) = CByte("0")
+                    Indata1(24) = 0
                 Else
                     hexvalue = Hex((objP510Config.LowVoltageTripSetPoint))
                     lenRes = Len(hexvalue)
