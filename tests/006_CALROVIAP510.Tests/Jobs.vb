@@ -77,6 +77,15 @@ Public Class Jobs
         Assert.True(e.Cancel)
     End Sub
 
+    <Fact>
+    Public Sub WaitTimeBoxRefusesALoneSign()
+        Dim c = NewScreen(False)
+        c.txtDLTWaittime.Text = "-"                     ' the key filter lets a lone sign through
+        Dim e As New CancelEventArgs
+        Run(c, "txtDLTWaittime_Validating", c.txtDLTWaittime, e)
+        Assert.True(e.Cancel)
+    End Sub
+
     '--- 4. Write module and lockout configuration, both protocols
     <Fact>
     Public Sub WriteConfigurationStandardModbus()
