@@ -88,6 +88,13 @@ Public Class Jobs
 
     '--- 4. Write module and lockout configuration, both protocols
     <Fact>
+    Public Sub LockoutReadOfASilentModuleFails()
+        Connect(False)
+        Dim p As New clsP510_StandardModbus With {.DeviceAddress = 9}      ' nothing answers at 9
+        Assert.False(p.ReadConfig_ModuleAndLockOutInfo_StandardModbus_P510())
+    End Sub
+
+    <Fact>
     Public Sub WriteConfigurationStandardModbus()
         Dim c = NewScreen(False)
         Assert.True(Poll(c))
