@@ -115,7 +115,7 @@ Partial Public Class XtraUserControl_510
 
                 ' The write runs only when the structure was filled. Success is reported only
                 ' when both the fill and the write succeed.
-                blnModuleAndLockoutInfoSaved = blnConfigrationSaved AndAlso StandardModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510() 'Writing the Configuration data to the EEROM of the Module.
+                blnModuleAndLockoutInfoSaved = blnConfigrationSaved AndAlso StandardModbus.Write_Config_ModuleAndLockOutInfo_StandardModbus_P510() 'Writing the Configuration data to the EEROM of the Module.
                 If blnModuleAndLockoutInfoSaved Then
                     MessageBox.Show("Configuration Values are updated Successfully.", P510Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else

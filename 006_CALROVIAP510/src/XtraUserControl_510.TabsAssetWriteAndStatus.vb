@@ -42,7 +42,7 @@ Partial Public Class XtraUserControl_510
             ' Marks a write in progress. The Finally block clears this flag and WritableModule on
             ' every exit path, including the early Exit Sub returns.
             WriteCommandInitialized = True
-            Dim objP510Conifg As New clsP510_Config
+            Dim objP510Config As New clsP510_Config
             Dim objP510 As New clsP510
             Dim objP510Modbus As New clsP510_StandardModbus
             Dim rsltAddress As DialogResult
@@ -89,10 +89,10 @@ Partial Public Class XtraUserControl_510
 
                 If SelectedDevice = "P510" Then
 
-                    objP510Conifg.ModulePartNumber = txtModulePartNumber.Text
-                    objP510Conifg.ModuleSerialNumber = txtModuleSerialNumber.Text
-                    objP510Conifg.ModelNumber = txtCompressorModelNo.Text
-                    objP510Conifg.SerialNumber = txtCompressorSerialNumber.Text
+                    objP510Config.ModulePartNumber = txtModulePartNumber.Text
+                    objP510Config.ModuleSerialNumber = txtModuleSerialNumber.Text
+                    objP510Config.ModelNumber = txtCompressorModelNo.Text
+                    objP510Config.SerialNumber = txtCompressorSerialNumber.Text
 
                     If mdlP510Common.StandardModbus Then
 
@@ -102,25 +102,25 @@ Partial Public Class XtraUserControl_510
                         ' compressor model, compressor serial, module part, module serial. If the
                         ' asset read failed, nothing is written and the error message is shown.
                         If Status Then
-                            blnStatus = objP510Modbus.StructureToDevice_CompressorModelNumber(objP510Conifg) ''''Converting the data from the object to bytes
+                            blnStatus = objP510Modbus.StructureToDevice_CompressorModelNumber(objP510Config) ''''Converting the data from the object to bytes
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Cofig_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
                             ' And does not short-circuit, so each StructureToDevice call still
                             ' runs after a failed write. Only the following write is skipped, and
                             ' strValue stays False from then on.
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_CompressorSerialNumber(objP510Conifg) ''''Converting the data from the object to bytes
+                            blnStatus = strValue And objP510Modbus.StructureToDevice_CompressorSerialNumber(objP510Config) ''''Converting the data from the object to bytes
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Cofig_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
 
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModulePartNumber(objP510Conifg)
+                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModulePartNumber(objP510Config)
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Cofig_AssetInfo_StandardModbus_P510() ''Writing to the Device
+                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''Writing to the Device
                             End If
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModuleSerialNumber(objP510Conifg)
+                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModuleSerialNumber(objP510Config)
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Cofig_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
                         End If
                         ' Success is judged only on the last conversion and write, which are False
@@ -136,7 +136,7 @@ Partial Public Class XtraUserControl_510
                         ' the result is copied into objP510Comm.InData for the write. A return
                         ' value of 0 from WriteConfig_Asset is treated as success.
                         objP510.InData = objP510Comm.OutData
-                        objP510.Structure_ConfigIdP510_ToDevice(objP510Conifg) '' Converting the data from the object to bytes
+                        objP510.Structure_ConfigIdP510_ToDevice(objP510Config) '' Converting the data from the object to bytes
                         objP510Comm.InData = objP510.InData
                         objP510Comm.DeviceAddress = SelectedDeviceNo '' Assigning the address for the Write Config - ID Command
                         If (objP510Comm.WriteConfig_Asset("") = 0) Then ''Writing to the Device

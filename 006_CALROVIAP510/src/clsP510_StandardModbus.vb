@@ -1513,9 +1513,9 @@ Public Class clsP510_StandardModbus
     End Function
 
 
-    Public Function Write_Cofig_AssetInfo_StandardModbus_P510() As Boolean
+    Public Function Write_Config_AssetInfo_StandardModbus_P510() As Boolean
         Try
-            Write_Cofig_AssetInfo_StandardModbus_P510 = False
+            Write_Config_AssetInfo_StandardModbus_P510 = False
 
             objP510Comm.obj_Communication1.SendFrame(InData, OutData, "", NoofRegisters)
 
@@ -1524,14 +1524,14 @@ Public Class clsP510_StandardModbus
                 ' start register and register count. Any other reply, or a Modbus exception reply,
                 ' is reported as failure.
                 If OutData(0) = InData(0) And OutData(1) = InData(1) And OutData(2) = InData(2) And OutData(3) = InData(3) And OutData(4) = InData(4) And OutData(5) = InData(5) Then
-                    Write_Cofig_AssetInfo_StandardModbus_P510 = True
+                    Write_Config_AssetInfo_StandardModbus_P510 = True
                 End If
             Else
-                Write_Cofig_AssetInfo_StandardModbus_P510 = False
+                Write_Config_AssetInfo_StandardModbus_P510 = False
             End If
         Catch ex As Exception
             Call LogError(ex)
-            Write_Cofig_AssetInfo_StandardModbus_P510 = False
+            Write_Config_AssetInfo_StandardModbus_P510 = False
         End Try
     End Function
 
@@ -1566,7 +1566,7 @@ Public Class clsP510_StandardModbus
                 ' write-multiple-registers request (function 16) for the same ten registers, 554
                 ' to 563, with byte count 20.
                 ' StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_P510 then fills
-                ' bytes 7 to 26, and Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510 sends
+                ' bytes 7 to 26, and Write_Config_ModuleAndLockOutInfo_StandardModbus_P510 sends
                 ' it. The three calls must run in that order, with no other read or write in
                 ' between, because every method here replaces InData.
                 ReDim InData(28)
@@ -1726,23 +1726,23 @@ Public Class clsP510_StandardModbus
         End Try
     End Function
 
-    Public Function Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510() As Boolean
+    Public Function Write_Config_ModuleAndLockOutInfo_StandardModbus_P510() As Boolean
         Try
-            Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510 = False
+            Write_Config_ModuleAndLockOutInfo_StandardModbus_P510 = False
 
 
             objP510Comm.obj_Communication1.SendFrame(InData, OutData, "", NoofRegisters)
 
             If OutData.Length = 8 Then
                 If OutData(0) = InData(0) And OutData(1) = InData(1) And OutData(2) = InData(2) And OutData(3) = InData(3) And OutData(4) = InData(4) And OutData(5) = InData(5) Then
-                    Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510 = True
+                    Write_Config_ModuleAndLockOutInfo_StandardModbus_P510 = True
                 End If
             Else
-                Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510 = False
+                Write_Config_ModuleAndLockOutInfo_StandardModbus_P510 = False
             End If
         Catch ex As Exception
             Call LogError(ex)
-            Write_Cofig_ModuleAndLockOutInfo_StandardModbus_P510 = False
+            Write_Config_ModuleAndLockOutInfo_StandardModbus_P510 = False
         End Try
     End Function
 
