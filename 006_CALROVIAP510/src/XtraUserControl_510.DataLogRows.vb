@@ -92,8 +92,8 @@ Partial Public Class XtraUserControl_510
     ''' Matches a device entry to the selected device number. A non-numeric DeviceID makes CDbl
     ''' throw.
     ''' </summary>
-    Public Function FindP510_StatusLog_New(ByVal objP470Core As clsCoreP510_Device) As Boolean
-        If CDbl(objP470Core.P510_Status.DeviceID) = mdlP510Common.SelectedDeviceNo Then
+    Public Function FindP510_StatusLog_New(ByVal objP510Core As clsCoreP510_Device) As Boolean
+        If CDbl(objP510Core.P510_Status.DeviceID) = mdlP510Common.SelectedDeviceNo Then
             Return True
         Else
             Return False

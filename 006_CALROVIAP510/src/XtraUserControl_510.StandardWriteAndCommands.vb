@@ -636,7 +636,7 @@ Partial Public Class XtraUserControl_510
     End Sub
 
     Private Function ResetConfigurationForCPA() As Integer
-        Dim strCommandFlag As Integer = 0
+        Dim intCommandFlag As Integer = 0
         Dim strCommand As String = ""
         Dim ReturnValue As Integer
         Try
@@ -686,7 +686,7 @@ Partial Public Class XtraUserControl_510
             ReturnValue = B2D(strCommand)
         Catch ex As Exception
             ' Any exception returns 0, which means no command bits.
-            Return strCommandFlag
+            Return intCommandFlag
         End Try
         Return ReturnValue
     End Function

@@ -96,7 +96,7 @@ Partial Public Class XtraUserControl_510
 
                     If mdlP510Common.StandardModbus Then
 
-                        Dim strValue As Boolean = False
+                        Dim blnWritten As Boolean = False
 
                         ' The four ID fields go out as separate writes in this fixed order:
                         ' compressor model, compressor serial, module part, module serial. If the
@@ -104,28 +104,28 @@ Partial Public Class XtraUserControl_510
                         If Status Then
                             blnStatus = objP510Modbus.StructureToDevice_CompressorModelNumber(objP510Config) ''''Converting the data from the object to bytes
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                blnWritten = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
                             ' And does not short-circuit, so each StructureToDevice call still
                             ' runs after a failed write. Only the following write is skipped, and
-                            ' strValue stays False from then on.
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_CompressorSerialNumber(objP510Config) ''''Converting the data from the object to bytes
+                            ' blnWritten stays False from then on.
+                            blnStatus = blnWritten And objP510Modbus.StructureToDevice_CompressorSerialNumber(objP510Config) ''''Converting the data from the object to bytes
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                blnWritten = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
 
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModulePartNumber(objP510Config)
+                            blnStatus = blnWritten And objP510Modbus.StructureToDevice_ModulePartNumber(objP510Config)
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''Writing to the Device
+                                blnWritten = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''Writing to the Device
                             End If
-                            blnStatus = strValue And objP510Modbus.StructureToDevice_ModuleSerialNumber(objP510Config)
+                            blnStatus = blnWritten And objP510Modbus.StructureToDevice_ModuleSerialNumber(objP510Config)
                             If blnStatus Then
-                                strValue = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
+                                blnWritten = objP510Modbus.Write_Config_AssetInfo_StandardModbus_P510() ''''Writing to the Device
                             End If
                         End If
                         ' Success is judged only on the last conversion and write, which are False
                         ' whenever any earlier step failed.
-                        If strValue And blnStatus Then
+                        If blnWritten And blnStatus Then
                             MessageBox.Show("Configuration Values are updated Successfully.", mdlP510Common.P510Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             MessageBox.Show("Error in saving the information", mdlP510Common.P510Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
