@@ -147,7 +147,7 @@ Partial Public Class XtraUserControl_510
                     .Sheets(Device - 1).ColumnCount = 14
                     .TabStripInsertTab = False
                     .Sheets(Device - 1).OperationMode = OperationMode.ReadOnly
-                    .ColumnSplitBoxPolicy = CType(1, SplitBoxPolicy)
+                    .ColumnSplitBoxPolicy = SplitBoxPolicy.Always
                     .ResumeLayout(False)
                     .PerformLayout()
                 End With
