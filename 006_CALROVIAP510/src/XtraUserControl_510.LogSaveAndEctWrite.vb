@@ -358,9 +358,6 @@ Partial Public Class XtraUserControl_510
                     ' Byte 23 always carries the flag, also when _intFlag is nonzero and the
                     ' settings above are skipped, so the flag must be 0 to 255 or CByte throws.
                     by(23) = CByte(_intFlag)
-                    Dim bytArr_ReceivedData() As Byte
-                    ReDim bytArr_ReceivedData(by.Length)
-                    objP510Comm.InData = bytArr_ReceivedData
                     objP510Comm.InData = by
                     objP510Comm.DeviceAddress = SelectedDeviceNo
                     If (objP510Comm.WriteConfig("") = 0) Then

@@ -605,8 +605,7 @@ Partial Public Class XtraUserControl_510
     Private Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
             ' Conversion degree F to degree C. 
-            Dim dblCelsiVal As Double = Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
-            Return dblCelsiVal
+            Return Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
         Catch ex As Exception
             LogError(ex)
         End Try
@@ -615,8 +614,7 @@ Partial Public Class XtraUserControl_510
     Private Function ConvertToFarenheit(ByVal dblTempInCelsi As Double) As Double
         Try
             ' Conversion degree C to degree F. 
-            Dim dblFaernVal As Double = CInt(Math.Round(((9 / 5) * dblTempInCelsi) + 32, 1))
-            Return dblFaernVal
+            Return CInt(Math.Round(((9 / 5) * dblTempInCelsi) + 32, 1))
 
         Catch ex As Exception
             LogError(ex)
