@@ -352,8 +352,8 @@ Partial Public Class XtraUserControl_CPA
     ''' Matches a device whose DeviceID equals SelectedDeviceNo, in the form a List.Find predicate
     ''' takes.
     ''' </summary>
-    Public Function FindCPA_StatusLog_New(ByVal objP470Core As clsCoreCPA_Device) As Boolean
-        If objP470Core.CPA_Status.DeviceID = SelectedDeviceNo Then
+    Public Function FindCPA_StatusLog_New(ByVal objCPACore As clsCoreCPA_Device) As Boolean
+        If objCPACore.CPA_Status.DeviceID = SelectedDeviceNo Then
             Return True
         Else
             Return False

@@ -108,7 +108,7 @@ Partial Public Class XtraUserControl_CPA
                     blnUpdated = clsCPAprotocol_SModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_CPA(clsCPAConfig)
                 End If
                 'Writing the Values to Device
-                If (blnUpdated AndAlso clsCPAprotocol_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA()) Then
+                If (blnUpdated AndAlso clsCPAprotocol_SModbus.Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA()) Then
                     MessageBox.Show("Configuration Values are updated Successfully.", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Error in saving the information", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Information)

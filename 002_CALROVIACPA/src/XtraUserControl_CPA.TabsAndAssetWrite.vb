@@ -187,7 +187,7 @@ Partial Public Class XtraUserControl_CPA
                         ' AndAlso short-circuits, so the write is attempted only when structuring
                         ' succeeded. Success is reported only when both the write and the
                         ' structuring returned True.
-                        If blnStructureToDevice AndAlso objStandardModbus.Write_Cofig_AssetInfo_StandardModbus_CPA() Then
+                        If blnStructureToDevice AndAlso objStandardModbus.Write_Config_AssetInfo_StandardModbus_CPA() Then
                             MessageBox.Show("Configuration Values are updated Successfully.", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                         Else
                             MessageBox.Show("Error in saving the information", CPATitle, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)

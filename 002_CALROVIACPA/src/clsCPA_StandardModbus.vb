@@ -1167,9 +1167,9 @@ Public Class clsCPA_StandardModbus
     ''' code, start register and register count (bytes 0–5). Any other 8-byte reply falls through to
     ''' the False set above.
     ''' </summary>
-    Public Function Write_Cofig_AssetInfo_StandardModbus_CPA() As Boolean
+    Public Function Write_Config_AssetInfo_StandardModbus_CPA() As Boolean
         Try
-            Write_Cofig_AssetInfo_StandardModbus_CPA = False
+            Write_Config_AssetInfo_StandardModbus_CPA = False
 
             objCPAComm.obj_Communication1.SendFrame(Me.m_Indata, Me.m_Outdata, "", Me.NoofRegisters)
 
@@ -1182,7 +1182,7 @@ Public Class clsCPA_StandardModbus
             End If
         Catch ex As Exception
             LogError(ex)
-            Write_Cofig_AssetInfo_StandardModbus_CPA = False
+            Write_Config_AssetInfo_StandardModbus_CPA = False
         End Try
     End Function
 
@@ -1340,9 +1340,9 @@ Public Class clsCPA_StandardModbus
     ''' Same send and echo check as the asset write. The frame must come from the module read and
     ''' StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_CPA.
     ''' </summary>
-    Public Function Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA() As Boolean
+    Public Function Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA() As Boolean
         Try
-            Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA = False
+            Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA = False
 
             objCPAComm.obj_Communication1.SendFrame(Me.m_Indata, Me.m_Outdata, "", Me.NoofRegisters)
 
@@ -1355,7 +1355,7 @@ Public Class clsCPA_StandardModbus
             End If
         Catch ex As Exception
             LogError(ex)
-            Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA = False
+            Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA = False
         End Try
     End Function
 

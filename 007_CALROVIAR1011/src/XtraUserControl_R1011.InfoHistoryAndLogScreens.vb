@@ -581,11 +581,11 @@ Partial Class XtraUserControl_R1011
     ''' Tests whether a device's ID equals SelectedDeviceNo, comparing as Double. An ID that cannot
     ''' be converted is logged and gives False, the Boolean default.
     ''' </summary>
-    Public Function FindR1011_StatusLog_New(ByVal objP470Core As clsCoreR1011_Device) As Boolean
+    Public Function FindR1011_StatusLog_New(ByVal objR1011Core As clsCoreR1011_Device) As Boolean
         Try
 
 
-            If CDbl(objP470Core.R1011_Status.DeviceID) = SelectedDeviceNo Then
+            If CDbl(objR1011Core.R1011_Status.DeviceID) = SelectedDeviceNo Then
                 Return True
             End If
             Return False

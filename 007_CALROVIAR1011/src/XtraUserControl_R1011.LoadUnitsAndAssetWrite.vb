@@ -249,7 +249,7 @@ Partial Public Class XtraUserControl_R1011
                         blnWriteUnit = objR1011_6SModbus.StructureToDevice_CompressorModelNumber(ObjR1011Config)
                         If (blnWriteUnit) Then
 
-                            blnData = objR1011_6SModbus.Write_Cofig_Info_StandardModbus_R1011(m_W_Tx_Config_1, m_W_Rx_Config_1) ' Write'
+                            blnData = objR1011_6SModbus.Write_Config_Info_StandardModbus_R1011(m_W_Tx_Config_1, m_W_Rx_Config_1) ' Write'
 
                         End If
 
@@ -258,20 +258,20 @@ Partial Public Class XtraUserControl_R1011
                         ' blnWriteUnit stays False from here on.
                         blnWriteUnit = blnData And objR1011_6SModbus.StructureToDevice_CompressorSerialNumber(ObjR1011Config)
                         If (blnWriteUnit) Then
-                            blnData = objR1011_6SModbus.Write_Cofig_Info_StandardModbus_R1011(m_W_Tx_Config_2, m_W_Rx_Config_2) ' Write'
+                            blnData = objR1011_6SModbus.Write_Config_Info_StandardModbus_R1011(m_W_Tx_Config_2, m_W_Rx_Config_2) ' Write'
 
                         End If
                         blnWriteUnit = blnData And objR1011_6SModbus.StructureToDevice_ModulePartNumber(ObjR1011Config)
 
                         If (blnWriteUnit) Then
-                            blnData = objR1011_6SModbus.Write_Cofig_Info_StandardModbus_R1011(m_W_Tx_Config_3, m_W_Rx_Config_3) ' Write'
+                            blnData = objR1011_6SModbus.Write_Config_Info_StandardModbus_R1011(m_W_Tx_Config_3, m_W_Rx_Config_3) ' Write'
 
                         End If
 
                         blnWriteUnit = blnData And objR1011_6SModbus.StructureToDevice_ModuleSerialNumber(ObjR1011Config)
 
                         If (blnWriteUnit) Then
-                            blnData = objR1011_6SModbus.Write_Cofig_Info_StandardModbus_R1011(m_W_Tx_Config_4, m_W_Rx_Config_4) ' Write'
+                            blnData = objR1011_6SModbus.Write_Config_Info_StandardModbus_R1011(m_W_Tx_Config_4, m_W_Rx_Config_4) ' Write'
 
 
                         End If

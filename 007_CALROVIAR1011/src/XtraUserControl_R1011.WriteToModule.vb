@@ -189,11 +189,11 @@ Partial Public Class XtraUserControl_R1011
             blnUpdated = False
             If blnRead Then
                 blnUpdated = objR1011_SModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_R1011_1(objRegisters) _
-                    AndAlso objR1011_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_ConfigMessage, m_W_Rx_ConfigMessage) _
+                    AndAlso objR1011_SModbus.Write_Config_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_ConfigMessage, m_W_Rx_ConfigMessage) _
                     AndAlso objR1011_SModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_R1011_2(objRegisters) _
-                    AndAlso objR1011_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_FunctionalConfig, m_W_Rx_FunctionalConfig) _
+                    AndAlso objR1011_SModbus.Write_Config_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_FunctionalConfig, m_W_Rx_FunctionalConfig) _
                     AndAlso objR1011_SModbus.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_R1011_3(objRegisters) _
-                    AndAlso objR1011_SModbus.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_WriteRequest, m_W_Rx_WriteResponse)
+                    AndAlso objR1011_SModbus.Write_Config_ModuleAndLockOutInfo_StandardModbus_R1011(m_W_Tx_WriteRequest, m_W_Rx_WriteResponse)
                 blnWriteFlag = True
             End If
             If blnUpdated Then

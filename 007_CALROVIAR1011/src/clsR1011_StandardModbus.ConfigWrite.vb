@@ -12,7 +12,7 @@ Partial Public Class clsR1011_StandardModbus
     ''' TransmittedData and ReceivedData are set even when the echo check fails, but not if
     ''' SendFrame throws.
     ''' </summary>
-    Public Function Write_Cofig_Info_StandardModbus_R1011(ByRef TransmittedData() As Byte, ByRef ReceivedData() As Byte) As Boolean
+    Public Function Write_Config_Info_StandardModbus_R1011(ByRef TransmittedData() As Byte, ByRef ReceivedData() As Byte) As Boolean
         Dim blnRes As Boolean
         Try
             blnRes = False
@@ -90,7 +90,7 @@ Partial Public Class clsR1011_StandardModbus
     '1. ‘82’ – 84 – 85 ‘87
     Public Function StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_R1011_1(ByVal objR1011Config As clsR1011_Config) As Boolean
         ' Builds, but does not send, the frame for registers 118–154 in InData;
-        ' Write_Cofig_Info_StandardModbus_R1011 sends it. Returns False only when an exception is
+        ' Write_Config_Info_StandardModbus_R1011 sends it. Returns False only when an exception is
         ' logged.
         Dim blnRes As Boolean
         Dim strOpenCircuitWarningDelayTimeBinary As String
@@ -511,7 +511,7 @@ Partial Public Class clsR1011_StandardModbus
     ''' write. Do not call ReadConfig or ResetInfo between building and sending, because they
     ''' replace InData.
     ''' </summary>
-    Public Function Write_Cofig_ModuleAndLockOutInfo_StandardModbus_R1011(ByRef TransmittedData() As Byte, ByRef ReceivedData() As Byte) As Boolean
+    Public Function Write_Config_ModuleAndLockOutInfo_StandardModbus_R1011(ByRef TransmittedData() As Byte, ByRef ReceivedData() As Byte) As Boolean
         Dim blnRes As Boolean
         Try
             blnRes = False

@@ -80,7 +80,7 @@ Public Class CpaOverTheLine
 
         Assert.True(std.ReadConfig_ModuleAndLockOutInfo_StandardModbus_CPA())
         Assert.True(std.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_CPA(config))
-        Assert.True(std.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA())
+        Assert.True(std.Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA())
 
         lstCoreCPADevice(0).CPA_Config = New clsCPA_Config
         Assert.True(std.ReadConfigInformation_StandardModbus_CPA(Address, 0))
@@ -93,7 +93,7 @@ Public Class CpaOverTheLine
         config.MinONTime = minOn
         std.ReadConfig_ModuleAndLockOutInfo_StandardModbus_CPA()
         std.StructureToDevice_Config_ModuleAndLockOutInfo_StandardModbus_CPA(config)
-        Assert.True(std.Write_Cofig_ModuleAndLockOutInfo_StandardModbus_CPA())
+        Assert.True(std.Write_Config_ModuleAndLockOutInfo_StandardModbus_CPA())
     End Sub
 
 End Class
