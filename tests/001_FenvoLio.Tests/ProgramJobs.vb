@@ -135,6 +135,26 @@ Public Class Jobs
     End Sub
 
     <Fact>
+    Public Sub Registration_ThatCannotBeMailedIsKeptUnsent()
+        Using smtp As New SmtpListener, d = Dialogs.Answer(DialogResult.OK)
+            Settings.SMTPServer = "127.0.0.1"
+            Settings.SMTPPort = smtp.Port
+            Dim f As New frmUserInformation
+            f.Show()
+            f.txtUserFirstName.Text = "Ann" : f.txtUserLastName.Text = "Lee"
+            f.txtUserEmail.Text = "ann.lee@example,org"
+            f.txtStreet.Text = "1 Main St" : f.txtUserCity.Text = "Springfield" : f.txtUserState.Text = "OH"
+            f.txtUserPriPhone.Text = "555-0100"
+            f.cmdSubmitRequest.PerformClick()
+            Assert.Contains("Unable to Send E-Mail!", d.All)
+            Assert.DoesNotContain("being sent", d.All)
+            Assert.Empty(smtp.Messages)
+            Assert.Equal(mdlCommon.IsMailSend.NOT_SENT, blnMailSend)
+            Assert.Equal("1", GetSetting("P55", "RegInfo", "MailSend", ""))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GaltatroAdmin_KeyOpensTheLoginThatShowsTheAdminList()
         Dim frm = ScannedForm()
         Using d As New Dialogs(Sub(f, t)
