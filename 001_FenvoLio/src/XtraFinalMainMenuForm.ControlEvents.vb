@@ -370,7 +370,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetInterval.Click, navbarSetInterval.LinkClicked
+    Private Sub SetInterval_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetInterval.Click, navbarSetInterval.LinkClicked
 
 
         Try
@@ -386,7 +386,7 @@ Partial Public Class XtraFinalMainMenuForm
         End Try
     End Sub
 
-    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click, navbarAbout.LinkClicked
+    Private Sub About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click, navbarAbout.LinkClicked
 
         Try
             Dim frmabt As New frmNewABout()
@@ -401,7 +401,7 @@ Partial Public Class XtraFinalMainMenuForm
 
         ' The countdown is converted and shown on every tick, whether or not a poll can start.
         ConvertToHrsMinSec()
-        showCntdwon()
+        ShowCountDown()
 
         ' No poll is started while a module is being written from its screen. The countdown
         ' display above still refreshes on these ticks because it runs before this check.

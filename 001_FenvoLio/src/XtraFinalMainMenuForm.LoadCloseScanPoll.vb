@@ -131,7 +131,7 @@ Partial Public Class XtraFinalMainMenuForm
     ''' removed. An address that gives no reply at all is passed over after one request, so each
     ''' empty address costs one reply time-out.
     ''' </summary>
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimple.Click, navbarAutoScan.LinkClicked
+    Private Sub AutoScan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimple.Click, navbarAutoScan.LinkClicked
         Dim frmScan As New XtraFrmScanning
         Try
             Me.Cursor = Cursors.WaitCursor

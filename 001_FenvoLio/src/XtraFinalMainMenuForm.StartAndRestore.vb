@@ -137,21 +137,21 @@ Partial Public Class XtraFinalMainMenuForm
                             objXtraFrmSelectModulesToScan.ShowDialog()
                             ' Calls the scan button handler directly to rescan with the modules
                             ' just selected.
-                            SimpleButton1_Click(sender, e)
+                            AutoScan_Click(sender, e)
                         End If
                     Else
                         'Restart the application and set the details of the application and scan the Device
                         objXtraFrmSelectModulesToScan.ShowDialog()
-                        SimpleButton1_Click(sender, e)
+                        AutoScan_Click(sender, e)
                     End If
                 Else
                     'Restart the application and set the details of the application and scan the Device
                     objXtraFrmSelectModulesToScan.ShowDialog()
-                    SimpleButton1_Click(sender, e)
+                    AutoScan_Click(sender, e)
                 End If
             Else
                 'Restart the application and set the details of the application and scan the Device
-                SimpleButton1_Click(sender, e)
+                AutoScan_Click(sender, e)
             End If
 
             ' Set on every start and saved at once, so if this run ends without the flag being

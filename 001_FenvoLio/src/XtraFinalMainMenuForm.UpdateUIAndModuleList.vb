@@ -151,7 +151,7 @@ Partial Public Class XtraFinalMainMenuForm
 #End Region
 
 
-    Private Sub showCntdwon()
+    Private Sub ShowCountDown()
         Try
             ' The counter counts 0 and then -1 before it reloads. The reload happens on the tick
             ' after zero, and the caption clamps the -1 to 0.
