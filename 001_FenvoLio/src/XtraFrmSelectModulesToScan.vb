@@ -13,7 +13,7 @@ Public Class XtraFrmSelectModulesToScan
             Dim P470 As Boolean
             Dim P510 As Boolean
             Dim CPA As Boolean
-            Dim X4CM25D As Boolean
+            Dim R1011 As Boolean
             Dim Galtatro As Boolean
 
             ' Items are paired with settings only by position in the designer's list: 0 ScanP470,
@@ -22,7 +22,7 @@ Public Class XtraFrmSelectModulesToScan
             P470 = My.Settings.ScanP470
             P510 = My.Settings.ScanP510
             CPA = My.Settings.ScanCPA
-            X4CM25D = My.Settings.ScanR1011
+            R1011 = My.Settings.ScanR1011
             Galtatro = My.Settings.ScanGaltatro
 
             If (P470) Then
@@ -43,7 +43,7 @@ Public Class XtraFrmSelectModulesToScan
                 cmbSelectModuleToScan.Properties.Items(2).CheckState = CheckState.Unchecked
             End If
 
-            If (X4CM25D) Then
+            If (R1011) Then
                 cmbSelectModuleToScan.Properties.Items(3).CheckState = CheckState.Checked
             Else
                 cmbSelectModuleToScan.Properties.Items(3).CheckState = CheckState.Unchecked
@@ -97,10 +97,8 @@ Public Class XtraFrmSelectModulesToScan
             Dim P470 As Boolean = False
             Dim P510 As Boolean = False
             Dim CPA As Boolean = False
-            Dim galtatro As Boolean = False
-            Dim PFC As Boolean = False
-            Dim X4CM25D As Boolean = False
-            Dim Galtatro2 As Boolean = False
+            Dim R1011 As Boolean = False
+            Dim Galtatro As Boolean = False
 
 
             If (cmbSelectModuleToScan.Properties.Items(0).CheckState = CheckState.Checked) Then
@@ -121,25 +119,24 @@ Public Class XtraFrmSelectModulesToScan
                 CPA = False
             End If
 
-            ' Item 3 goes to ScanR1011 and item 4 to ScanGaltatro, matching the load order whatever
-            ' the variable names say.
+            ' Item 3 goes to ScanR1011 and item 4 to ScanGaltatro, matching the load order.
             If (cmbSelectModuleToScan.Properties.Items(3).CheckState = CheckState.Checked) Then
-                PFC = True
+                R1011 = True
             ElseIf (cmbSelectModuleToScan.Properties.Items(3).CheckState = CheckState.Unchecked) Then
-                PFC = False
+                R1011 = False
             End If
 
             If (cmbSelectModuleToScan.Properties.Items(4).CheckState = CheckState.Checked) Then
-                X4CM25D = True
+                Galtatro = True
             ElseIf (cmbSelectModuleToScan.Properties.Items(4).CheckState = CheckState.Unchecked) Then
-                X4CM25D = False
+                Galtatro = False
             End If
 
             My.Settings.ScanP470 = P470
             My.Settings.ScanP510 = P510
             My.Settings.ScanCPA = CPA
-            My.Settings.ScanR1011 = PFC
-            My.Settings.ScanGaltatro = X4CM25D
+            My.Settings.ScanR1011 = R1011
+            My.Settings.ScanGaltatro = Galtatro
 
 
             My.Settings.Save()
