@@ -83,7 +83,7 @@ Public Class frmUserInformation
                 Exit Sub
             End If
             ' First and last name are joined with one space, e.g. "Ann" and "Lee" give "Ann Lee".
-            strName = CStr(txtUserFirstName.Text & " " & txtUserLastName.Text)
+            strName = txtUserFirstName.Text & " " & txtUserLastName.Text
             strTitle = txtTitle.Text & ""
             strEMail = txtUserEmail.Text & ""
             strCompany = txtCompany.Text & ""
