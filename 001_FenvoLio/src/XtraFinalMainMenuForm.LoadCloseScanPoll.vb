@@ -344,7 +344,7 @@ Partial Public Class XtraFinalMainMenuForm
                 bytAddress = CByte(mdlP510Common.lstCoreP510Device(i).P510_Status.DeviceID)
                 strFrame = ""
                 If StandardModbus Then
-                    blnRead = XtraUserControl_5101.ReadModbus_StandardModbusCPA(objP510_StandardModbus, bytAddress, CByte(i), "P510", strFrame)
+                    blnRead = XtraUserControl_5101.ReadModbus_StandardModbusP510(objP510_StandardModbus, bytAddress, CByte(i), "P510", strFrame)
                 Else
                     blnRead = XtraUserControl_5101.ReadModbus(objP510, bytAddress, i, "P510", strFrame)
                 End If

@@ -476,7 +476,7 @@ Partial Public Class XtraUserControl_510
     ''' <summary>
     ''' Returns False when strDevice is not "P510" or when the read throws.
     ''' </summary>
-    Public Function ReadModbus_StandardModbusCPA(ByRef objP510_StandardModbus As clsP510_StandardModbus, ByVal bytDeviceNo As Byte, ByVal iIndex As Byte, ByVal strDevice As String, Optional ByRef TransmittedFrame As String = "") As Boolean
+    Public Function ReadModbus_StandardModbusP510(ByRef objP510_StandardModbus As clsP510_StandardModbus, ByVal bytDeviceNo As Byte, ByVal iIndex As Byte, ByVal strDevice As String, Optional ByRef TransmittedFrame As String = "") As Boolean
         Dim blnReadResult As Boolean = False
         If strDevice = "P510" Then
             Try

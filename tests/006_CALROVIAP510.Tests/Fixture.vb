@@ -83,7 +83,7 @@ Friend Module Fixture
         If ECTModbus Then
             Return c.ReadModbus(If(ect, New clsP510), Addr, 0, "P510", frames)
         Else
-            Return c.ReadModbus_StandardModbusCPA(New clsP510_StandardModbus, Addr, 0, "P510", frames)
+            Return c.ReadModbus_StandardModbusP510(New clsP510_StandardModbus, Addr, 0, "P510", frames)
         End If
     End Function
 
