@@ -8,7 +8,7 @@ Imports Xunit
 Public Class GaltatroJobTests
 
     <Fact>
-    Public Sub Job1_DetectsAndReadsTheDevice()
+    Public Sub DetectsAndReadsTheDevice()
         GaltatroLine.Port()
         Assert.True(mdlGaltatroCommon.objGaltatroComm.IsGaltatroDetected(1))
         Using ctl As New XtraUserControl_Galtatro
@@ -29,7 +29,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job2_StatusScreenShowsTheReadings()
+    Public Sub StatusScreenShowsTheReadings()
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             ctl.UpdateUI_Galtatro()
@@ -46,7 +46,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job3_BasicConfigurationShowsTheSettings()
+    Public Sub BasicConfigurationShowsTheSettings()
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             GaltatroLine.ClickTab(ctl, "Basic Configuration")
@@ -65,7 +65,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job4_WriteToDeviceSendsTheChangedSetting()
+    Public Sub WriteToDeviceSendsTheChangedSetting()
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             GaltatroLine.ClickTab(ctl, "Basic Configuration")
@@ -84,7 +84,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job5_AlarmHistoryListsTheLatestAlarmFirst()
+    Public Sub AlarmHistoryListsTheLatestAlarmFirst()
         ' The program maps the alarm codes at its start (XtraFinalMainMenuForm_Load): code 1 is Error Probe 2.
         mdlGaltatroCommon.dicTbALmId(1) = 1
         Using ctl As New XtraUserControl_Galtatro
@@ -99,7 +99,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job5_AlarmHistoryKeepsItsDatesUnderADayFirstCulture()
+    Public Sub AlarmHistoryKeepsItsDatesUnderADayFirstCulture()
         Dim objCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Try
@@ -116,7 +116,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job6_SaveHistoryWritesTheParametersToExcel()
+    Public Sub SaveHistoryWritesTheParametersToExcel()
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "GaltatroHistory.xlsx")
         If IO.File.Exists(strFile) Then IO.File.Delete(strFile)
         GaltatroLine.ShipBesideTheProgram("Templates/SampleGaltatro.xlsx")
@@ -136,7 +136,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job7_UserListShowsTheUserParameters()
+    Public Sub UserListShowsTheUserParameters()
         Using ctl As New XtraUserControl_Galtatro
             Assert.True(GaltatroLine.ReadDevice(ctl))
             GaltatroLine.ClickTab(ctl, "User List")
@@ -151,7 +151,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job8_AdminListOpensAfterTheAdminLogin()
+    Public Sub AdminListOpensAfterTheAdminLogin()
         Using ctl As New XtraUserControl_Galtatro
             Assert.False(ctl.XtraTabControl.TabPages(4).PageVisible)
             ctl.AdminLoggedin()
@@ -167,7 +167,7 @@ Public Class GaltatroJobTests
     End Sub
 
     <Fact>
-    Public Sub Job9_TechnicalInformationOpensTheBulletinAndTheWebPage()
+    Public Sub TechnicalInformationOpensTheBulletinAndTheWebPage()
         Assert.True(IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Galtatro_AEB.pdf")))
         TechnicalInformation.UseRecordingOpener()
         Using ctl As New XtraUserControl_Galtatro

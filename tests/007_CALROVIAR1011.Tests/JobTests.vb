@@ -18,7 +18,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub Job01_EctPoll_ReadsStatusConfigurationLockoutHistoryDiagnosticsAndDeviceId()
+    Public Sub EctPoll_ReadsStatusConfigurationLockoutHistoryDiagnosticsAndDeviceId()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -45,7 +45,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job01_StandardModbusPoll_ReadsStatusIdentityAssetAndSettings()
+    Public Sub StandardModbusPoll_ReadsStatusIdentityAssetAndSettings()
         Connect(True)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -70,7 +70,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_StatusScreen_ShowsTheReadingsAndClearsWhenTheDeviceIsNotRead()
+    Public Sub StatusScreen_ShowsTheReadingsAndClearsWhenTheDeviceIsNotRead()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -88,7 +88,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_ConfigurationScreen_EnglishAndMetricUnitsEditModeAndInputChecks()
+    Public Sub ConfigurationScreen_EnglishAndMetricUnitsEditModeAndInputChecks()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -133,7 +133,7 @@ Public Class JobTests
     <Theory>
     <InlineData(False, "260.0")>
     <InlineData(True, "260")>
-    Public Sub Job04_WriteConfiguration_ReachesTheDevice(ByVal blnStandard As Boolean, ByVal strExpected As String)
+    Public Sub WriteConfiguration_ReachesTheDevice(ByVal blnStandard As Boolean, ByVal strExpected As String)
         Dim uc As XtraUserControl_R1011 = EditScreen(blnStandard)
         Try
             SetText(uc, "txtDLTTripPoint", "260")
@@ -153,7 +153,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_WriteConfiguration_RefusesAnOutOfRangeValue()
+    Public Sub WriteConfiguration_RefusesAnOutOfRangeValue()
         Dim uc As XtraUserControl_R1011 = EditScreen(False)
         Try
             SetText(uc, "txtDLTSetPoint", "300")
@@ -169,7 +169,7 @@ Public Class JobTests
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
-    Public Sub Job05_WriteAssetInformation_ReachesTheDevice(ByVal blnStandard As Boolean)
+    Public Sub WriteAssetInformation_ReachesTheDevice(ByVal blnStandard As Boolean)
         Dim uc As XtraUserControl_R1011 = EditScreen(blnStandard)
         Try
             SetText(uc, "txtCompressorSerialNumber", "20K7654321")
@@ -184,7 +184,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_EctCommand_SendsRunResetAndCapacity()
+    Public Sub EctCommand_SendsRunResetAndCapacity()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -206,7 +206,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_StandardModbusCommand_WritesRunCapacityAndResetRegisters()
+    Public Sub StandardModbusCommand_WritesRunCapacityAndResetRegisters()
         Connect(True)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -229,7 +229,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_FactoryReset_GoesOutOnceInTheNextDiagnosticFrame()
+    Public Sub FactoryReset_GoesOutOnceInTheNextDiagnosticFrame()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -249,7 +249,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_DiagnosisScreen_ShowsCountersAndSendsTheInputs()
+    Public Sub DiagnosisScreen_ShowsCountersAndSendsTheInputs()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -271,7 +271,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_DeviceInformationScreen_ShowsNameCodeFirmwareAndPort()
+    Public Sub DeviceInformationScreen_ShowsNameCodeFirmwareAndPort()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -287,7 +287,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_HistoryScreen_FillsStartsRunTimesAndRecentAlarms()
+    Public Sub HistoryScreen_FillsStartsRunTimesAndRecentAlarms()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -307,7 +307,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_SaveHistory_WritesTheReportFromTheTemplate()
+    Public Sub SaveHistory_WritesTheReportFromTheTemplate()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "R1011_History_" & Guid.NewGuid().ToString("N") & ".xls")
@@ -329,7 +329,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_DataLogging_LogsARowSavesItAndBuildsThe24HourReport()
+    Public Sub DataLogging_LogsARowSavesItAndBuildsThe24HourReport()
         Connect(False)
         blnDataLoggingFileOpened = False
         Dim uc As XtraUserControl_R1011 = NewScreen()
@@ -383,7 +383,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub Job12_DataLogging_AutoLogAddsARowWhenTheDeviceTrips()
+    Public Sub DataLogging_AutoLogAddsARowWhenTheDeviceTrips()
         Dim uc As XtraUserControl_R1011 = LoggingScreen(IO.Path.GetTempPath())
         Try
             Assert.True(lstCoreR1011Device(0).R1011_Status.AutoLog)
@@ -401,7 +401,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_DataLogging_AFailedSaveKeepsTheLoggedRows()
+    Public Sub DataLogging_AFailedSaveKeepsTheLoggedRows()
         Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "R1011Log_" & Guid.NewGuid().ToString("N"))
         Dim uc As XtraUserControl_R1011 = LoggingScreen(strDir)
         Try
@@ -415,7 +415,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_DataLogging_The24HourReportHoldsTheRowsOfEveryFileOfTheDay()
+    Public Sub DataLogging_The24HourReportHoldsTheRowsOfEveryFileOfTheDay()
         Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "R1011Log_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(strDir)
         Dim uc As XtraUserControl_R1011 = LoggingScreen(strDir)
@@ -439,7 +439,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_ConfigurationScreen_RefusesAFractionalWaitTime()
+    Public Sub ConfigurationScreen_RefusesAFractionalWaitTime()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
@@ -453,7 +453,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
+    Public Sub TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
         Try
