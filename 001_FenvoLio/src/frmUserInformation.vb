@@ -83,7 +83,7 @@ Public Class frmUserInformation
                 Exit Sub
             End If
             ' First and last name are joined with one space, e.g. "Ann" and "Lee" give "Ann Lee".
-            strName = CStr(txtUserFirstName.Text & " " & txtUserLastName.Text)
+            strName = txtUserFirstName.Text & " " & txtUserLastName.Text
             strTitle = txtTitle.Text & ""
             strEMail = txtUserEmail.Text & ""
             strCompany = txtCompany.Text & ""
@@ -189,7 +189,7 @@ Public Class frmUserInformation
 
         Try
 
-            Dim EmailRegEx As New System.Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)/(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}/[0-9]{1,3})(\]?)$")
+            Dim EmailRegEx As New System.Text.RegularExpressions.Regex("^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}|[0-9]{1,3})(\]?)$")
 
             If EmailRegEx.IsMatch(strEmailAddr) = True Then
 

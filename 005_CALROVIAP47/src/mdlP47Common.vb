@@ -166,6 +166,7 @@ Public Module mdlP47Common
                 Return intRow
             End If
         Next
+        Return -1
     End Function
 
     ''' <summary>
@@ -186,9 +187,8 @@ Public Module mdlP47Common
 
     Public Function ConvertToCelsius(ByVal dblFarenTemp As Double) As Double
         Try
-            ' Rounds twice, first to one decimal and then to a whole number, e.g. 100°F becomes
-            ' 37.8 and then 38. Returns 0 after logging an exception.
-            Dim dblTempInCelsi As Double = CInt(Math.Round((5 / 9) * (dblFarenTemp - 32), 1))
+            ' Rounds to one decimal, e.g. 100°F becomes 37.8. Returns 0 after logging an exception.
+            Dim dblTempInCelsi As Double = Math.Round((5 / 9) * (dblFarenTemp - 32), 1)
             Return dblTempInCelsi
         Catch ex As Exception
             ErrorHandler.clsErrorHandler.LogError(ex)
@@ -253,7 +253,7 @@ Public Module mdlP47Common
     Public Sub Make_Rx_Frame(ByVal ReceivedFrame() As Byte, Optional ByVal ErrorMessage As String = "")
         Dim tempStr As String = ""
         Dim Retval As String = ""
-        Dim i As Byte
+        Dim i As Integer
         Try
             If ReceivedFrame IsNot Nothing Then
                 tempStr = "Response received"

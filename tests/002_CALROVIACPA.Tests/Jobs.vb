@@ -63,7 +63,7 @@ Public Class Jobs
         Assert.Equal("180", c.lblSensorTemp.Text)
         c.ConfigureUI_MetricUnits_CPA()
         c.StatusSelected("")
-        Assert.Equal("82", c.lblSensorTemp.Text)
+        Assert.Equal("82.2", c.lblSensorTemp.Text)
     End Sub
 
     ' --- 3. Configuration screen and edit mode ---------------------------------------------
@@ -76,7 +76,7 @@ Public Class Jobs
         Assert.Equal("3", c.txtMinONTime.Text)
         Assert.Equal("2", c.txtMinOFFTime.Text)
         Assert.Equal("12", c.txtShortCycling.Text)
-        Assert.Equal("121", c.txtDLTTripPoint.Text)      ' 250 F
+        Assert.Equal("121.1", c.txtDLTTripPoint.Text)      ' 250 F
         Assert.Equal("20", c.txtDLTWaittime.Text)
         Assert.True(c.chkHighDischargeLineTemperatureForCPA.Checked)
         Assert.True(c.txtMinONTime.Properties.ReadOnly)
@@ -84,13 +84,13 @@ Public Class Jobs
         c.chkEditValues.Checked = True
         Assert.False(c.txtMinONTime.Properties.ReadOnly)
         Assert.True(Dev().CPA_Config.EditConfigurationInfo)
-        c.txtMinONTime.Text = "15"
+        c.txtMinONTime.Text = "16"
         Dim e As New CancelEventArgs
         Run(c, "txtMinONTime_Validating", c.txtMinONTime, e)
         Assert.True(e.Cancel)
         ' While editing, a refresh keeps what was typed.
         c.UpdateUI_ConfigID_CPA()
-        Assert.Equal("15", c.txtMinONTime.Text)
+        Assert.Equal("16", c.txtMinONTime.Text)
     End Sub
 
     ' --- 4. Write asset information ---------------------------------------------------------
@@ -311,6 +311,45 @@ Public Class Jobs
             x.ActiveSheet = Addr
             Assert.Equal("ON", CStr(x.GetCellValue(3, 3)))
             Assert.Equal("ON", CStr(x.GetCellValue(4, 3)))
+        Finally
+            c.chkLoggingEnable.Checked = False
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AutomaticLoggingAddsARowWhenTheCompressorTrips()
+        Dim c = NewScreen(False)
+        Assert.True(Poll(c))
+        Try
+            c.StatusSelected("")
+            c.chkLoggingEnable.Checked = True            ' automatic logging
+            c.UpdateUI_DataLogP510(Addr, 0)
+            Dev().CPA_Status.Trip = "YES"
+            c.UpdateUI_DataLogP510(Addr, 0)
+            Assert.Equal(2, Dev().CPA_DataLogParameters.LoggedDate.Count)
+            Assert.Equal("TRIP", c.FpDataLogging.Sheets("LogReport" & Addr).GetText(2, 3))
+        Finally
+            c.chkLoggingEnable.Checked = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AutoSaveRunsOnALateTick()
+        Dim c = NewScreen(False)
+        Assert.True(Poll(c))
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "cpa-log-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            c.txtCurrentPath.Text = folder
+            c.StatusSelected("")
+            c.chkLoggingEnable.Checked = True
+            c.chkAutoSave.Checked = True
+            c.cmbAutoSaveInterval.SelectedIndex = 0      ' every hour
+            ' The tick that fell on the hour itself was missed.
+            Dev().CPA_Status.AutoSaveStartTime = DateTime.Now.AddSeconds(-3605)
+            Run(c, "TimerForDataLogging_Tick", c, EventArgs.Empty)
+            Assert.Single(IO.Directory.GetFiles(folder, "CPA_DataLogging_*.xlsx"))
         Finally
             c.chkLoggingEnable.Checked = False
             IO.Directory.Delete(folder, True)

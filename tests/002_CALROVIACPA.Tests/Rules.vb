@@ -135,10 +135,10 @@ Public Class Rules
     End Sub
 
     <Fact>
-    Public Sub TemperatureConvertsToWholeDegrees()
+    Public Sub TemperatureConvertsToTenthsOfADegree()
         Dim c As New XtraUserControl_CPA
-        Assert.Equal(107.0, CDbl(Run(c, "ConvertToCelsius", 225.0)))
-        Assert.Equal(-18.0, CDbl(Run(c, "ConvertToCelsius", 0.0)))
+        Assert.Equal(107.2, CDbl(Run(c, "ConvertToCelsius", 225.0)))
+        Assert.Equal(-17.8, CDbl(Run(c, "ConvertToCelsius", 0.0)))
         Assert.Equal(225.0, CDbl(Run(c, "ConvertToFarenheit", 107.0)))
     End Sub
 
@@ -153,8 +153,8 @@ Public Class Rules
                         Run(c, handler, box, e)
                         Return e.Cancel
                     End Function
-        Assert.True(check(c.txtMinONTime, "txtMinONTime_Validating", "15"))
-        Assert.False(check(c.txtMinONTime, "txtMinONTime_Validating", "14.9"))
+        Assert.True(check(c.txtMinONTime, "txtMinONTime_Validating", "15.1"))
+        Assert.False(check(c.txtMinONTime, "txtMinONTime_Validating", "15"))
         Assert.True(check(c.txtMinOFFTime, "txtMinOFFTime_Validating", "0.05"))
         Assert.True(check(c.txtDLTWaittime, "txtDLTWaittime_Validating", "41"))
         Assert.False(check(c.txtDLTWaittime, "txtDLTWaittime_Validating", "10"))

@@ -42,7 +42,7 @@ Public Class P47Jobs
             Assert.Equal(" Normal Operation", Text(c, "lblAlertCodeValue"))
             c.ConfigureUI_MetricUnits()
             c.UpdateUI_Status()
-            Assert.Equal("93", Text(c, "lblScrollHighTempValue"))
+            Assert.Equal("92.8", Text(c, "lblScrollHighTempValue"))
         Finally
             Disconnect()
         End Try
@@ -128,6 +128,19 @@ Public Class P47Jobs
     End Sub
 
     <Fact>
+    Public Sub DeviceInformation_AFailedReadBlanksTheDeviceFields()
+        Dim c = NewScreen()
+        Assert.True(Poll(c))
+        c.UpdateUI_DeviceInfo()
+        Assert.Equal("PC-47001", Text(c, "txtProductCode"))
+        Disconnect()                                                            ' the line drops
+        Assert.False(c.ReadModbus_StandardModbus(New clsP47_StandardModbus, Addr, 0, "P47", "", ""))
+        c.UpdateUI_DeviceInfo()
+        Assert.Equal("", Text(c, "txtProductCode"))
+        Assert.Equal("", Text(c, "txtCompressorModelNo"))
+    End Sub
+
+    <Fact>
     Public Sub Commands_ResetClearAlarmAndClearHistory()
         Try
             Dim c = NewScreen()
@@ -190,6 +203,15 @@ Public Class P47Jobs
             Ctl(Of CheckEdit)(c, "chkLoggingEnable").Checked = False
             Disconnect()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub DataLogging_StaysOffForADeviceNoLongerListed()
+        Dim c = NewScreen()
+        SelectedDeviceNo = Addr + 1                                             ' taken off the list
+        Ctl(Of CheckEdit)(c, "chkLoggingEnable").Checked = True
+        Assert.False(lstCoreP47Device(0).P47_Status.DataLoggingEnabled)
+        Assert.False(Ctl(Of System.Windows.Forms.Timer)(c, "TimerForDataLogging").Enabled)
     End Sub
 
     <Fact>

@@ -52,7 +52,7 @@ Public Class Jobs
         Assert.True(c.chk60Hz.Checked)
         c.ConfigureUI_MetricUnits_P510()
         c.StatusSelected("")
-        Assert.Equal("82", c.lblSensorTemp.Text)
+        Assert.Equal("82.2", c.lblSensorTemp.Text)
     End Sub
 
     '--- 3. Configuration screen, edit mode and its input checks
@@ -77,7 +77,23 @@ Public Class Jobs
         Assert.True(e.Cancel)
     End Sub
 
+    <Fact>
+    Public Sub WaitTimeBoxRefusesALoneSign()
+        Dim c = NewScreen(False)
+        c.txtDLTWaittime.Text = "-"                     ' the key filter lets a lone sign through
+        Dim e As New CancelEventArgs
+        Run(c, "txtDLTWaittime_Validating", c.txtDLTWaittime, e)
+        Assert.True(e.Cancel)
+    End Sub
+
     '--- 4. Write module and lockout configuration, both protocols
+    <Fact>
+    Public Sub LockoutReadOfASilentModuleFails()
+        Connect(False)
+        Dim p As New clsP510_StandardModbus With {.DeviceAddress = 9}      ' nothing answers at 9
+        Assert.False(p.ReadConfig_ModuleAndLockOutInfo_StandardModbus_P510())
+    End Sub
+
     <Fact>
     Public Sub WriteConfigurationStandardModbus()
         Dim c = NewScreen(False)
