@@ -139,21 +139,21 @@ Public Class clsMailing
             ' An empty or malformed From or To address throws here, before any server contact, and
             ' lands in the general handler.
             Using mail As New MailMessage(m_From, m_To)
-            mail.Subject = m_Subject
-            mail.Body = m_Body
-            mail.IsBodyHtml = False
-            Using smtpClient As New SmtpClient()
-            ' Must come before Credentials. Setting UseDefaultCredentials to False clears any
-            ' credentials already assigned.
-            smtpClient.UseDefaultCredentials = False
-            smtpClient.Credentials = New System.Net.NetworkCredential(SMTPUserName, SMTPPassword)
-            smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtpClient.Host = SMTPServer
-            ' SMTPPort is a string and is converted implicitly. An empty or non-numeric value
-            ' throws, as does one outside 0 to 65535, and the general handler reports it.
-            smtpClient.Port = SMTPPort
-            smtpClient.Send(mail)
-            End Using
+                mail.Subject = m_Subject
+                mail.Body = m_Body
+                mail.IsBodyHtml = False
+                Using smtpClient As New SmtpClient()
+                    ' Must come before Credentials. Setting UseDefaultCredentials to False clears any
+                    ' credentials already assigned.
+                    smtpClient.UseDefaultCredentials = False
+                    smtpClient.Credentials = New System.Net.NetworkCredential(SMTPUserName, SMTPPassword)
+                    smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    smtpClient.Host = SMTPServer
+                    ' SMTPPort is a string and is converted implicitly. An empty or non-numeric value
+                    ' throws, as does one outside 0 to 65535, and the general handler reports it.
+                    smtpClient.Port = SMTPPort
+                    smtpClient.Send(mail)
+                End Using
             End Using
             SendMailToExternalUser = True
         Catch ex As SmtpException
@@ -174,18 +174,18 @@ Public Class clsMailing
         Try
             SendMailtoVelledexUser = False
             Using eml As New MailMessage(m_From, m_To)
-            eml.Subject = m_Subject
-            eml.Body = m_Body
-            eml.IsBodyHtml = False
+                eml.Subject = m_Subject
+                eml.Body = m_Body
+                eml.IsBodyHtml = False
 
-            Using smtpClient As SmtpClient = New SmtpClient
-            smtpClient.UseDefaultCredentials = False
-            smtpClient.Credentials = New System.Net.NetworkCredential("mail.user1", "<SMTP_PASSWORD>")
-            smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtpClient.Host = My.Settings.SMTPServer
-            smtpClient.Port = My.Settings.SMTPPort
-            smtpClient.Send(eml)
-            End Using
+                Using smtpClient As SmtpClient = New SmtpClient
+                    smtpClient.UseDefaultCredentials = False
+                    smtpClient.Credentials = New System.Net.NetworkCredential("mail.user1", "<SMTP_PASSWORD>")
+                    smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    smtpClient.Host = My.Settings.SMTPServer
+                    smtpClient.Port = My.Settings.SMTPPort
+                    smtpClient.Send(eml)
+                End Using
             End Using
             SendMailtoVelledexUser = True
         Catch ex As SmtpException
@@ -216,20 +216,20 @@ Public Class clsMailing
                 If sCmdLnArr.Length >= 2 Then m_From = sCmdLnArr(1)
             End If
             Using eml As New MailMessage(m_From, strToID)
-            eml.BodyEncoding = System.Text.Encoding.UTF8
-            eml.Subject = m_Subject
-            eml.Body = m_Body
-            ' Sends as high priority with a UTF-8 body.
-            eml.Priority = MailPriority.High
-            eml.IsBodyHtml = False
-            Using smtpClient As SmtpClient = New SmtpClient
-            smtpClient.UseDefaultCredentials = False
-            smtpClient.Credentials = New System.Net.NetworkCredential("mail.user2", "<SMTP_PASSWORD>")
-            smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtpClient.Host = My.Settings.SMTPServer
-            smtpClient.Port = My.Settings.SMTPPort
-            smtpClient.Send(eml)
-            End Using
+                eml.BodyEncoding = System.Text.Encoding.UTF8
+                eml.Subject = m_Subject
+                eml.Body = m_Body
+                ' Sends as high priority with a UTF-8 body.
+                eml.Priority = MailPriority.High
+                eml.IsBodyHtml = False
+                Using smtpClient As SmtpClient = New SmtpClient
+                    smtpClient.UseDefaultCredentials = False
+                    smtpClient.Credentials = New System.Net.NetworkCredential("mail.user2", "<SMTP_PASSWORD>")
+                    smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    smtpClient.Host = My.Settings.SMTPServer
+                    smtpClient.Port = My.Settings.SMTPPort
+                    smtpClient.Send(eml)
+                End Using
             End Using
             SendMail_CommandLine = True
 

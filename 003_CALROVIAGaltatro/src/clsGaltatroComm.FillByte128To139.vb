@@ -137,7 +137,7 @@ Partial Public Class clsGaltatroComm
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).RawValue = LowByte
                 ' This uses the same split as the time-starts value, applied to the byte directly.
                 ' For example, 20 gives "3:20" and 255 gives "42:30".
-                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).ParameterValue = CStr(Convert.ToInt32((LowByte) \ 6)) & ":" & (CInt((LowByte) Mod 6) * 10).ToString("00")
+                objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).ParameterValue = CStr(Convert.ToInt32((LowByte) \ 6)) & ":" & (((LowByte) Mod 6) * 10).ToString("00")
                 objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.RegisterValue = dxParCabinetLightTime).Unit = "Hrs:Mins"
             End If
 
