@@ -72,23 +72,6 @@ Partial Public Class XtraUserControl_510
                         xls.SetCellValue(j + 3, 13, lstCoreP510Device(i).P510_DataLogParameters.ModuleVoltage(j).ToString)
                         xls.SetCellValue(j + 3, 14, lstCoreP510Device(i).P510_DataLogParameters.ThermistorTemperature(j).ToString)
                     Next
-
-                    ' The lists are cleared before the workbook is saved below; if Save throws,
-                    ' these readings are already gone from memory.
-                    lstCoreP510Device(i).P510_DataLogParameters.LoggedDate.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.Alarm.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.CompressorRunStatus.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.CompressorAlertStatus.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.DemandStatus.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.DemandForced.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.RelayStatus.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.CurrentStart.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.CurrentRun.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.StartCurrent.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.RunCurrent.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.PeakCurrentAtStartUp.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.ModuleVoltage.Clear()
-                    lstCoreP510Device(i).P510_DataLogParameters.ThermistorTemperature.Clear()
                 End If
             Next
             xls.Save(txtCurrentPath.Text & strFileName)
@@ -99,6 +82,20 @@ Partial Public Class XtraUserControl_510
                     FpDataLogging.ActiveSheetIndex = CDbl(lstCoreP510Device(k).P510_Device.DeviceID) - 1
                     ' Logging restarts at row index 2, the first row after the two header rows.
                     lstCoreP510Device(k).P510_Status.DataLogRowNo = 2
+                    lstCoreP510Device(k).P510_DataLogParameters.LoggedDate.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.Alarm.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.CompressorRunStatus.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.CompressorAlertStatus.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.DemandStatus.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.DemandForced.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.RelayStatus.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.CurrentStart.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.CurrentRun.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.StartCurrent.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.RunCurrent.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.PeakCurrentAtStartUp.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.ModuleVoltage.Clear()
+                    lstCoreP510Device(k).P510_DataLogParameters.ThermistorTemperature.Clear()
                 End If
             Next
             InitDataLog()

@@ -326,6 +326,18 @@ Public Class Jobs
         Assert.Equal("ON", CStr(xls.GetCellValue(3, 3)))
     End Sub
 
+    <Fact>
+    Public Sub AFailedLogSaveKeepsTheLoggedRows()
+        Dim c = NewScreen(False)
+        c.txtCurrentPath.Text = IO.Path.Combine(IO.Path.GetTempPath(), "p510-no-folder-" & Guid.NewGuid().ToString("N"))
+        Assert.True(Poll(c))
+        c.chkLoggingEnable.Checked = True
+        c.UpdateUI_DataLogP510(Addr, 0)
+        c.chkLoggingEnable.Checked = False
+        Assert.ThrowsAny(Of Exception)(Sub() Run(c, "SaveDataLoggingFile"))
+        Assert.Equal(1, Device.P510_DataLogParameters.LoggedDate.Count)
+    End Sub
+
     '--- 12. Diagnosis tab, shown for password 1
     <Fact>
     Public Sub DiagnosisTab()
