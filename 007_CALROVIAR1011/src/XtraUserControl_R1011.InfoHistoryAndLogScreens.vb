@@ -55,6 +55,19 @@ Partial Class XtraUserControl_R1011
         End Try
     End Sub
 
+    Private Sub txtEXVOpenPosition_Debug_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtEXVOpenPosition_Debug.Validating
+        Try
+            ' A position that is not a whole number from 0 to 255 (a comma, or a value over 255
+            ' that Leave has not cut back) is refused, so Set never marks it for sending. Empty
+            ' text passes and is sent as 0.
+            If txtEXVOpenPosition_Debug.Text <> "" Then
+                e.Cancel = Not Byte.TryParse(txtEXVOpenPosition_Debug.Text, Nothing)
+            End If
+        Catch ex As Exception
+            clsErrorHandler.LogError(ex)
+        End Try
+    End Sub
+
     Private Sub btnSetDiagnosisInput_Click(sender As System.Object, e As System.EventArgs) Handles btnSetDiagnosisInput.Click
         Try
 
@@ -141,10 +154,8 @@ Partial Class XtraUserControl_R1011
                         If chkEXVOpenPosition.Checked Then
                             .EXVControlCommand = True
                             If txtEXVOpenPosition_Debug.Text <> "" Then
-                                ' CType to Byte throws for text over 255 or not a number. By then
-                                ' the LED, relay, watchdog and EPROM flags are already written and
-                                ' ModifySettings is True, while the solenoid flags keep the False
-                                ' set above.
+                                ' Text that CType to Byte would throw on is refused by
+                                ' txtEXVOpenPosition_Debug_Validating before Set is clicked.
                                 .EXVOpenPosition = CType(txtEXVOpenPosition_Debug.Text, Byte)
                             Else
                                 .EXVOpenPosition = 0

@@ -453,6 +453,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub DiagnosisScreen_RefusesAPositionWithACommaOrOver255()
+        Connect(False)
+        Dim uc As XtraUserControl_R1011 = NewScreen()
+        Try
+            For Each strText As String In {"1,0", "300", "50"}
+                Dim e As New System.ComponentModel.CancelEventArgs
+                SetText(uc, "txtEXVOpenPosition_Debug", strText)
+                CallPrivate(Ctl(Of Control)(uc, "txtEXVOpenPosition_Debug"), "OnValidating", e)
+                Assert.Equal(strText <> "50", e.Cancel)
+            Next
+        Finally
+            Close(uc)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TechnicalInformation_LoadsThePictureAndTheBulletinIsBesideTheProgram()
         Connect(False)
         Dim uc As XtraUserControl_R1011 = NewScreen()
