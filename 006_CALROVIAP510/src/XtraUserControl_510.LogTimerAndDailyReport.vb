@@ -206,10 +206,10 @@ Partial Public Class XtraUserControl_510
         For intCount As Integer = 0 To lstCoreP510Device.Count - 1
             If lstCoreP510Device(intCount).P510_Status.DataLoggingEnabled = True Then
                 If lstCoreP510Device(intCount).P510_Status.AutoSaveLoggedData = True Then
-                    ' The save fires only on a tick where the elapsed whole seconds equal
-                    ' AutoSaveTime exactly; resetting the start time below begins the next
-                    ' interval from that moment.
-                    If DateDiff(DateInterval.Second, lstCoreP510Device(intCount).P510_Status.AutoSaveStartTime, Date.Now) = lstCoreP510Device(intCount).P510_Status.AutoSaveTime Then
+                    ' The save fires on the first tick where the elapsed whole seconds reach
+                    ' AutoSaveTime; resetting the start time below begins the next interval
+                    ' from that moment.
+                    If DateDiff(DateInterval.Second, lstCoreP510Device(intCount).P510_Status.AutoSaveStartTime, Date.Now) >= lstCoreP510Device(intCount).P510_Status.AutoSaveTime Then
                         SaveDataLoggingFile()
                         lstCoreP510Device(intCount).P510_Status.AutoSaveStartTime = Date.Now
                     End If

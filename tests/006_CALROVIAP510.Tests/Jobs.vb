@@ -338,6 +338,27 @@ Public Class Jobs
         Assert.Equal(1, Device.P510_DataLogParameters.LoggedDate.Count)
     End Sub
 
+    <Fact>
+    Public Sub AutoSaveRunsOnALateTick()
+        Dim c = NewScreen(False)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p510-log-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            c.txtCurrentPath.Text = folder
+            Assert.True(Poll(c))
+            c.chkLoggingEnable.Checked = True
+            c.chkAutoSave.Checked = True
+            c.cmbAutoSaveInterval.SelectedIndex = 0     ' every hour
+            ' The tick that fell on the hour itself was missed.
+            Device.P510_Status.AutoSaveStartTime = DateTime.Now.AddSeconds(-3605)
+            Run(c, "TimerForDataLogging_Tick", c, EventArgs.Empty)
+            Assert.Single(IO.Directory.GetFiles(folder, "P510_DataLogging_*.xlsx"))
+        Finally
+            c.chkLoggingEnable.Checked = False
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
     '--- 12. Diagnosis tab, shown for password 1
     <Fact>
     Public Sub DiagnosisTab()
