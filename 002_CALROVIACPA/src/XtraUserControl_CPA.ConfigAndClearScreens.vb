@@ -52,8 +52,8 @@ Partial Public Class XtraUserControl_CPA
                             Me.txtLowVoltageTripSetPoint.Text = CPAConfig.LowVoltageTripSetPoint
                             ' MinONTime is stored in tenths, so a stored 35 is shown as 3.5. An
                             ' empty value is passed through unchanged instead of being parsed.
-                            Me.txtMinONTime.Text = IIf(CPAConfig.MinONTime.ToString.Trim <> "", Single.Parse(CPAConfig.MinONTime) / 10, CPAConfig.MinONTime)
-                            Me.txtMinOFFTime.Text = IIf(CPAConfig.MinOFFTime.ToString.Trim <> "", Single.Parse(CPAConfig.MinOFFTime) / 10, CPAConfig.MinOFFTime)
+                            Me.txtMinONTime.Text = If(CPAConfig.MinONTime.ToString.Trim <> "", Single.Parse(CPAConfig.MinONTime) / 10, CPAConfig.MinONTime)
+                            Me.txtMinOFFTime.Text = If(CPAConfig.MinOFFTime.ToString.Trim <> "", Single.Parse(CPAConfig.MinOFFTime) / 10, CPAConfig.MinOFFTime)
 
 
                             ' The unit is chosen by the label text that

@@ -323,9 +323,9 @@ Partial Public Class XtraUserControl_CPA
                         txtLowVoltageTripSetPoint.Text = CurrDevice.LowVoltageTripSetPoint
 
                         ' The device stores these times in tenths, so a stored 25 displays as 2.5.
-                        ' IIf evaluates both branches, so Single.Parse runs even for empty text.
-                        txtMinONTime.Text = IIf(CurrDevice.MinONTime.ToString().Trim() <> "", Single.Parse(CurrDevice.MinONTime) / 10, CurrDevice.MinONTime)
-                        txtMinOFFTime.Text = IIf(CurrDevice.MinOFFTime.ToString().Trim <> "", Single.Parse(CurrDevice.MinOFFTime) / 10, CurrDevice.MinOFFTime)
+                        ' Empty text is shown as it is, without being parsed.
+                        txtMinONTime.Text = If(CurrDevice.MinONTime.ToString().Trim() <> "", Single.Parse(CurrDevice.MinONTime) / 10, CurrDevice.MinONTime)
+                        txtMinOFFTime.Text = If(CurrDevice.MinOFFTime.ToString().Trim <> "", Single.Parse(CurrDevice.MinOFFTime) / 10, CurrDevice.MinOFFTime)
                         txtDLTTripPoint.Text = CurrDevice.DLTTripPoint.Trim()
 
                         If CurrDevice.HighDischargeLineTemp.ToString().Trim <> "" Then

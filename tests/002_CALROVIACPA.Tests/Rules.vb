@@ -135,6 +135,25 @@ Public Class Rules
     End Sub
 
     <Fact>
+    Public Sub ConfigScreensShowEmptyMinimumTimesAndTheFieldsAfterThem()
+        Dim d = OneDevice()
+        With d.CPA_Config
+            .ConfigDate = "15" : .ConfigMonth = "06" : .ConfigYear = "2024"
+            .OpenCircuitWarningDelayTime = "120" : .LowVoltageTripSetPoint = "180"
+            .MinONTime = "" : .MinOFFTime = "" : .DLTTripPoint = "225"
+        End With
+        _blnReadModBus(1) = True
+        Dim c As New XtraUserControl_CPA
+        c.ConfigureUI_EnglishUnits_CPA()
+        For Each refresh In {"UpdateUI_ConfigID_CPA", "DisplayConfigInfo"}
+            c.txtDLTTripPoint.Text = ""
+            Run(c, refresh)
+            Assert.Equal("", c.txtMinONTime.Text)
+            Assert.Equal("225", c.txtDLTTripPoint.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TemperatureConvertsToTenthsOfADegree()
         Dim c As New XtraUserControl_CPA
         Assert.Equal(107.2, CDbl(Run(c, "ConvertToCelsius", 225.0)))
