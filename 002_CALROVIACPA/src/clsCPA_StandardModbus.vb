@@ -1053,11 +1053,11 @@ Public Class clsCPA_StandardModbus
             If objCPAComm.obj_Communication1.SendFrame(m_Indata, m_Outdata, ErrorStatus, -1) Then
                 OutDataLength = Me.m_Outdata.Length
                 ' The read reply is turned into the write request in place. For a reply of L bytes
-                ' the new frame has L+5 bytes, and reply byte 3+k (data byte k) lands at index
+                ' the new frame has L+4 bytes, and reply byte 3+k (data byte k) lands at index
                 ' 7+k, right after the seven header bytes set below. With 41 registers, an 87-byte
-                ' reply (3 header, 82 data, 2 trailing) gives a 92-byte frame. Every register not
+                ' reply (3 header, 82 data, 2 CRC) gives a 91-byte frame. Every register not
                 ' changed later is therefore written back with the value just read.
-                ReDim m_Indata(OutDataLength + 1 + 2 + 1)
+                ReDim m_Indata(OutDataLength + 1 + 2)
                 For i = 7 To Me.m_Indata.Length - 3
                     Me.m_Indata(i) = Me.m_Outdata(i - 4)
                 Next
@@ -1231,10 +1231,10 @@ Public Class clsCPA_StandardModbus
             If objCPAComm.obj_Communication1.SendFrame(m_Indata, m_Outdata, ErrorStatus, -1) Then
                 OutDataLength = Me.m_Outdata.Length
 
-                ' Same copy as in the asset read: a reply of L bytes gives a frame of L+5 bytes,
-                ' with data byte k at index 7+k. 18 registers give a 41-byte reply and a 46-byte
+                ' Same copy as in the asset read: a reply of L bytes gives a frame of L+4 bytes,
+                ' with data byte k at index 7+k. 18 registers give a 41-byte reply and a 45-byte
                 ' frame.
-                ReDim m_Indata(OutDataLength + 1 + 2 + 1)
+                ReDim m_Indata(OutDataLength + 1 + 2)
                 For i = 7 To Me.m_Indata.Length - 3
                     Me.m_Indata(i) = Me.m_Outdata(i - 4)
                 Next

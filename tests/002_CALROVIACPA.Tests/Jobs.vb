@@ -155,6 +155,16 @@ Public Class Jobs
     End Sub
 
     <Fact>
+    Public Sub StandardConfigWriteFramesEndWithTheirData()
+        NewScreen(False)
+        Dim p As New clsCPA_StandardModbus With {.DeviceAddress = Addr}
+        Assert.True(p.ReadConfig_AssetInfo_StandardModbus_CPA())
+        Assert.Equal(7 + p.InData(6) + 2, p.InData.Length)
+        Assert.True(p.ReadConfig_ModuleAndLockOutInfo_StandardModbus_CPA())
+        Assert.Equal(7 + p.InData(6) + 2, p.InData.Length)
+    End Sub
+
+    <Fact>
     Public Sub EctConfigReadBackGoesToTheWrittenDevice()
         Dim c = NewScreen(True)
         Dim other As New clsCoreCPA_Device
