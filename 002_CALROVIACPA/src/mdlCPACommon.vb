@@ -644,18 +644,18 @@ Public Module mdlCPACommon
     ''' <returns>Difference in specified format</returns> 
     ''' <remarks></remarks> 
     Public Function TimeDiff(ByVal t1, ByVal t2) As String
-        ' Only the time of day of each value is used, so dates are ignored. The result is the
-        ' minutes part of the difference, with whole hours dropped. For 10:15:30 to 11:47:10 the
-        ' difference is 5500 s, which is 1 h and 1900 s, giving "31".
+        ' The seconds between the times of day, plus a day for each day between the dates, are
+        ' turned into whole minutes. For 10:15:30 to 11:47:10 the difference is 5500 s, which is
+        ' 1 h and 1900 s, giving "91".
         Dim lngHourDiff, lngMinDiff, lngMinstotSec, lngHrstotSec As Object
         Dim lngTemptime As Object
 
         Try
             lngHrstotSec = CInt(Hour(t1) * 3600) + CInt(Minute(t1) * 60) + CInt(Second(t1))
             lngMinstotSec = CInt(Hour(t2) * 3600) + CInt(Minute(t2) * 60) + CInt(Second(t2))
-            lngTemptime = lngMinstotSec - lngHrstotSec
-            ' Int rounds down, so when t2 is earlier in the day the hour count goes negative. For
-            ' example, -90 s gives -1 hour, leaves 3510 s and returns "58".
+            lngTemptime = lngMinstotSec - lngHrstotSec + DateDiff(DateInterval.Day, CDate(t1).Date, CDate(t2).Date) * 86400
+            ' Int rounds down, so when t2 is earlier the hour count goes negative. For example,
+            ' -90 s gives -1 hour and 58 minutes, and returns "-02".
             lngHourDiff = Int(lngTemptime / 3600)
             lngTemptime = lngTemptime - (lngHourDiff * 3600)
             lngMinDiff = Int(lngTemptime / 60)
@@ -663,7 +663,7 @@ Public Module mdlCPACommon
 
 
             ' Any exception is swallowed and the function returns Nothing.
-            Return Format(lngMinDiff, "00")
+            Return Format(lngHourDiff * 60 + lngMinDiff, "00")
 
         Catch ex As Exception
         End Try

@@ -154,6 +154,12 @@ Public Class Rules
     End Sub
 
     <Fact>
+    Public Sub TimeDiffIsTheWholeDifferenceInMinutes()
+        Assert.Equal("91", TimeDiff(#10:15:30 AM#, #11:47:10 AM#))
+        Assert.Equal("210", TimeDiff(#1/1/2024 10:00:00 PM#, #1/2/2024 1:30:00 AM#))
+    End Sub
+
+    <Fact>
     Public Sub TemperatureConvertsToTenthsOfADegree()
         Dim c As New XtraUserControl_CPA
         Assert.Equal(107.2, CDbl(Run(c, "ConvertToCelsius", 225.0)))
