@@ -286,9 +286,10 @@ Partial Public Class XtraUserControl_Galtatro
             beepFrameHd1(4) = 0
             beepFrameHd1(5) = 1
             beepFrameHd1(6) = 2
-            beepFrameHd1(7) = 0
+            ' Byte 7 resends the stored ErM and FnC, packed as WriteParameter_Hd1_Hd2 packs them.
+            beepFrameHd1(7) = CByte(objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "ErM").RawValue) << 4 Or CByte(objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "FnC").RawValue)
             ' A Byte shift drops any bits moved past bit 7, so only the low 4 bits of the stored
-            ' Hd2 survive. Byte 7 always goes out as 0 in this frame.
+            ' Hd2 survive.
             beepFrameHd1(8) = tempHd2 << 4 Or Temp1hd1
 
             Dim isResponseCame As Boolean = PortCommunication.SendFrame(beepFrameHd1, Temp, "", -1)
@@ -343,7 +344,7 @@ Partial Public Class XtraUserControl_Galtatro
             beepFrameHd2(4) = 0
             beepFrameHd2(5) = 1
             beepFrameHd2(6) = 2
-            beepFrameHd2(7) = 0
+            beepFrameHd2(7) = CByte(objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "ErM").RawValue) << 4 Or CByte(objCoreGaltatroDevice.lstGaltatroParameters.Single(Function(x) x.ParameterCode = "FnC").RawValue)
             ' The stored Hd1 is ORed in without masking, so it has to be 0–15 or its upper bits
             ' land in the Hd2 field.
             beepFrameHd2(8) = Temp1hd2 << 4 Or tempHd1
