@@ -187,8 +187,8 @@ Partial Public Class XtraUserControl_Galtatro
 
     ''' <summary>
     ''' Setup, lockout and defrost values are written before the reboot, so the controller restarts
-    ''' with them. Returns True only when RebootController succeeds, and the completion message
-    ''' shows only then.
+    ''' with them. Returns True only when every section was written without an error and
+    ''' RebootController succeeds, and the completion message shows only then.
     ''' </summary>
     Public Function WriteToModule_FuncConfig_StandardModbus_Galtatro() As Boolean
         Dim WriteToModule As Boolean = False
@@ -197,12 +197,10 @@ Partial Public Class XtraUserControl_Galtatro
 
             WritableModule = SelectedDeviceNo
 
-            SetupParam()
-            LockoutControlParam()
-            DefrostParam()
+            WriteToModule = SetupParam() And LockoutControlParam() And DefrostParam()
 
 
-            If RebootController() Then
+            If RebootController() And WriteToModule Then
 
                 MessageBox.Show("Write operation completed", GaltatroTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 WriteToModule = True
@@ -295,16 +293,17 @@ Partial Public Class XtraUserControl_Galtatro
                 blnReturnValue = True
 
             End If
+            Return True
 
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
     ''' <summary>
     ''' Cells in rows 2 to 6, column 2, feed oCn, PEn, Utn, dLn and HPn in that order, without
     ''' scaling. Enumerable.Single throws when no parameter or more than one matches. The exception
-    ''' is swallowed, and the remaining writes are skipped.
+    ''' skips the remaining writes and returns False; a run without one returns True.
     ''' </summary>
     Function LockoutControlParam()
         Try
@@ -382,8 +381,9 @@ Partial Public Class XtraUserControl_Galtatro
                 WriteParameter_HPn(hwalthalfselection, hwalthalfvalue)
                 blnReturnValue = True
             End If
+            Return True
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 End Class

@@ -7,8 +7,8 @@ Partial Class XtraUserControl_Galtatro
     ''' Walks column 2, rows 2 to 18, of the active sheet in a fixed order and writes only the
     ''' entries whose grid value differs from the cached value in lstGaltatroParameters. Each block
     ''' overwrites blnReturnValue, so afterwards it reflects only the Sd6 check. Any exception ends
-    ''' the method silently and skips the remaining rows, while writes already sent stay on the
-    ''' controller.
+    ''' the method with False and skips the remaining rows, while writes already sent stay on the
+    ''' controller; a run without one returns True.
     ''' </summary>
     Public Function DefrostParam()
 
@@ -218,9 +218,10 @@ Partial Class XtraUserControl_Galtatro
                 WriteParameter_Sd6(intSd6Index, intSd5Index)
                 blnReturnValue = True
             End If
+            Return True
 
         Catch ex As Exception
-
+            Return False
         End Try
 
     End Function

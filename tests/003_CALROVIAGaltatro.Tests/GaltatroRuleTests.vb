@@ -113,6 +113,17 @@ Public Class GaltatroRuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AWriteWithAnUnreadableSettingIsNotReportedDone()
+        Using ctl As New XtraUserControl_Galtatro
+            Assert.True(GaltatroLine.ReadDevice(ctl))
+            GaltatroLine.ClickTab(ctl, "Basic Configuration")
+            GaltatroLine.Grid(ctl, "fpSpreadSetupSection").Cells(2, 2).Text = ""
+            GaltatroLine.Answer()
+            Assert.False(ctl.WriteToModule_FuncConfig_StandardModbus_Galtatro())
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Reads the device, types into the Basic Configuration grids and writes, as Write To Device does
     ''' after its Yes.
