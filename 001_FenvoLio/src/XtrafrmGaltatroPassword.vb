@@ -25,8 +25,8 @@ Public Class XtrafrmGaltatroPassword
     Private Sub ValidatePassword()
         Try
             ' The username is trimmed and matched in any case, while the password must match
-            ' exactly.
-            If txtUsername.Text.ToLower().Trim() = "administrator" And txtPassword.Text = "admin" Then
+            ' exactly. Both come from the settings (GaltatroAdminUserName, GaltatroAdminPassword).
+            If txtUsername.Text.ToLower().Trim() = My.Settings.GaltatroAdminUserName.ToLower() And txtPassword.Text = My.Settings.GaltatroAdminPassword Then
                 ' The help screen only closes the form. Other screens also set GaltatroPassword and
                 ' unlock admin mode.
                 If (m_ScreenName.ToLower() = "help") Then

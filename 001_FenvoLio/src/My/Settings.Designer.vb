@@ -258,6 +258,24 @@ Namespace My
                 Me("SMTPPort") = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Login of the Galtatro admin mode (XtrafrmGaltatroPassword). Application settings: read-only,
+        ''' and saved in no user's settings file.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("administrator")>  _
+        Public ReadOnly Property GaltatroAdminUserName() As String
+            Get
+                Return CType(Me("GaltatroAdminUserName"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("admin")>  _
+        Public ReadOnly Property GaltatroAdminPassword() As String
+            Get
+                Return CType(Me("GaltatroAdminPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
