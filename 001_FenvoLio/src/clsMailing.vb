@@ -167,8 +167,9 @@ Public Class clsMailing
         End Try
     End Function
     ''' <summary>
-    ''' Same flow as SendMailToExternalUser, but the account is fixed here and the server and port
-    ''' come from the settings (SMTPServer, SMTPPort). The SMTP properties are ignored.
+    ''' Same flow as SendMailToExternalUser, but the account, server and port come from the settings
+    ''' (RegistrationMailUserName, RegistrationMailPassword, SMTPServer, SMTPPort). The SMTP
+    ''' properties are ignored.
     ''' </summary>
     Public Function SendMailtoVelledexUser() As Boolean
         Try
@@ -180,7 +181,7 @@ Public Class clsMailing
 
                 Using smtpClient As SmtpClient = New SmtpClient
                     smtpClient.UseDefaultCredentials = False
-                    smtpClient.Credentials = New System.Net.NetworkCredential("mail.user1", "<SMTP_PASSWORD>")
+                    smtpClient.Credentials = New System.Net.NetworkCredential(My.Settings.RegistrationMailUserName, My.Settings.RegistrationMailPassword)
                     smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
                     smtpClient.Host = My.Settings.SMTPServer
                     smtpClient.Port = My.Settings.SMTPPort
@@ -224,7 +225,7 @@ Public Class clsMailing
                 eml.IsBodyHtml = False
                 Using smtpClient As SmtpClient = New SmtpClient
                     smtpClient.UseDefaultCredentials = False
-                    smtpClient.Credentials = New System.Net.NetworkCredential("mail.user2", "<SMTP_PASSWORD>")
+                    smtpClient.Credentials = New System.Net.NetworkCredential(My.Settings.CommandLineMailUserName, My.Settings.CommandLineMailPassword)
                     smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
                     smtpClient.Host = My.Settings.SMTPServer
                     smtpClient.Port = My.Settings.SMTPPort

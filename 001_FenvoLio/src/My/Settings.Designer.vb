@@ -276,6 +276,42 @@ Namespace My
                 Return CType(Me("GaltatroAdminPassword"),String)
             End Get
         End Property
+
+        ''' <summary>
+        ''' Mail account of the registration mails (clsMailing.SendMailtoVelledexUser). Application
+        ''' settings, like the admin login above.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("mail.user1")>  _
+        Public ReadOnly Property RegistrationMailUserName() As String
+            Get
+                Return CType(Me("RegistrationMailUserName"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("<SMTP_PASSWORD>")>  _
+        Public ReadOnly Property RegistrationMailPassword() As String
+            Get
+                Return CType(Me("RegistrationMailPassword"),String)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Mail account of the command-line mail (clsMailing.SendMail_CommandLine). Application
+        ''' settings, like the admin login above.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("mail.user2")>  _
+        Public ReadOnly Property CommandLineMailUserName() As String
+            Get
+                Return CType(Me("CommandLineMailUserName"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("<SMTP_PASSWORD>")>  _
+        Public ReadOnly Property CommandLineMailPassword() As String
+            Get
+                Return CType(Me("CommandLineMailPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
