@@ -148,6 +148,8 @@ Public Class clsMailing
                     smtpClient.UseDefaultCredentials = False
                     smtpClient.Credentials = New System.Net.NetworkCredential(SMTPUserName, SMTPPassword)
                     smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    ' STARTTLS before the account is sent; a server that does not offer it fails the send.
+                    smtpClient.EnableSsl = True
                     smtpClient.Host = SMTPServer
                     ' SMTPPort is a string and is converted implicitly. An empty or non-numeric value
                     ' throws, as does one outside 0 to 65535, and the general handler reports it.
@@ -183,6 +185,7 @@ Public Class clsMailing
                     smtpClient.UseDefaultCredentials = False
                     smtpClient.Credentials = New System.Net.NetworkCredential(My.Settings.RegistrationMailUserName, My.Settings.RegistrationMailPassword)
                     smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    smtpClient.EnableSsl = True
                     smtpClient.Host = My.Settings.SMTPServer
                     smtpClient.Port = My.Settings.SMTPPort
                     smtpClient.Send(eml)
@@ -227,6 +230,7 @@ Public Class clsMailing
                     smtpClient.UseDefaultCredentials = False
                     smtpClient.Credentials = New System.Net.NetworkCredential(My.Settings.CommandLineMailUserName, My.Settings.CommandLineMailPassword)
                     smtpClient.DeliveryMethod = SmtpDeliveryMethod.Network
+                    smtpClient.EnableSsl = True
                     smtpClient.Host = My.Settings.SMTPServer
                     smtpClient.Port = My.Settings.SMTPPort
                     smtpClient.Send(eml)

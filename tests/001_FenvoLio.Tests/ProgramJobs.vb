@@ -129,6 +129,7 @@ Public Class Jobs
             Assert.Contains("Name: Ann Lee;", smtp.Messages(0))
             Assert.Contains("To: sw.registration@vendor.example", smtp.Messages(0))
             Assert.Contains("To: ann.lee@example.org", smtp.Messages(1))
+            Assert.False(smtp.AccountInClear)
             Assert.Equal(mdlCommon.IsMailSend.SENT, blnMailSend)
             Assert.Equal("2", GetSetting("P55", "RegInfo", "MailSend", ""))
         End Using

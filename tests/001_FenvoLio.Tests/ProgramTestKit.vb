@@ -3,6 +3,7 @@
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Security.Cryptography.X509Certificates
 Imports FenvoLio
 Imports Xunit
 
@@ -116,14 +117,20 @@ End Class
 
 ''' <summary>
 ''' A minimal SMTP server on 127.0.0.1 (any free port) that accepts every message and keeps its data.
+''' It offers STARTTLS, with its own self-signed certificate (localhost.pfx, no password) that the
+''' client trusts while the listener lives, and AUTH PLAIN, noting an account sent before STARTTLS.
 ''' </summary>
 Friend Class SmtpListener
     Implements IDisposable
 
     Private ReadOnly m_Listener As New TcpListener(IPAddress.Loopback, 0)
+    Private ReadOnly m_Certificate As X509Certificate2
     Public ReadOnly Messages As New List(Of String)
+    Public AccountInClear As Boolean
 
     Public Sub New()
+        m_Certificate = New X509Certificate2(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "localhost.pfx"), "")
+        ServicePointManager.ServerCertificateValidationCallback = Function(o, c, ch, e) c IsNot Nothing AndAlso c.GetCertHashString() = m_Certificate.GetCertHashString()
         m_Listener.Start()
         Dim t As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
         t.Start()
@@ -138,8 +145,9 @@ Friend Class SmtpListener
     Private Sub Serve()
         Try
             Do
-                Using c As TcpClient = m_Listener.AcceptTcpClient(), s = c.GetStream(),
-                      r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                Using c As TcpClient = m_Listener.AcceptTcpClient()
+                    Dim s As IO.Stream = c.GetStream(), secure As Boolean = False
+                    Dim r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
                     w.WriteLine("220 localhost")
                     Dim data As Text.StringBuilder = Nothing
                     Do
@@ -162,11 +170,23 @@ Friend Class SmtpListener
                             w.WriteLine("221 bye")
                             Exit Do
                         ElseIf line.StartsWith("EHLO", StringComparison.OrdinalIgnoreCase) Then
-                            w.WriteLine("250 localhost")
+                            w.WriteLine("250-localhost")
+                            w.WriteLine("250-STARTTLS")
+                            w.WriteLine("250 AUTH PLAIN")
+                        ElseIf line.StartsWith("STARTTLS", StringComparison.OrdinalIgnoreCase) Then
+                            w.WriteLine("220 go on")
+                            Dim ssl As New Net.Security.SslStream(s)
+                            ssl.AuthenticateAsServer(m_Certificate)
+                            s = ssl : secure = True
+                            r = New IO.StreamReader(s) : w = New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                        ElseIf line.StartsWith("AUTH", StringComparison.OrdinalIgnoreCase) Then
+                            If Not secure Then AccountInClear = True
+                            w.WriteLine("235 OK")
                         Else
                             w.WriteLine("250 OK")
                         End If
                     Loop
+                    s.Dispose()
                 End Using
             Loop
         Catch
@@ -175,6 +195,7 @@ Friend Class SmtpListener
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_Listener.Stop()
+        ServicePointManager.ServerCertificateValidationCallback = Nothing
     End Sub
 
 End Class
